@@ -17,7 +17,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.CameoLYT7.frmMain
+            Me.MainForm = Global.QuanoNix.My.Forms.frmMain
         End Sub
     End Class
 End Namespace

@@ -50,7 +50,7 @@ Namespace My
                 GetCurrentCulture()
 
                 'Load all settings
-                Global.CameoLYT7.Settings.LoadSettings()
+                Global.QuanoNix.Settings.LoadSettings()
 
                 'Start the program
                 StartProgram()

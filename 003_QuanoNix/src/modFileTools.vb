@@ -294,7 +294,7 @@ Module modFileTools
                     End If
 
                     UpdateSettings()
-                    End
+                    CompilerServices.ProjectData.EndApp()
                 Case True
 
                     If gActiveCAD.IsDrawingEmpty() = False Then
@@ -325,7 +325,7 @@ Module modFileTools
                                     End If
 
                                     UpdateSettings()
-                                    End
+                                    CompilerServices.ProjectData.EndApp()
                                 Case 1 'no
                                     gbProgramClosing = True
                                     If gbShowHelp Then
@@ -333,7 +333,7 @@ Module modFileTools
                                     End If
 
                                     UpdateSettings()
-                                    End
+                                    CompilerServices.ProjectData.EndApp()
                                 Case Else
                                     gbProgramClosing = False
                                     glCurrUserTool = toolNone
@@ -346,7 +346,7 @@ Module modFileTools
                             End If
 
                             UpdateSettings()
-                            End
+                            CompilerServices.ProjectData.EndApp()
                         End If
                     Else
                         gbProgramClosing = True
@@ -355,7 +355,7 @@ Module modFileTools
                         End If
 
                         UpdateSettings()
-                        End
+                        CompilerServices.ProjectData.EndApp()
                     End If
 
             End Select

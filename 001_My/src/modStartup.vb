@@ -1,0 +1,52 @@
+Imports System.Globalization
+Imports System.Threading
+
+Namespace CameoLYT7
+
+    ''' <summary>
+    ''' The steps of the program's start that MyApplication_Startup calls.
+    ''' </summary>
+    Module modStartup
+
+        ''' <summary>
+        ''' The databases carry no password, so both codes stay empty.
+        ''' </summary>
+        Friend Sub GetCodes(ByRef sRegCode As String, ByRef iPassword As Integer)
+            sRegCode = ""
+            iPassword = 0
+        End Sub
+
+        ''' <summary>
+        ''' Runs the program in the culture the system is set to.
+        ''' </summary>
+        Friend Sub GetCurrentCulture()
+            Thread.CurrentThread.CurrentCulture = CultureInfo.InstalledUICulture
+            Thread.CurrentThread.CurrentUICulture = CultureInfo.InstalledUICulture
+        End Sub
+
+        ''' <summary>
+        ''' Sets the working folders, loads the company record and shows the main window; the
+        ''' splash closes once the main window is up.
+        ''' </summary>
+        Friend Sub StartProgram()
+            Try
+                gsBackUpPath = gsSystemPath & "\BackUp\"
+                gsReprintPath = gsSystemPath & "\Contents\"
+                gsPrintHelpHTML = gsSystemPath & "\Help\PrintHelp.htm"
+                gsHelpHTML = gsSystemPath & "\Help\HelpIndex.htm"
+                udtGlobal.ProgramTitle = udtGlobal.Program
+
+                LoadCompanyInfo()
+
+                Dim fMain As Form = Global.QuanoNix.My.Forms.frmMain
+                AddHandler fMain.Shown, Sub() frmSplash.Close()
+                fMain.Show()
+
+            Catch ex As Exception
+                GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
+            End Try
+        End Sub
+
+    End Module
+
+End Namespace

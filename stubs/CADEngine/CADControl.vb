@@ -1,0 +1,1191 @@
+' Stand-in for the CAD engine: CADEngine.NET.CADControl, an in-memory drawing with the members the program calls.
+Imports System.Collections.Generic
+Imports System.Drawing
+Imports System.Drawing.Drawing2D
+Imports System.Drawing.Imaging
+Imports System.Globalization
+Imports System.IO
+Imports System.Linq
+Imports System.Windows.Forms
+
+Namespace CADEngineCameo.NET
+    ' Entity kinds as GetKind returns them (cad_api.md §4.1). eBlock is a symbol insert, the value the program calls damKindSymbol.
+    Public Enum ObjectKind As Integer
+        eLine = 1
+        ePolyline = 2
+        eArc = 3
+        eBlock = 4
+        eText = 5
+    End Enum
+End Namespace
+
+Namespace CADEngine.NET
+
+    Public Class CADControl
+        Inherits Control
+
+        Private Const KLine As Integer = 1, KPoly As Integer = 2, KArc As Integer = 3, KBlock As Integer = 4, KText As Integer = 5
+        Private Const KBitmap As Integer = 6
+        Private Const FileHeader As String = "CADENGINE-STANDIN-DRAWING" & vbTab & "1"
+        Private Shared ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
+
+        Private Structure XY
+            Public X, Y As Double
+            Public Sub New(x As Double, y As Double)
+                Me.X = x : Me.Y = y
+            End Sub
+        End Structure
+
+        Private Class Entity
+            Public Handle As Long, Kind As Integer, Layer As Integer
+            Public Color As Color = Color.Black, ColorCode As Integer = -1
+            Public LineType As Integer, Width As Integer = 1
+            Public Pts As New List(Of XY)
+            Public Text As String = "", TextHeight As Double = 0.25, Font As String = "Arial", Angle As Double
+            Public SymName As String = ""
+            Public XData As New Dictionary(Of Integer, Long)
+            Public Selected, Erased As Boolean
+            Public Picture As Image
+        End Class
+
+        Private Class SymbolDef
+            Public Name As String = "", NoExplode As Boolean, RefX, RefY As Double
+            Public Ents As New List(Of Entity)
+        End Class
+
+        Private Class LayerInfo
+            Public Display As Boolean = True, Locked As Boolean, Name As String = ""
+        End Class
+
+        ' The drawing
+        Private ents As New List(Of Entity)
+        Private defs As New List(Of SymbolDef)
+        Private layers As New Dictionary(Of Integer, LayerInfo)
+        Private byHandle As New Dictionary(Of Long, Entity)
+        Private section As List(Of Entity)
+        Private nextHandle As Long = 1
+        Private walkPos As Integer
+        Private defIter As Integer
+        Private curEntity As Long = -1
+
+        ' Defaults for new entities (handle -1)
+        Private defLayer As Integer, defColor As Color = Color.Black, defColorCode As Integer = -1
+        Private defStyle As Integer, defWidth As Integer = 1
+        Private dimTextHeight As Double = 0.125, dimOverwrite As String = ""
+
+        ' Selection filter (-1 = any)
+        Private fKind, fLayer, fColor, fStyle, fWidth As Long
+        Private fActive As Boolean
+
+        ' Tools and their settings
+        Private toolId, toolState As Long, toolName As String = ""
+        Private selectMode As String = "Object"
+        Private chamfer1, chamfer2, filletRadius, radCopySpan As Double
+        Private radCopyCount, toolCopies As Integer, useToolDialogs As Boolean = True
+        Private offDist As Double, offColor As Color, offLayer, offStyle, offWidth As Integer
+        Private saLayer As Integer = 1, saColor As Color = Color.Black, saStyle As Integer, saWidth As Integer = 1
+
+        ' Print settings
+        Private printScale, printLineWidth, printMarkStyle As Integer
+        Private printAllBlack, printSetup, pieceSelect, printScaleOn, tileSelect, reprint As Boolean
+        Private printHelpFile As String = "", restorePrintFolder As String = "", lastPrintFile As String = ""
+
+        ' View
+        Private showConstruction As Boolean = True, showHandles As Boolean = True, previewMode As Boolean = True
+        Private scrollBarsOn As Boolean = True, autoFocus As Boolean = True
+        Private view As Double()
+        Private viewStack As New Stack(Of Double())
+
+        Public Sub New()
+            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
+            BackColor = Color.White
+            section = ents
+            ClearSelectionFilter()
+        End Sub
+
+        '---- entity store ----
+
+        Private Function Find(h As Long) As Entity
+            Dim e As Entity = Nothing
+            byHandle.TryGetValue(h, e)
+            Return e
+        End Function
+
+        Private Function NewEntity(kind As Integer) As Entity
+            Dim e As New Entity With {.Handle = nextHandle, .Kind = kind, .Layer = defLayer, .Color = defColor,
+                .ColorCode = defColorCode, .LineType = defStyle, .Width = defWidth}
+            nextHandle += 1
+            byHandle(e.Handle) = e
+            Return e
+        End Function
+
+        Private Function FindDef(name As String) As SymbolDef
+            Return defs.FirstOrDefault(Function(d) String.Equals(d.Name, name, StringComparison.OrdinalIgnoreCase))
+        End Function
+
+        Private Function Lay(n As Integer) As LayerInfo
+            If Not layers.ContainsKey(n) Then layers(n) = New LayerInfo
+            Return layers(n)
+        End Function
+
+        Private Iterator Function AllEntities() As IEnumerable(Of Entity)
+            For Each e In ents : Yield e : Next
+            For Each d In defs
+                For Each e In d.Ents : Yield e : Next
+            Next
+        End Function
+
+        Private Function Selection() As List(Of Entity)
+            Return ents.Where(Function(e) e.Selected AndAlso Not e.Erased).ToList()
+        End Function
+
+        ' Walks list from the start (fromStart) or from the entry after handle h; selOnly limits it to selected entities.
+        Private Function Walk(list As List(Of Entity), fromStart As Boolean, selOnly As Boolean, ByRef h As Long) As Boolean
+            Dim i As Integer = 0
+            If Not fromStart Then
+                If walkPos < list.Count AndAlso list(walkPos).Handle = h Then
+                    i = walkPos + 1
+                Else
+                    Dim cur As Long = h
+                    i = list.FindIndex(Function(e) e.Handle = cur) + 1
+                    If i = 0 Then Return False
+                End If
+            End If
+            For j As Integer = i To list.Count - 1
+                Dim e = list(j)
+                If Not e.Erased AndAlso (Not selOnly OrElse e.Selected) Then
+                    walkPos = j : h = e.Handle : Return True
+                End If
+            Next
+            Return False
+        End Function
+
+        Public Function First(ByRef h As Long) As Boolean
+            Return Walk(section, True, False, h)
+        End Function
+
+        Public Function [Next](ByRef h As Long) As Boolean
+            Return Walk(section, False, False, h)
+        End Function
+
+        Public Function FirstSelected(ByRef h As Long) As Boolean
+            Return Walk(ents, True, True, h)
+        End Function
+
+        Public Function NextSelected(ByRef h As Long) As Boolean
+            Return Walk(ents, False, True, h)
+        End Function
+
+        Public Function Last(ByRef h As Long) As Boolean
+            For j As Integer = ents.Count - 1 To 0 Step -1
+                If Not ents(j).Erased Then h = ents(j).Handle : Return True
+            Next
+            Return False
+        End Function
+
+        Public Function SetDefSection(name As String) As Boolean
+            Dim d = FindDef(name)
+            If d Is Nothing Then Return False
+            section = d.Ents
+            Return True
+        End Function
+
+        Public Function SetEntitySection() As Boolean
+            section = ents
+            Return True
+        End Function
+
+        Public Function IsValid(h As Long) As Boolean
+            Dim e = Find(h)
+            Return e IsNot Nothing AndAlso Not e.Erased
+        End Function
+
+        Public Function IsDrawingEmpty() As Boolean
+            Return Not ents.Any(Function(e) Not e.Erased)
+        End Function
+
+        Public Sub SetCurrentEntity(h As Long)
+            curEntity = h
+        End Sub
+
+        '---- entity properties (handle -1 = defaults for new entities) ----
+
+        Public Function GetKind(h As Long) As Long
+            Dim e = Find(h)
+            Return If(e Is Nothing, 0, e.Kind)
+        End Function
+
+        Public Function GetLayer(h As Long) As Long
+            Dim e = Find(h)
+            Return If(e Is Nothing, 0, e.Layer)
+        End Function
+
+        Public Function GetLineType(h As Long) As Long
+            Dim e = Find(h)
+            Return If(e Is Nothing, 0, e.LineType)
+        End Function
+
+        Public Function GetLineWidth(h As Long) As Long
+            Dim e = Find(h)
+            Return If(e Is Nothing, 0, e.Width)
+        End Function
+
+        Public Sub SetLayer(h As Long, layer As Long)
+            If h = -1 Then
+                defLayer = CInt(layer)
+            Else
+                Dim e = Find(h)
+                If e IsNot Nothing Then e.Layer = CInt(layer)
+            End If
+        End Sub
+
+        Public Sub SetColor(h As Long, c As Color)
+            If h = -1 Then
+                defColor = c : defColorCode = -1
+            Else
+                Dim e = Find(h)
+                If e IsNot Nothing Then e.Color = c : e.ColorCode = -1
+            End If
+        End Sub
+
+        ' Integer colour codes are AutoCAD colour index numbers (damBlkWht 7, damBlkOgr 30 in the program).
+        Public Sub SetColor(h As Long, c As Integer)
+            If h = -1 Then
+                defColor = AciColor(c) : defColorCode = c
+            Else
+                Dim e = Find(h)
+                If e IsNot Nothing Then e.Color = AciColor(c) : e.ColorCode = c
+            End If
+        End Sub
+
+        Public Sub SetLineType(h As Long, lineType As Long)
+            If h = -1 Then
+                defStyle = CInt(lineType)
+            Else
+                Dim e = Find(h)
+                If e IsNot Nothing Then e.LineType = CInt(lineType)
+            End If
+        End Sub
+
+        Public Sub SetLineWidth(h As Long, width As Long)
+            If h = -1 Then
+                defWidth = CInt(width)
+            Else
+                Dim e = Find(h)
+                If e IsNot Nothing Then e.Width = CInt(width)
+            End If
+        End Sub
+
+        Public Sub SetDimTextHeight(h As Long, height As Double)
+            If h = -1 Then
+                dimTextHeight = height
+            Else
+                Dim e = Find(h)
+                If e IsNot Nothing Then e.TextHeight = height
+            End If
+        End Sub
+
+        Public Sub SetDimOverwriteString(h As Long, s As String)
+            If h = -1 Then
+                dimOverwrite = s
+            Else
+                Dim e = Find(h)
+                If e IsNot Nothing Then e.Text = s
+            End If
+        End Sub
+
+        Public Sub SetTextFont(h As Long, font As String)
+            Dim e = Find(h)
+            If e IsNot Nothing Then e.Font = font
+        End Sub
+
+        Public Sub SetTextHeight(h As Long, height As Double)
+            Dim e = Find(h)
+            If e IsNot Nothing Then e.TextHeight = height
+        End Sub
+
+        Public Sub SetTextAngle(h As Long, radians As Double)
+            Dim e = Find(h)
+            If e IsNot Nothing Then e.Angle = radians
+        End Sub
+
+        Public Function GetXData(h As Long, slot As Integer) As Long
+            Dim e = Find(h)
+            Dim v As Long = 0
+            If e IsNot Nothing Then e.XData.TryGetValue(slot, v)
+            Return v
+        End Function
+
+        Public Function SetXData(h As Long, slot As Integer, value As Long) As Boolean
+            Dim e = Find(h)
+            If e Is Nothing Then Return False
+            e.XData(slot) = value
+            Return True
+        End Function
+
+        Public Function GetPoint(h As Long, index As Integer, ByRef x As Double, ByRef y As Double) As Boolean
+            Dim e = Find(h)
+            If e Is Nothing OrElse index < 0 OrElse index >= e.Pts.Count Then Return False
+            x = e.Pts(index).X : y = e.Pts(index).Y
+            Return True
+        End Function
+
+        ' Centre of the extents of the entity's geometry.
+        Public Function ComputeCenter(h As Long, ByRef x As Double, ByRef y As Double) As Boolean
+            Dim e = Find(h)
+            If e Is Nothing Then Return False
+            Dim b = Extents({e})
+            If b Is Nothing Then Return False
+            x = (b(0) + b(2)) / 2 : y = (b(1) + b(3)) / 2
+            Return True
+        End Function
+
+        Public Function ToRadians(degrees As Double) As Double
+            Return degrees * Math.PI / 180.0
+        End Function
+
+        '---- layers ----
+
+        Public Function GetLayerDisplay(layer As Long) As Boolean
+            Return Not layers.ContainsKey(CInt(layer)) OrElse layers(CInt(layer)).Display
+        End Function
+
+        Public Function GetLayerHasData(layer As Long) As Boolean
+            Return ents.Any(Function(e) Not e.Erased AndAlso e.Layer = layer)
+        End Function
+
+        Public Sub SetLayerDisplay(layer As Long, display As Boolean)
+            Lay(CInt(layer)).Display = display
+            Invalidate()
+        End Sub
+
+        Public Sub SetLayerLock(layer As Long, locked As Boolean)
+            Lay(CInt(layer)).Locked = locked
+        End Sub
+
+        Public Function SetLayerName(layer As Long, name As String) As Boolean
+            Lay(CInt(layer)).Name = name
+            Return True
+        End Function
+
+        '---- selection ----
+
+        Public Function SetSelected(h As Long, selected As Boolean) As Boolean
+            Dim e = Find(h)
+            If e Is Nothing OrElse e.Erased Then Return False
+            e.Selected = selected
+            Return True
+        End Function
+
+        Public Function DeSelectAll() As Boolean
+            For Each e In AllEntities() : e.Selected = False : Next
+            Return True
+        End Function
+
+        Public Function IsAnythingSelected() As Boolean
+            Return ents.Any(Function(e) e.Selected AndAlso Not e.Erased)
+        End Function
+
+        Public Function GetSelectionCount() As Long
+            Return ents.LongCount(Function(e) e.Selected AndAlso Not e.Erased)
+        End Function
+
+        ' Selects every entity of the drawing, only those matching the filter while it is active.
+        Public Function SelectAll() As Boolean
+            Dim n As Integer = 0
+            For Each e In ents
+                If Not e.Erased AndAlso (Not fActive OrElse Matches(e)) Then e.Selected = True : n += 1
+            Next
+            Return n > 0
+        End Function
+
+        Private Function Matches(e As Entity) As Boolean
+            Return (fKind = -1 OrElse e.Kind = fKind) AndAlso (fLayer = -1 OrElse e.Layer = fLayer) AndAlso
+                (fColor = -1 OrElse e.ColorCode = fColor OrElse (e.ColorCode = -1 AndAlso (e.Color.ToArgb() And &HFFFFFF) = fColor)) AndAlso
+                (fStyle = -1 OrElse e.LineType = fStyle) AndAlso (fWidth = -1 OrElse e.Width = fWidth)
+        End Function
+
+        Public Function SetSelectionFilter(kind As Long, layer As Long, color As Long, lineType As Long, lineWidth As Long) As Boolean
+            fKind = kind : fLayer = layer : fColor = color : fStyle = lineType : fWidth = lineWidth
+            Return True
+        End Function
+
+        Public Sub SetSelectionFilterActive(active As Boolean)
+            fActive = active
+        End Sub
+
+        Public Sub ClearSelectionFilter()
+            fKind = -1 : fLayer = -1 : fColor = -1 : fStyle = -1 : fWidth = -1 : fActive = False
+        End Sub
+
+        ' Adds the inserts of the named symbol to the selection; returns how many there are.
+        Public Function SelectSymbolsByName(name As String) As Integer
+            Dim n As Integer = 0
+            For Each e In ents
+                If Not e.Erased AndAlso e.Kind = KBlock AndAlso String.Equals(e.SymName, name, StringComparison.OrdinalIgnoreCase) Then e.Selected = True : n += 1
+            Next
+            Return n
+        End Function
+
+        '---- erase, clear ----
+
+        Public Sub EraseTool()
+            For Each e In Selection()
+                e.Erased = True : e.Selected = False
+            Next
+            Invalidate()
+        End Sub
+
+        Public Sub PurgeErased()
+            For Each e In ents.Where(Function(x) x.Erased).ToList()
+                ents.Remove(e) : byHandle.Remove(e.Handle)
+            Next
+        End Sub
+
+        Public Sub ClearDrawing()
+            ents.Clear() : defs.Clear() : layers.Clear() : byHandle.Clear()
+            section = ents : walkPos = 0 : defIter = 0 : curEntity = -1
+            view = Nothing : viewStack.Clear()
+            Invalidate()
+        End Sub
+
+        '---- symbols ----
+
+        ' Moves the selection into a new definition (relative to x,y) and puts an insert at x,y, which becomes Last.
+        Public Function SymbolCreate(name As String, x As Double, y As Double) As Boolean
+            If String.IsNullOrEmpty(name) OrElse FindDef(name) IsNot Nothing Then Return False
+            Dim sel = Selection()
+            If sel.Count = 0 Then Return False
+            Dim d As New SymbolDef With {.Name = name, .RefX = x, .RefY = y}
+            For Each e In sel
+                ents.Remove(e) : e.Selected = False
+                Shift(e, -x, -y)
+                d.Ents.Add(e)
+            Next
+            defs.Add(d)
+            Dim ins = NewEntity(KBlock)
+            ins.SymName = name : ins.Pts.Add(New XY(x, y))
+            ents.Add(ins)
+            Invalidate()
+            Return True
+        End Function
+
+        ' Same with the centre of the selection's extents as reference point.
+        Public Function SymbolCreateAutoRefPoint(name As String) As Boolean
+            Dim b = Extents(Selection())
+            If b Is Nothing Then Return False
+            Return SymbolCreate(name, (b(0) + b(2)) / 2, (b(1) + b(3)) / 2)
+        End Function
+
+        Public Sub SetDoNotExplodeDef(name As String, flag As Boolean)
+            Dim d = FindDef(name)
+            If d IsNot Nothing Then d.NoExplode = flag
+        End Sub
+
+        Public Function GetSymbolName(h As Long) As String
+            Dim e = Find(h)
+            Return If(e Is Nothing, "", e.SymName)
+        End Function
+
+        Public Function GetSymbolPlacementCount(name As String) As Long
+            Return AllEntities().LongCount(Function(e) Not e.Erased AndAlso e.Kind = KBlock AndAlso String.Equals(e.SymName, name, StringComparison.OrdinalIgnoreCase))
+        End Function
+
+        Public Function GetSymbolDefinitionCount() As Long
+            Return defs.Count
+        End Function
+
+        Public Function GetFirstSymbolDefName() As String
+            defIter = 0
+            Return GetNextSymbolDefName()
+        End Function
+
+        Public Function GetNextSymbolDefName() As String
+            If defIter >= defs.Count Then Return ""
+            defIter += 1
+            Return defs(defIter - 1).Name
+        End Function
+
+        Public Function GetNewUniqueSymbolName() As String
+            Dim i As Integer = defs.Count + 1
+            While FindDef("Block" & i) IsNot Nothing
+                i += 1
+            End While
+            Return "Block" & i
+        End Function
+
+        Public Sub UnloadUnusedSymbolDefinitions()
+            Dim unused = defs.Where(Function(d) GetSymbolPlacementCount(d.Name) = 0).ToList()
+            While unused.Count > 0
+                For Each d In unused
+                    defs.Remove(d)
+                    For Each e In d.Ents : byHandle.Remove(e.Handle) : Next
+                    If section Is d.Ents Then section = ents
+                Next
+                unused = defs.Where(Function(d) GetSymbolPlacementCount(d.Name) = 0).ToList()
+            End While
+        End Sub
+
+        '---- seam allowance ----
+
+        Public Sub SetSeamAllowanceLayer(layer As Long)
+            saLayer = CInt(layer)
+        End Sub
+        Public Sub SetSeamAllowanceColor(c As Color)
+            saColor = c
+        End Sub
+        Public Sub SetSeamAllowanceLineType(lineType As Integer)
+            saStyle = lineType
+        End Sub
+        Public Sub SetSeamAllowanceLineWidth(width As Integer)
+            saWidth = width
+        End Sub
+
+        ' Adds, for each selected line, polyline or arc, a copy offset by dist away from the centre of the selection,
+        ' on the seam-allowance layer/colour/type/width. Corners of a polyline are mitred, or bevelled when mitre is False.
+        Public Function CreateSeamAllowanceFromSelected(dist As Double, mitre As Boolean) As Boolean
+            Dim sel = Selection().Where(Function(e) (e.Kind = KLine OrElse e.Kind = KPoly OrElse e.Kind = KArc) AndAlso e.Pts.Count >= 2).ToList()
+            If sel.Count = 0 OrElse dist = 0 Then Return False
+            Dim cx = sel.SelectMany(Function(e) e.Pts).Average(Function(p) p.X)
+            Dim cy = sel.SelectMany(Function(e) e.Pts).Average(Function(p) p.Y)
+            For Each e In sel
+                Dim n = NewEntity(e.Kind)
+                n.Layer = saLayer : n.Color = saColor : n.ColorCode = -1 : n.LineType = saStyle : n.Width = saWidth
+                Dim ox, oy, r As Double
+                If e.Kind = KArc AndAlso e.Pts.Count = 3 AndAlso Circle3(e.Pts(0), e.Pts(1), e.Pts(2), ox, oy, r) Then
+                    ' Arc: move each point radially, outward when the arc bulges away from the selection centre.
+                    Dim m = e.Pts(1)
+                    Dim s = If((m.X - ox) * (m.X - cx) + (m.Y - oy) * (m.Y - cy) >= 0, 1.0, -1.0)
+                    For Each p In e.Pts
+                        n.Pts.Add(New XY(p.X + s * dist * (p.X - ox) / r, p.Y + s * dist * (p.Y - oy) / r))
+                    Next
+                Else
+                    n.Pts.AddRange(OffsetPolyline(e.Pts, dist, cx, cy, mitre))
+                End If
+                ents.Add(n)
+            Next
+            Invalidate()
+            Return True
+        End Function
+
+        Private Shared Function OffsetPolyline(pts As List(Of XY), dist As Double, cx As Double, cy As Double, mitre As Boolean) As List(Of XY)
+            Dim nrm As New List(Of XY), side As Double = 0
+            For i As Integer = 0 To pts.Count - 2
+                Dim dx = pts(i + 1).X - pts(i).X, dy = pts(i + 1).Y - pts(i).Y, l = Math.Sqrt(dx * dx + dy * dy)
+                Dim nv = If(l = 0, New XY(0, 0), New XY(-dy / l, dx / l))
+                nrm.Add(nv)
+                side += nv.X * ((pts(i).X + pts(i + 1).X) / 2 - cx) + nv.Y * ((pts(i).Y + pts(i + 1).Y) / 2 - cy)
+            Next
+            Dim d = If(side >= 0, dist, -dist)
+            Dim res As New List(Of XY)
+            For i As Integer = 0 To pts.Count - 1
+                Dim p = pts(i)
+                If i = 0 OrElse i = pts.Count - 1 Then
+                    Dim nv = nrm(If(i = 0, 0, i - 1))
+                    res.Add(New XY(p.X + d * nv.X, p.Y + d * nv.Y))
+                Else
+                    Dim n1 = nrm(i - 1), n2 = nrm(i), k = 1 + n1.X * n2.X + n1.Y * n2.Y
+                    If mitre AndAlso k > 0.000001 Then
+                        res.Add(New XY(p.X + d * (n1.X + n2.X) / k, p.Y + d * (n1.Y + n2.Y) / k))
+                    Else
+                        res.Add(New XY(p.X + d * n1.X, p.Y + d * n1.Y))
+                        res.Add(New XY(p.X + d * n2.X, p.Y + d * n2.Y))
+                    End If
+                End If
+            Next
+            Return res
+        End Function
+
+        '---- interactive tools: they record the tool and what it was given ----
+
+        Private Sub StartTool(id As Long, name As String)
+            toolId = id : toolName = name : toolState = 1
+        End Sub
+        Public Function GetCurrentToolId() As Long
+            Return toolId
+        End Function
+        Public Function GetCurrentToolState() As Long
+            Return toolState
+        End Function
+        Public Sub AbortTool()
+            toolId = 0 : toolName = "" : toolState = 0
+        End Sub
+        Public Sub AbortOperation()
+            AbortTool()
+        End Sub
+        Public Sub ClearCommand()
+            toolState = 0
+        End Sub
+        Public Sub SelectionTool()
+            selectMode = "Object" : StartTool(1, "Selection")
+        End Sub
+        Public Sub SelectObjectTool()
+            selectMode = "Object" : StartTool(2, "SelectObject")
+        End Sub
+        Public Sub SelectCrossingTool()
+            selectMode = "Crossing" : StartTool(3, "SelectCrossing")
+        End Sub
+        Public Sub SelectWindowTool()
+            selectMode = "Window" : StartTool(4, "SelectWindow")
+        End Sub
+        Public Sub CopyTool()
+            StartTool(10, "Copy")
+        End Sub
+        Public Sub SetToolNumCopies(n As Integer)
+            toolCopies = n
+        End Sub
+        Public Sub SetUseToolDialogs(use As Boolean)
+            useToolDialogs = use
+        End Sub
+        Public Sub ChamferTool()
+            StartTool(11, "Chamfer")
+        End Sub
+        Public Sub SetChamferDist1(d As Double)
+            chamfer1 = d
+        End Sub
+        Public Sub SetChamferDist2(d As Double)
+            chamfer2 = d
+        End Sub
+        Public Sub FilletTool()
+            StartTool(12, "Fillet")
+        End Sub
+        Public Sub SetFilletRadius(r As Double)
+            filletRadius = r
+        End Sub
+        Public Sub RadialCopyTool()
+            StartTool(13, "RadialCopy")
+        End Sub
+        Public Sub SetRadCopySpanAngle(degrees As Double)
+            radCopySpan = degrees
+        End Sub
+        Public Sub SetRadCopyNumCopies(n As Integer)
+            radCopyCount = n
+        End Sub
+        Public Sub FixedDistOffsetTool(dist As Double, c As Color, layer As Integer, lineType As Integer, width As Integer)
+            offDist = dist : offColor = c : offLayer = layer : offStyle = lineType : offWidth = width
+            StartTool(14, "FixedDistOffset")
+        End Sub
+
+        ' User tool n: the application handles its clicks.
+        Public Sub UserTool(n As Integer)
+            StartTool(1000 + n, "User" & n)
+        End Sub
+
+        '---- view ----
+
+        Public Sub RedrawTool()
+            If previewMode Then Invalidate()
+        End Sub
+        Public Sub SetPreviewMode(preview As Boolean)
+            previewMode = preview
+            If preview Then Invalidate()
+        End Sub
+        Public Sub ZoomAllTool()
+            viewStack.Push(view) : view = Extents(ents.Where(AddressOf Shown)) : Invalidate()
+        End Sub
+        Public Sub ZoomSelectedTool()
+            viewStack.Push(view)
+            view = If(Extents(Selection()), Extents(ents.Where(AddressOf Shown)))
+            Invalidate()
+        End Sub
+        Public Sub ZoomPreviousTool()
+            If viewStack.Count > 0 Then view = viewStack.Pop() : Invalidate()
+        End Sub
+        Public Function GetConstructionPoint() As Boolean
+            Return showConstruction
+        End Function
+        Public Sub SetConstructionPoint(show As Boolean)
+            showConstruction = show
+        End Sub
+        Public Sub SetHandlePoint(show As Boolean)
+            showHandles = show
+        End Sub
+        Public Sub ShowScrollBars(show As Boolean)
+            scrollBarsOn = show
+        End Sub
+        Public Sub SetAutoFocus(auto As Boolean)
+            autoFocus = auto
+        End Sub
+
+        '---- printing: the settings are held; PrintFile records the file ----
+
+        Public Sub SetPrintScale(scale As Integer)
+            printScale = scale
+        End Sub
+        Public Sub SetPrintAllToBlack(allBlack As Boolean)
+            printAllBlack = allBlack
+        End Sub
+        Public Sub SetPrintLineWidth(width As Integer)
+            printLineWidth = width
+        End Sub
+        Public Sub SetPrintHelpFile(file As String)
+            printHelpFile = file
+        End Sub
+        Public Sub SetRestorePrintFolder(folder As String)
+            restorePrintFolder = folder
+        End Sub
+        Public Sub SetPrintSetup(setup As Boolean)
+            printSetup = setup
+        End Sub
+        Public Sub EnablePrintScale(enable As Boolean)
+            printScaleOn = enable
+        End Sub
+        Public Sub EnableTileSelect(enable As Boolean)
+            tileSelect = enable
+        End Sub
+        Public Sub EnablePieceSelect(enable As Boolean)
+            pieceSelect = enable
+        End Sub
+        Public Sub SetPrintReferenceMarkStyle(style As Integer)
+            printMarkStyle = style
+        End Sub
+        Public Sub SetReprint(flag As Boolean)
+            reprint = flag
+        End Sub
+        Public Function PrintFile(file As String) As Boolean
+            lastPrintFile = file : reprint = False
+            Return True
+        End Function
+
+        '---- files ----
+
+        Private Shared Function Norm(p As String) As String
+            Return If(Path.DirectorySeparatorChar = "\"c, p, p.Replace("\"c, Path.DirectorySeparatorChar))
+        End Function
+
+        Private Shared Function Num(v As Double) As String
+            Return v.ToString("R", Inv)
+        End Function
+
+        Private Shared Function Dbl(s As String) As Double
+            Return Double.Parse(s, Inv)
+        End Function
+
+        Private Shared Function Esc(s As String) As String
+            Return s.Replace("\", "\\").Replace(vbTab, "\t").Replace(vbCr, "\r").Replace(vbLf, "\n")
+        End Function
+
+        Private Shared Function Unesc(s As String) As String
+            Dim sb As New System.Text.StringBuilder
+            Dim i As Integer = 0
+            While i < s.Length
+                If s(i) = "\"c AndAlso i + 1 < s.Length Then
+                    i += 1
+                    sb.Append(If(s(i) = "t"c, vbTab, If(s(i) = "r"c, vbCr, If(s(i) = "n"c, vbLf, s(i).ToString()))))
+                Else
+                    sb.Append(s(i))
+                End If
+                i += 1
+            End While
+            Return sb.ToString()
+        End Function
+
+        ' Native form: a header line, then one tab-separated line per layer, symbol definition and entity.
+        ' E lines: owner (empty = drawing, else definition name), kind, layer, ARGB, colour code, line type, width,
+        ' text, text height, font, angle, symbol name, points "x,y;x,y", xdata "slot=value;...".
+        Public Function SaveLAS(file As String) As Boolean
+            Try
+                Dim lines As New List(Of String) From {FileHeader}
+                For Each kv In layers
+                    lines.Add(String.Join(vbTab, "LAYER", kv.Key, kv.Value.Display, kv.Value.Locked, Esc(kv.Value.Name)))
+                Next
+                For Each d In defs
+                    lines.Add(String.Join(vbTab, "DEF", Esc(d.Name), d.NoExplode, Num(d.RefX), Num(d.RefY)))
+                Next
+                For Each e In ents.Where(Function(x) Not x.Erased) : lines.Add(EntityLine("", e)) : Next
+                For Each d In defs
+                    For Each e In d.Ents.Where(Function(x) Not x.Erased) : lines.Add(EntityLine(d.Name, e)) : Next
+                Next
+                System.IO.File.WriteAllLines(Norm(file), lines)
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+
+        Private Shared Function EntityLine(owner As String, e As Entity) As String
+            Return String.Join(vbTab, "E", Esc(owner), e.Kind, e.Layer, e.Color.ToArgb(), e.ColorCode, e.LineType, e.Width,
+                Esc(e.Text), Num(e.TextHeight), Esc(e.Font), Num(e.Angle), Esc(e.SymName),
+                String.Join(";", e.Pts.Select(Function(q) Num(q.X) & "," & Num(q.Y))),
+                String.Join(";", e.XData.Select(Function(kv) kv.Key & "=" & kv.Value)))
+        End Function
+
+        ' Reads the native form; defsOnly keeps only the symbol definitions (added or replacing those of the same name).
+        Private Sub ReadNative(lines As String(), defsOnly As Boolean)
+            For Each line In lines.Skip(1)
+                Dim f = line.Split(ControlChars.Tab)
+                Select Case f(0)
+                    Case "LAYER"
+                        If Not defsOnly Then
+                            Dim li = Lay(CInt(f(1)))
+                            li.Display = CBool(f(2)) : li.Locked = CBool(f(3)) : li.Name = Unesc(f(4))
+                        End If
+                    Case "DEF"
+                        Dim old = FindDef(Unesc(f(1)))
+                        If old IsNot Nothing Then RemoveDef(old)
+                        defs.Add(New SymbolDef With {.Name = Unesc(f(1)), .NoExplode = CBool(f(2)), .RefX = Dbl(f(3)), .RefY = Dbl(f(4))})
+                    Case "E"
+                        Dim owner = Unesc(f(1))
+                        If defsOnly AndAlso owner = "" Then Continue For
+                        Dim e = NewEntity(CInt(f(2)))
+                        e.Layer = CInt(f(3)) : e.Color = Color.FromArgb(CInt(f(4))) : e.ColorCode = CInt(f(5))
+                        e.LineType = CInt(f(6)) : e.Width = CInt(f(7)) : e.Text = Unesc(f(8)) : e.TextHeight = Dbl(f(9))
+                        e.Font = Unesc(f(10)) : e.Angle = Dbl(f(11)) : e.SymName = Unesc(f(12))
+                        For Each q In f(13).Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
+                            Dim c = q.Split(","c)
+                            e.Pts.Add(New XY(Dbl(c(0)), Dbl(c(1))))
+                        Next
+                        For Each q In f(14).Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
+                            Dim c = q.Split("="c)
+                            e.XData(CInt(c(0))) = CLng(c(1))
+                        Next
+                        If owner = "" Then ents.Add(e) Else FindDef(owner).Ents.Add(e)
+                End Select
+            Next
+        End Sub
+
+        Private Sub RemoveDef(d As SymbolDef)
+            defs.Remove(d)
+            For Each e In d.Ents : byHandle.Remove(e.Handle) : Next
+            If section Is d.Ents Then section = ents
+        End Sub
+
+        Private Shared Function IsNative(lines As String()) As Boolean
+            Return lines.Length > 0 AndAlso lines(0) = FileHeader
+        End Function
+
+        Public Function LoadLAS(file As String) As Boolean
+            Try
+                If Not System.IO.File.Exists(Norm(file)) Then Return False
+                Dim lines = System.IO.File.ReadAllLines(Norm(file))
+                If Not IsNative(lines) Then Return False
+                ClearDrawing()
+                ReadNative(lines, False)
+                Invalidate()
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+
+        ' Loads the symbol definitions of a .sym (native form, or DXF blocks) without placing them.
+        Public Function LoadDXFDefs(file As String) As Boolean
+            Try
+                If Not System.IO.File.Exists(Norm(file)) Then Return False
+                Dim lines = System.IO.File.ReadAllLines(Norm(file))
+                If IsNative(lines) Then ReadNative(lines, True) Else ReadDXF(lines, True)
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+
+        Public Function LoadDXF(file As String) As Boolean
+            Try
+                If Not System.IO.File.Exists(Norm(file)) Then Return False
+                Dim lines = System.IO.File.ReadAllLines(Norm(file))
+                ClearDrawing()
+                If IsNative(lines) Then ReadNative(lines, False) Else ReadDXF(lines, False)
+                Invalidate()
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+
+        ' Minimal DXF: BLOCKS (definitions, relative to their reference point) and ENTITIES with LINE, LWPOLYLINE, ARC, TEXT, INSERT.
+        Public Function SaveDXF(file As String) As Boolean
+            Try
+                Dim o As New List(Of String)
+                Dim G As Action(Of Integer, Object) = Sub(code As Integer, value As Object)
+                            o.Add(code.ToString().PadLeft(3)) : o.Add(If(TypeOf value Is Double, Num(CDbl(value)), value.ToString()))
+                        End Sub
+                G(0, "SECTION") : G(2, "HEADER") : G(9, "$INSUNITS") : G(70, 1) : G(0, "ENDSEC")
+                G(0, "SECTION") : G(2, "BLOCKS")
+                For Each d In defs
+                    G(0, "BLOCK") : G(8, 0) : G(2, d.Name) : G(70, 0) : G(10, 0.0) : G(20, 0.0) : G(30, 0.0) : G(3, d.Name)
+                    For Each e In d.Ents.Where(Function(x) Not x.Erased) : WriteDXFEntity(G, e) : Next
+                    G(0, "ENDBLK") : G(8, 0)
+                Next
+                G(0, "ENDSEC")
+                G(0, "SECTION") : G(2, "ENTITIES")
+                For Each e In ents.Where(Function(x) Not x.Erased) : WriteDXFEntity(G, e) : Next
+                G(0, "ENDSEC") : G(0, "EOF")
+                System.IO.File.WriteAllLines(Norm(file), o)
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+
+        Private Shared Sub WriteDXFEntity(G As Action(Of Integer, Object), e As Entity)
+            Dim kind As Integer = e.Kind
+            Dim ox, oy, r As Double
+            If kind = KArc AndAlso (e.Pts.Count <> 3 OrElse Not Circle3(e.Pts(0), e.Pts(1), e.Pts(2), ox, oy, r)) Then kind = KPoly
+            Select Case kind
+                Case KLine : G(0, "LINE")
+                Case KPoly : G(0, "LWPOLYLINE")
+                Case KArc : G(0, "ARC")
+                Case KText : G(0, "TEXT")
+                Case KBlock : G(0, "INSERT")
+                Case Else : Return
+            End Select
+            G(8, e.Layer)
+            G(62, If(e.ColorCode >= 0, e.ColorCode, NearestAci(e.Color)))
+            If e.ColorCode < 0 Then G(420, e.Color.ToArgb() And &HFFFFFF)
+            Select Case kind
+                Case KLine
+                    G(10, e.Pts(0).X) : G(20, e.Pts(0).Y) : G(11, e.Pts(1).X) : G(21, e.Pts(1).Y)
+                Case KPoly
+                    G(90, e.Pts.Count) : G(70, 0)
+                    For Each q In e.Pts : G(10, q.X) : G(20, q.Y) : Next
+                Case KArc
+                    Dim a0 = Ang(ox, oy, e.Pts(0)), a1 = Ang(ox, oy, e.Pts(2))
+                    If Not IsCcw(ox, oy, e.Pts(0), e.Pts(1), e.Pts(2)) Then
+                        Dim t = a0 : a0 = a1 : a1 = t
+                    End If
+                    G(10, ox) : G(20, oy) : G(40, r) : G(50, a0) : G(51, a1)
+                Case KText
+                    G(10, e.Pts(0).X) : G(20, e.Pts(0).Y) : G(40, e.TextHeight) : G(1, e.Text) : G(50, e.Angle * 180 / Math.PI)
+                Case KBlock
+                    G(2, e.SymName) : G(10, e.Pts(0).X) : G(20, e.Pts(0).Y)
+            End Select
+        End Sub
+
+        Private Sub ReadDXF(lines As String(), defsOnly As Boolean)
+            Dim sec As String = "", def As SymbolDef = Nothing, baseX, baseY As Double
+            Dim typ As String = "", grp As New List(Of KeyValuePair(Of Integer, String))
+            For i As Integer = 0 To lines.Length - 2 Step 2
+                Dim code = CInt(lines(i).Trim()), v = lines(i + 1).Trim()
+                If code <> 0 Then grp.Add(New KeyValuePair(Of Integer, String)(code, v)) : Continue For
+                ' A 0 group ends the previous item.
+                If typ = "BLOCK" Then
+                    Dim nm = Val1(grp, 2, "")
+                    baseX = Dbl(Val1(grp, 10, "0")) : baseY = Dbl(Val1(grp, 20, "0"))
+                    def = Nothing
+                    If nm <> "" AndAlso Not nm.StartsWith("*") Then
+                        Dim old = FindDef(nm)
+                        If old IsNot Nothing Then RemoveDef(old)
+                        def = New SymbolDef With {.Name = nm}
+                        defs.Add(def)
+                    End If
+                ElseIf typ <> "" AndAlso (sec = "ENTITIES" AndAlso Not defsOnly OrElse sec = "BLOCKS" AndAlso def IsNot Nothing) Then
+                    Dim e = DXFEntity(typ, grp)
+                    If e IsNot Nothing Then
+                        If sec = "ENTITIES" Then ents.Add(e) Else Shift(e, -baseX, -baseY) : def.Ents.Add(e)
+                    End If
+                End If
+                If typ = "SECTION" Then sec = Val1(grp, 2, "")
+                If v = "ENDBLK" OrElse v = "ENDSEC" Then def = Nothing
+                typ = v : grp.Clear()
+            Next
+        End Sub
+
+        Private Shared Function Val1(grp As List(Of KeyValuePair(Of Integer, String)), code As Integer, dflt As String) As String
+            For Each kv In grp
+                If kv.Key = code Then Return kv.Value
+            Next
+            Return dflt
+        End Function
+
+        Private Function DXFEntity(typ As String, grp As List(Of KeyValuePair(Of Integer, String))) As Entity
+            Dim kind = If(typ = "LINE", KLine, If(typ = "LWPOLYLINE", KPoly, If(typ = "ARC", KArc, If(typ = "TEXT", KText, If(typ = "INSERT", KBlock, 0)))))
+            If kind = 0 Then Return Nothing
+            Dim e = NewEntity(kind)
+            Dim lay As Integer
+            If Integer.TryParse(Val1(grp, 8, "0"), lay) Then e.Layer = lay Else e.Layer = 0
+            Dim aci = CInt(Val1(grp, 62, "7"))
+            e.Color = AciColor(aci) : e.ColorCode = aci
+            If Val1(grp, 420, "") <> "" Then e.Color = Color.FromArgb(&HFF000000 Or CInt(Val1(grp, 420, "0"))) : e.ColorCode = -1
+            Dim x = Dbl(Val1(grp, 10, "0")), y = Dbl(Val1(grp, 20, "0"))
+            Select Case kind
+                Case KLine
+                    e.Pts.Add(New XY(x, y)) : e.Pts.Add(New XY(Dbl(Val1(grp, 11, "0")), Dbl(Val1(grp, 21, "0"))))
+                Case KPoly
+                    Dim xs = grp.Where(Function(kv) kv.Key = 10).Select(Function(kv) Dbl(kv.Value)).ToList()
+                    Dim ys = grp.Where(Function(kv) kv.Key = 20).Select(Function(kv) Dbl(kv.Value)).ToList()
+                    For k As Integer = 0 To Math.Min(xs.Count, ys.Count) - 1 : e.Pts.Add(New XY(xs(k), ys(k))) : Next
+                    If (CInt(Val1(grp, 70, "0")) And 1) = 1 AndAlso e.Pts.Count > 0 Then e.Pts.Add(e.Pts(0))
+                Case KArc
+                    Dim r = Dbl(Val1(grp, 40, "0")), a0 = Dbl(Val1(grp, 50, "0")), a1 = Dbl(Val1(grp, 51, "0"))
+                    Dim sweep = a1 - a0
+                    While sweep <= 0 : sweep += 360 : End While
+                    For Each a In {a0, a0 + sweep / 2, a0 + sweep}
+                        e.Pts.Add(New XY(x + r * Math.Cos(a * Math.PI / 180), y + r * Math.Sin(a * Math.PI / 180)))
+                    Next
+                Case KText
+                    e.Pts.Add(New XY(x, y)) : e.TextHeight = Dbl(Val1(grp, 40, "0.25")) : e.Text = Val1(grp, 1, "")
+                    e.Angle = Dbl(Val1(grp, 50, "0")) * Math.PI / 180
+                Case KBlock
+                    e.Pts.Add(New XY(x, y)) : e.SymName = Val1(grp, 2, "")
+            End Select
+            Return e
+        End Function
+
+        ' Adds an image file as an entity of bitmap kind, its lower-left corner at 0,0, sized by its resolution in inches.
+        Public Function AddBitmapEntity(file As String) As Boolean
+            Try
+                Dim pic = LoadPicture(file)
+                If pic Is Nothing Then Return False
+                Dim e = NewEntity(KBitmap)
+                e.Text = file : e.Picture = pic
+                e.Pts.Add(New XY(0, 0))
+                e.Pts.Add(New XY(pic.Width / If(pic.HorizontalResolution > 0, pic.HorizontalResolution, 96),
+                                 pic.Height / If(pic.VerticalResolution > 0, pic.VerticalResolution, 96)))
+                ents.Add(e)
+                Invalidate()
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+
+        ' A copy of the image file (so the file is not kept open), Nothing when it cannot be read.
+        Private Shared Function LoadPicture(file As String) As Image
+            Try
+                If Not System.IO.File.Exists(Norm(file)) Then Return Nothing
+                Using img = Image.FromFile(Norm(file))
+                    Dim pic As New Bitmap(img)
+                    pic.SetResolution(img.HorizontalResolution, img.VerticalResolution)
+                    Return pic
+                End Using
+            Catch ex As Exception
+                Return Nothing
+            End Try
+        End Function
+
+        ' Draws the drawing's lines into a bitmap (width/height 0 = the control's size) and saves it in the format of the extension.
+        Public Function SaveBitmap(file As String, width As Long, height As Long) As Boolean
+            Try
+                Dim w = CInt(If(width > 0, width, If(Me.Width > 0, Me.Width, 800)))
+                Dim h = CInt(If(height > 0, height, If(Me.Height > 0, Me.Height, 600)))
+                Using bmp As New Bitmap(w, h), g = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                    Render(g, w, h, Extents(ents.Where(AddressOf Shown)))
+                    Dim ext = Path.GetExtension(Norm(file)).ToLowerInvariant()
+                    bmp.Save(Norm(file), If(ext = ".jpg" OrElse ext = ".jpeg", ImageFormat.Jpeg, If(ext = ".bmp", ImageFormat.Bmp, ImageFormat.Png)))
+                End Using
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+
+        '---- geometry and painting ----
+
+        Private Shared Sub Shift(e As Entity, dx As Double, dy As Double)
+            For i As Integer = 0 To e.Pts.Count - 1
+                e.Pts(i) = New XY(e.Pts(i).X + dx, e.Pts(i).Y + dy)
+            Next
+        End Sub
+
+        Private Function Shown(e As Entity) As Boolean
+            Return Not e.Erased AndAlso GetLayerDisplay(e.Layer)
+        End Function
+
+        Private Shared Function Circle3(a As XY, b As XY, c As XY, ByRef cx As Double, ByRef cy As Double, ByRef r As Double) As Boolean
+            Dim dd = 2 * (a.X * (b.Y - c.Y) + b.X * (c.Y - a.Y) + c.X * (a.Y - b.Y))
+            If Math.Abs(dd) < 0.000000001 Then Return False
+            Dim a2 = a.X * a.X + a.Y * a.Y, b2 = b.X * b.X + b.Y * b.Y, c2 = c.X * c.X + c.Y * c.Y
+            cx = (a2 * (b.Y - c.Y) + b2 * (c.Y - a.Y) + c2 * (a.Y - b.Y)) / dd
+            cy = (a2 * (c.X - b.X) + b2 * (a.X - c.X) + c2 * (b.X - a.X)) / dd
+            r = Math.Sqrt((a.X - cx) ^ 2 + (a.Y - cy) ^ 2)
+            Return True
+        End Function
+
+        Private Shared Function Ang(cx As Double, cy As Double, q As XY) As Double
+            Dim a = Math.Atan2(q.Y - cy, q.X - cx) * 180 / Math.PI
+            Return If(a < 0, a + 360, a)
+        End Function
+
+        ' True when start -> mid -> end runs counter-clockwise.
+        Private Shared Function IsCcw(cx As Double, cy As Double, s As XY, m As XY, e As XY) As Boolean
+            Dim a0 = Ang(cx, cy, s), sm = (Ang(cx, cy, m) - a0 + 360) Mod 360, se = (Ang(cx, cy, e) - a0 + 360) Mod 360
+            Return sm <= se
+        End Function
+
+        ' The entity's outline as points (arcs sampled), offset by dx,dy; inserts are expanded through their definition.
+        Private Sub Outline(e As Entity, dx As Double, dy As Double, depth As Integer, parts As List(Of List(Of XY)))
+            If e.Kind = KBlock Then
+                Dim d = FindDef(e.SymName)
+                If d Is Nothing OrElse depth > 8 OrElse e.Pts.Count = 0 Then Return
+                For Each c In d.Ents.Where(Function(x) Not x.Erased) : Outline(c, dx + e.Pts(0).X, dy + e.Pts(0).Y, depth + 1, parts) : Next
+                Return
+            End If
+            Dim pts As New List(Of XY)
+            Dim cx, cy, r As Double
+            If e.Kind = KArc AndAlso e.Pts.Count = 3 AndAlso Circle3(e.Pts(0), e.Pts(1), e.Pts(2), cx, cy, r) Then
+                Dim a0 = Ang(cx, cy, e.Pts(0)), se = (Ang(cx, cy, e.Pts(2)) - a0 + 360) Mod 360
+                Dim sweep = If(IsCcw(cx, cy, e.Pts(0), e.Pts(1), e.Pts(2)), se, se - 360)
+                For k As Integer = 0 To 24
+                    Dim a = (a0 + sweep * k / 24) * Math.PI / 180
+                    pts.Add(New XY(cx + r * Math.Cos(a) + dx, cy + r * Math.Sin(a) + dy))
+                Next
+            Else
+                For Each q In e.Pts : pts.Add(New XY(q.X + dx, q.Y + dy)) : Next
+            End If
+            If pts.Count > 0 Then parts.Add(pts)
+        End Sub
+
+        ' Extents {minX, minY, maxX, maxY} of the entities, Nothing when they have no points.
+        Private Function Extents(list As IEnumerable(Of Entity)) As Double()
+            Dim parts As New List(Of List(Of XY))
+            For Each e In list : Outline(e, 0, 0, 0, parts) : Next
+            Dim all = parts.SelectMany(Function(q) q).ToList()
+            If all.Count = 0 Then Return Nothing
+            Return {all.Min(Function(q) q.X), all.Min(Function(q) q.Y), all.Max(Function(q) q.X), all.Max(Function(q) q.Y)}
+        End Function
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Render(e.Graphics, ClientSize.Width, ClientSize.Height, If(view, Extents(ents.Where(AddressOf Shown))))
+        End Sub
+
+        ' Draws the shown entities as plain lines, fitting the rectangle b into w x h (y up).
+        Private Sub Render(g As Graphics, w As Integer, h As Integer, b As Double())
+            If b Is Nothing OrElse w <= 0 OrElse h <= 0 Then Return
+            Dim bw = Math.Max(b(2) - b(0), 0.000001), bh = Math.Max(b(3) - b(1), 0.000001)
+            Dim s = 0.95 * Math.Min(w / bw, h / bh), mx = (b(0) + b(2)) / 2, my = (b(1) + b(3)) / 2
+            Dim Pt As Func(Of XY, PointF) = Function(q As XY) New PointF(CSng(w / 2 + (q.X - mx) * s), CSng(h / 2 - (q.Y - my) * s))
+            For Each en In ents.Where(AddressOf Shown)
+                If en.Kind = KBitmap AndAlso en.Picture Is Nothing Then en.Picture = LoadPicture(en.Text)
+                If en.Kind = KBitmap AndAlso en.Picture IsNot Nothing AndAlso en.Pts.Count = 2 Then
+                    Dim p0 = Pt(en.Pts(0)), p1 = Pt(en.Pts(1))
+                    g.DrawImage(en.Picture, Math.Min(p0.X, p1.X), Math.Min(p0.Y, p1.Y), Math.Abs(p1.X - p0.X), Math.Abs(p1.Y - p0.Y))
+                    Continue For
+                End If
+                Dim parts As New List(Of List(Of XY))
+                Outline(en, 0, 0, 0, parts)
+                Using pen As New Pen(en.Color, 1)
+                    If en.Selected Then pen.DashStyle = DashStyle.Dash
+                    For Each part In parts
+                        If en.Kind = KText AndAlso en.Text <> "" Then
+                            Using f As New Font(FontFamily.GenericSansSerif, CSng(Math.Max(1, en.TextHeight * s)), GraphicsUnit.Pixel), br As New SolidBrush(en.Color)
+                                Dim q = Pt(part(0))
+                                g.DrawString(en.Text, f, br, q.X, q.Y - f.Height)
+                            End Using
+                        ElseIf part.Count > 1 Then
+                            g.DrawLines(pen, part.Select(Pt).ToArray())
+                        End If
+                    Next
+                End Using
+            Next
+        End Sub
+
+        '---- colour codes (AutoCAD colour index) ----
+
+        Private Shared ReadOnly AciTable As New Dictionary(Of Integer, Color) From {
+            {1, Color.Red}, {2, Color.Yellow}, {3, Color.Lime}, {4, Color.Cyan}, {5, Color.Blue}, {6, Color.Magenta},
+            {7, Color.Black}, {8, Color.FromArgb(128, 128, 128)}, {9, Color.FromArgb(192, 192, 192)}, {30, Color.FromArgb(255, 127, 0)}}
+
+        Private Shared Function AciColor(code As Integer) As Color
+            Return If(AciTable.ContainsKey(code), AciTable(code), Color.DimGray)
+        End Function
+
+        Private Shared Function NearestAci(c As Color) As Integer
+            Return AciTable.OrderBy(Function(kv) (CInt(kv.Value.R) - c.R) ^ 2 + (CInt(kv.Value.G) - c.G) ^ 2 + (CInt(kv.Value.B) - c.B) ^ 2).First().Key
+        End Function
+
+    End Class
+
+End Namespace
