@@ -166,6 +166,7 @@ Module Settings
         ' This runs after the file copy above, so the backup .sdf holds the PDSSettings row from
         ' before this save.
         Call UpdatePDSSettings()
+        Call UpdateConfigSettings()
 
     End Sub
 
