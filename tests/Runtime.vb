@@ -11,13 +11,48 @@ Friend Module Runtime
     ''' </summary>
     Friend Function NewRuntimeFolder() As String
         Dim sDir As String = Path.Combine(Path.GetTempPath(), "pds" & Guid.NewGuid().ToString("N"))
-        For Each sName As String In {"Databases", "BackUp", "Patterns", "Styles", "Contents", "Help"}
+        For Each sName As String In {"Databases", "BackUp", "Patterns", "Styles", "Contents", "Help", "Reprint"}
             CopyFilesAndFolders(New DirectoryInfo(Path.Combine(Path.GetDirectoryName(GetType(Runtime).Assembly.Location), sName)),
                                 Directory.CreateDirectory(Path.Combine(sDir, sName)))
         Next
+        UseRuntimeFolder(sDir)
+        gsReprintPath = sDir & "\Reprint\"
+        gsPrintHelpHTML = sDir & "\Help\PrintHelp.htm"
+        gsRecentFiles = New String(19) {}
+        gActiveCAD.ClearDrawing()
+        gsDrawingName = "Drawing 1"
+        gbDrawingHasChanged = False
+        gbRetailMode = True
+        Return sDir
+    End Function
+
+    ''' <summary>
+    ''' Points the program at the runtime folder sDir, as the start does.
+    ''' </summary>
+    Friend Sub UseRuntimeFolder(ByVal sDir As String)
         gsSystemPath = sDir
         gsStylesData = "Data Source=" & gsSystemPath & "\Databases\CameoStyles" & gsChartsExt & ";"
-        Return sDir
+    End Sub
+
+    ''' <summary>
+    ''' Draws a line from (x0, y0) to (x1, y1) in the active drawing.
+    ''' </summary>
+    Friend Sub DrawLine(ByVal x0 As Double, ByVal y0 As Double, ByVal x1 As Double, ByVal y1 As Double)
+        AddLineBP(New Point2d With {.X = x0, .Y = y0}, New Point2d With {.X = x1, .Y = y1})
+    End Sub
+
+    ''' <summary>
+    ''' The handles of the entities of the active drawing.
+    ''' </summary>
+    Friend Function Entities() As List(Of Long)
+        Dim lHandle As Long
+        Dim found As New List(Of Long)
+        Dim bItem As Boolean = gActiveCAD.First(lHandle)
+        While bItem
+            found.Add(lHandle)
+            bItem = gActiveCAD.Next(lHandle)
+        End While
+        Return found
     End Function
 
     ''' <summary>

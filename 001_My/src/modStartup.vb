@@ -25,16 +25,17 @@ Namespace CameoLYT7
         End Sub
 
         ''' <summary>
-        ''' Sets the working folders, loads the company record and shows the main window; the
+        ''' Sets the working folders and the retail mode, loads the company record and shows the main window; the
         ''' splash closes once the main window is up.
         ''' </summary>
         Friend Sub StartProgram()
             Try
                 gsBackUpPath = gsSystemPath & "\BackUp\"
-                gsReprintPath = gsSystemPath & "\Contents\"
+                gsReprintPath = gsSystemPath & "\Reprint\"
                 gsPrintHelpHTML = gsSystemPath & "\Help\PrintHelp.htm"
                 gsHelpHTML = gsSystemPath & "\Help\HelpIndex.htm"
                 udtGlobal.ProgramTitle = udtGlobal.Program
+                gbRetailMode = True
 
                 LoadCompanyInfo()
 

@@ -20,8 +20,16 @@ Partial Class frmMain
         Me.TimerSave = New System.Windows.Forms.Timer(Me.components)
         Me.mnuMain = New System.Windows.Forms.MenuStrip()
         Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuNew = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuOpen = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuRecent = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSaveAs = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPrint = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuReprint = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCutFile = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuTools = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuLayoutBlock = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFactorySettings = New System.Windows.Forms.ToolStripMenuItem()
         Me.lblCmd = New System.Windows.Forms.Label()
         Me.mnuMain.SuspendLayout()
@@ -34,9 +42,44 @@ Partial Class frmMain
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuExit})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuNew, Me.mnuOpen, Me.mnuRecent, Me.mnuSaveAs, Me.mnuPrint, Me.mnuReprint, Me.mnuCutFile, Me.mnuExit})
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Text = "&File"
+        '
+        'mnuNew
+        '
+        Me.mnuNew.Name = "mnuNew"
+        Me.mnuNew.Text = "&New"
+        '
+        'mnuOpen
+        '
+        Me.mnuOpen.Name = "mnuOpen"
+        Me.mnuOpen.Text = "&Open..."
+        '
+        'mnuRecent
+        '
+        Me.mnuRecent.Name = "mnuRecent"
+        Me.mnuRecent.Text = "&Recent Files..."
+        '
+        'mnuSaveAs
+        '
+        Me.mnuSaveAs.Name = "mnuSaveAs"
+        Me.mnuSaveAs.Text = "Save &As..."
+        '
+        'mnuPrint
+        '
+        Me.mnuPrint.Name = "mnuPrint"
+        Me.mnuPrint.Text = "&Print..."
+        '
+        'mnuReprint
+        '
+        Me.mnuReprint.Name = "mnuReprint"
+        Me.mnuReprint.Text = "Re&print..."
+        '
+        'mnuCutFile
+        '
+        Me.mnuCutFile.Name = "mnuCutFile"
+        Me.mnuCutFile.Text = "&Cut File"
         '
         'mnuExit
         '
@@ -45,9 +88,14 @@ Partial Class frmMain
         '
         'mnuTools
         '
-        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFactorySettings})
+        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuLayoutBlock, Me.mnuFactorySettings})
         Me.mnuTools.Name = "mnuTools"
         Me.mnuTools.Text = "&Tools"
+        '
+        'mnuLayoutBlock
+        '
+        Me.mnuLayoutBlock.Name = "mnuLayoutBlock"
+        Me.mnuLayoutBlock.Text = "&Layout Block"
         '
         'mnuFactorySettings
         '
@@ -80,8 +128,16 @@ Partial Class frmMain
     Friend WithEvents TimerSave As System.Windows.Forms.Timer
     Friend WithEvents mnuMain As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRecent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReprint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCutFile As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLayoutBlock As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFactorySettings As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lblCmd As System.Windows.Forms.Label
 End Class

@@ -13,6 +13,7 @@ Public Class frmMain
             frmPatterns.MdiParent = Me
             frmPatterns.WindowState = FormWindowState.Maximized
             frmPatterns.Show()
+            frmWelcome.Show(Me)
 
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
@@ -27,6 +28,44 @@ Public Class frmMain
     Private Sub TimerSave_Tick(sender As Object, e As EventArgs) Handles TimerSave.Tick
         AutoBackupFiles()
         AutoSavePDS()
+    End Sub
+
+    Private Sub mnuNew_Click(sender As Object, e As EventArgs) Handles mnuNew.Click
+        ClearCurrentDrawing()
+    End Sub
+
+    Private Sub mnuOpen_Click(sender As Object, e As EventArgs) Handles mnuOpen.Click
+        OpenDrawing()
+    End Sub
+
+    Private Sub mnuRecent_Click(sender As Object, e As EventArgs) Handles mnuRecent.Click
+        frmRecent.ShowDialog()
+        frmPatterns.OpenFromWelcome()
+    End Sub
+
+    Private Sub mnuSaveAs_Click(sender As Object, e As EventArgs) Handles mnuSaveAs.Click
+        SaveFileAs()
+    End Sub
+
+    Private Sub mnuPrint_Click(sender As Object, e As EventArgs) Handles mnuPrint.Click
+        PrintDrawing()
+    End Sub
+
+    ''' <summary>
+    ''' Reprints a print file that the print kept in the reprint folder.
+    ''' </summary>
+    Private Sub mnuReprint_Click(sender As Object, e As EventArgs) Handles mnuReprint.Click
+        Using dlg As New OpenFileDialog With {.InitialDirectory = gsReprintPath, .Title = "Reprint"}
+            If dlg.ShowDialog() = DialogResult.OK Then RePrintStyle(dlg.FileName)
+        End Using
+    End Sub
+
+    Private Sub mnuCutFile_Click(sender As Object, e As EventArgs) Handles mnuCutFile.Click
+        CutDrawing()
+    End Sub
+
+    Private Sub mnuLayoutBlock_Click(sender As Object, e As EventArgs) Handles mnuLayoutBlock.Click
+        CreateLayoutBlocks()
     End Sub
 
     Private Sub mnuExit_Click(sender As Object, e As EventArgs) Handles mnuExit.Click

@@ -21,6 +21,12 @@ Partial Class frmOpen
         Me.cboShowSeason = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.lblShowGarment = New System.Windows.Forms.Label()
         Me.cboShowGarment = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.lblFolder = New System.Windows.Forms.Label()
+        Me.btnFolder = New DevExpress.XtraEditors.SimpleButton()
+        Me.lstFiles = New DevExpress.XtraEditors.ListBoxControl()
+        Me.btnOpen = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnCancel = New DevExpress.XtraEditors.SimpleButton()
+        Me.FolderDialog = New System.Windows.Forms.FolderBrowserDialog()
         Me.SuspendLayout()
         '
         'lblShowSeason
@@ -49,13 +55,55 @@ Partial Class frmOpen
         Me.cboShowGarment.Name = "cboShowGarment"
         Me.cboShowGarment.Size = New System.Drawing.Size(200, 22)
         '
+        'lblFolder
+        '
+        Me.lblFolder.AutoEllipsis = True
+        Me.lblFolder.Location = New System.Drawing.Point(12, 50)
+        Me.lblFolder.Name = "lblFolder"
+        Me.lblFolder.Size = New System.Drawing.Size(660, 22)
+        '
+        'btnFolder
+        '
+        Me.btnFolder.Location = New System.Drawing.Point(680, 46)
+        Me.btnFolder.Name = "btnFolder"
+        Me.btnFolder.Size = New System.Drawing.Size(108, 26)
+        Me.btnFolder.Text = "Folder..."
+        '
+        'lstFiles
+        '
+        Me.lstFiles.Location = New System.Drawing.Point(12, 80)
+        Me.lstFiles.Name = "lstFiles"
+        Me.lstFiles.Size = New System.Drawing.Size(776, 360)
+        '
+        'btnOpen
+        '
+        Me.btnOpen.Location = New System.Drawing.Point(580, 455)
+        Me.btnOpen.Name = "btnOpen"
+        Me.btnOpen.Size = New System.Drawing.Size(100, 30)
+        Me.btnOpen.Text = "Open"
+        '
+        'btnCancel
+        '
+        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnCancel.Location = New System.Drawing.Point(688, 455)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(100, 30)
+        Me.btnCancel.Text = "Cancel"
+        '
         'frmOpen
         '
+        Me.AcceptButton = Me.btnOpen
+        Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(800, 500)
         Me.Controls.Add(Me.lblShowSeason)
         Me.Controls.Add(Me.cboShowSeason)
         Me.Controls.Add(Me.lblShowGarment)
         Me.Controls.Add(Me.cboShowGarment)
+        Me.Controls.Add(Me.lblFolder)
+        Me.Controls.Add(Me.btnFolder)
+        Me.Controls.Add(Me.lstFiles)
+        Me.Controls.Add(Me.btnOpen)
+        Me.Controls.Add(Me.btnCancel)
         Me.Name = "frmOpen"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Open File"
@@ -67,4 +115,10 @@ Partial Class frmOpen
     Friend WithEvents cboShowSeason As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents lblShowGarment As System.Windows.Forms.Label
     Friend WithEvents cboShowGarment As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lblFolder As System.Windows.Forms.Label
+    Friend WithEvents btnFolder As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lstFiles As DevExpress.XtraEditors.ListBoxControl
+    Friend WithEvents btnOpen As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCancel As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents FolderDialog As System.Windows.Forms.FolderBrowserDialog
 End Class

@@ -11,6 +11,20 @@ Module modDrawingTools
     End Sub
 
     ''' <summary>
+    ''' Adds a line from dp0 to dp1 with the current defaults.
+    ''' </summary>
+    Friend Sub AddLineBP(ByVal dp0 As Point2d, ByVal dp1 As Point2d)
+        gActiveCAD.AddLine(dp0.X, dp0.Y, dp1.X, dp1.Y)
+    End Sub
+
+    ''' <summary>
+    ''' Adds the arc that runs from dp0 through dpMid to dp1 with the current defaults.
+    ''' </summary>
+    Friend Sub AddArcBP(ByVal dp0 As Point2d, ByVal dpMid As Point2d, ByVal dp1 As Point2d)
+        gActiveCAD.AddArc(dp0.X, dp0.Y, dpMid.X, dpMid.Y, dp1.X, dp1.Y)
+    End Sub
+
+    ''' <summary>
     ''' Erases the lines of zero length, which nothing can select or see.
     ''' </summary>
     Friend Sub DeleteInvalidObjects()

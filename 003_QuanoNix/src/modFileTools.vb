@@ -88,7 +88,7 @@ Module modFileTools
         Try
             If gActiveCAD.IsDrawingEmpty() = False Then
                 If gbDrawingHasChanged Then
-                    sMsg = My.Resources.str410   'Save drawing?
+                    sMsg = My.Resources.str410   'Clear the changed drawing without saving?
                     iResponse = CustomBox(sMsg, 2)
                     Select Case iResponse
                         Case 2 'yes
@@ -174,8 +174,8 @@ Module modFileTools
                 sAddMsg = "  " & My.Resources.str10041  '"Click No to return to the print program with your drawing."
                 iResponse = CustomBox(sMsg & sAddMsg, 3)
 
-                ' Only 2 prints. Answer 1 resets the tool and returns without saving a copy or
-                ' printing.
+                ' Only 2 prints. Any other answer resets the tool and returns without saving a copy
+                ' or printing.
                 Select Case iResponse
                     Case 2 'yes
                         ' And, not AndAlso, is used, so both layer queries always run. The grid
@@ -222,7 +222,7 @@ Module modFileTools
                         End If
 
                         gActiveCAD.PrintFile(sPrintFile)
-                    Case 1 'no
+                    Case Else 'no or cancel
                         glCurrUserTool = toolNone
                         Exit Sub
                 End Select

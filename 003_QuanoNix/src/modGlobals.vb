@@ -20,6 +20,7 @@ Module modGlobals
     Friend gbDrawingHasChanged As Boolean
     Friend gbShowHelp As Boolean
     Friend gbProgramClosing As Boolean
+    Friend gbShowAllFiles As Boolean
     Friend gsDrawingName As String = "Drawing 1"
     Friend gsRecentFiles(19) As String
 

@@ -46,6 +46,20 @@ Module modUtilities
         Return Path.GetFileNameWithoutExtension(sPath.Replace("\", "/"))
     End Function
 
+    ''' <summary>
+    ''' The extension with its dot, e.g. ".pat".
+    ''' </summary>
+    Friend Function GetFileExtension(ByVal sPath As String) As String
+        Return Path.GetExtension(sPath.Replace("\", "/"))
+    End Function
+
+    ''' <summary>
+    ''' The folder of the file, without a trailing separator.
+    ''' </summary>
+    Friend Function GetDirectoryName(ByVal sPath As String) As String
+        Return sPath.Substring(0, Math.Max(sPath.LastIndexOfAny({"\"c, "/"c}), 0))
+    End Function
+
     Friend Function ReplaceSpace(ByVal sText As String, ByVal sWith As String) As String
         Return sText.Replace(" ", sWith)
     End Function

@@ -71,6 +71,7 @@ Namespace CADEngine.NET
         ' Defaults for new entities (handle -1)
         Private defLayer As Integer, defColor As Color = Color.Black, defColorCode As Integer = -1
         Private defStyle As Integer, defWidth As Integer = 1
+        Private defTextHeight As Double = 0.25, defFont As String = "Arial", defAngle As Double
         Private dimTextHeight As Double = 0.125, dimOverwrite As String = ""
 
         ' Selection filter (-1 = any)
@@ -81,7 +82,7 @@ Namespace CADEngine.NET
         Private toolId, toolState As Long, toolName As String = ""
         Private selectMode As String = "Object"
         Private chamfer1, chamfer2, filletRadius, radCopySpan As Double
-        Private radCopyCount, toolCopies As Integer, useToolDialogs As Boolean = True
+        Private radCopyCount, toolCopies As Integer, useToolDialogs As Boolean = True, pending As Boolean
         Private offDist As Double, offColor As Color, offLayer, offStyle, offWidth As Integer
         Private saLayer As Integer = 1, saColor As Color = Color.Black, saStyle As Integer, saWidth As Integer = 1
 
@@ -111,12 +112,43 @@ Namespace CADEngine.NET
             Return e
         End Function
 
+        ' Raised whenever the drawing's entities change (added, moved, erased, loaded, cleared).
+        Public Event DrawingChanged As EventHandler
+
+        Private Sub Changed()
+            Invalidate()
+            RaiseEvent DrawingChanged(Me, EventArgs.Empty)
+        End Sub
+
         Private Function NewEntity(kind As Integer) As Entity
             Dim e As New Entity With {.Handle = nextHandle, .Kind = kind, .Layer = defLayer, .Color = defColor,
                 .ColorCode = defColorCode, .LineType = defStyle, .Width = defWidth}
             nextHandle += 1
             byHandle(e.Handle) = e
             Return e
+        End Function
+
+        ' A new drawing entity with the current defaults and the given points; it becomes Last.
+        Private Function AddEntity(kind As Integer, pts As IEnumerable(Of XY)) As Entity
+            Dim e = NewEntity(kind)
+            e.Pts.AddRange(pts) : ents.Add(e)
+            Changed()
+            Return e
+        End Function
+
+        ' A new entity with src's layer, colour, line type and width.
+        Private Function AddStyled(kind As Integer, src As Entity, pts As IEnumerable(Of XY)) As Entity
+            Dim e = AddEntity(kind, pts)
+            e.Layer = src.Layer : e.Color = src.Color : e.ColorCode = src.ColorCode : e.LineType = src.LineType : e.Width = src.Width
+            Return e
+        End Function
+
+        ' A full copy of e (text, symbol name, XData too) added to the drawing.
+        Private Function Clone(e As Entity) As Entity
+            Dim c = AddStyled(e.Kind, e, e.Pts)
+            c.Text = e.Text : c.TextHeight = e.TextHeight : c.Font = e.Font : c.Angle = e.Angle : c.SymName = e.SymName : c.Picture = e.Picture
+            For Each kv In e.XData : c.XData(kv.Key) = kv.Value : Next
+            Return c
         End Function
 
         Private Function FindDef(name As String) As SymbolDef
@@ -296,17 +328,17 @@ Namespace CADEngine.NET
 
         Public Sub SetTextFont(h As Long, font As String)
             Dim e = Find(h)
-            If e IsNot Nothing Then e.Font = font
+            If h = -1 Then defFont = font Else If e IsNot Nothing Then e.Font = font
         End Sub
 
         Public Sub SetTextHeight(h As Long, height As Double)
             Dim e = Find(h)
-            If e IsNot Nothing Then e.TextHeight = height
+            If h = -1 Then defTextHeight = height Else If e IsNot Nothing Then e.TextHeight = height
         End Sub
 
         Public Sub SetTextAngle(h As Long, radians As Double)
             Dim e = Find(h)
-            If e IsNot Nothing Then e.Angle = radians
+            If h = -1 Then defAngle = radians Else If e IsNot Nothing Then e.Angle = radians
         End Sub
 
         Public Function GetXData(h As Long, slot As Integer) As Long
@@ -343,6 +375,102 @@ Namespace CADEngine.NET
         Public Function ToRadians(degrees As Double) As Double
             Return degrees * Math.PI / 180.0
         End Function
+
+        Public Function GetPointCount(h As Long) As Integer
+            Dim e = Find(h)
+            Return If(e Is Nothing, 0, e.Pts.Count)
+        End Function
+
+        ' Line: its length; polyline: the sum of its segments; arc: the length along its 3 points; others 0.
+        Public Function GetEntityLength(h As Long) As Double
+            Dim e = Find(h), cx, cy, r As Double
+            If e Is Nothing OrElse e.Pts.Count < 2 OrElse Not (e.Kind = KLine OrElse e.Kind = KPoly OrElse e.Kind = KArc) Then Return 0
+            If e.Kind = KArc AndAlso e.Pts.Count = 3 AndAlso Circle3(e.Pts(0), e.Pts(1), e.Pts(2), cx, cy, r) Then
+                Dim se = (Ang(cx, cy, e.Pts(2)) - Ang(cx, cy, e.Pts(0)) + 360) Mod 360
+                Return r * If(IsCcw(cx, cy, e.Pts(0), e.Pts(1), e.Pts(2)), se, 360 - se) * Math.PI / 180
+            End If
+            Return Enumerable.Range(1, e.Pts.Count - 1).Sum(Function(i) Dist(e.Pts(i - 1), e.Pts(i)))
+        End Function
+
+        '---- adding and moving geometry (new entities take the defaults set through handle -1 and become Last) ----
+
+        Public Function AddLine(x1 As Double, y1 As Double, x2 As Double, y2 As Double) As Long
+            Return AddEntity(KLine, {New XY(x1, y1), New XY(x2, y2)}).Handle
+        End Function
+
+        ' Arc through 3 points: start, a point on the arc, end.
+        Public Function AddArc(x1 As Double, y1 As Double, x2 As Double, y2 As Double, x3 As Double, y3 As Double) As Long
+            Return AddEntity(KArc, {New XY(x1, y1), New XY(x2, y2), New XY(x3, y3)}).Handle
+        End Function
+
+        Public Function AddText(x As Double, y As Double, text As String) As Long
+            Dim e = AddEntity(KText, {New XY(x, y)})
+            e.Text = If(text, "") : e.TextHeight = defTextHeight : e.Font = defFont : e.Angle = defAngle
+            Return e.Handle
+        End Function
+
+        ' An insert of an existing symbol definition at x,y; 0 when there is no definition of that name.
+        Public Function InsertSymbol(name As String, x As Double, y As Double) As Long
+            Dim d = FindDef(name)
+            If d Is Nothing Then Return 0
+            Dim e = AddEntity(KBlock, {New XY(x, y)})
+            e.SymName = d.Name
+            Return e.Handle
+        End Function
+
+        Public Sub MoveSelected(dx As Double, dy As Double)
+            MapPoints(Selection(), Function(p) New XY(p.X + dx, p.Y + dy))
+        End Sub
+
+        Public Sub RotateSelected(cx As Double, cy As Double, angleRadians As Double)
+            MapPoints(Selection(), Rot(cx, cy, angleRadians))
+        End Sub
+
+        Public Sub ScaleSelected(cx As Double, cy As Double, fx As Double, fy As Double)
+            MapPoints(Selection(), Function(p) New XY(cx + (p.X - cx) * fx, cy + (p.Y - cy) * fy))
+        End Sub
+
+        ' Mirrors the selection about the line x1,y1-x2,y2; with copy the mirrored copies are added and become the selection.
+        Public Sub MirrorSelected(x1 As Double, y1 As Double, x2 As Double, y2 As Double, copy As Boolean)
+            Dim l = Math.Sqrt((x2 - x1) ^ 2 + (y2 - y1) ^ 2)
+            If l = 0 Then Return
+            Dim ux = (x2 - x1) / l, uy = (y2 - y1) / l, sel = Selection()
+            Dim list = If(copy, sel.Select(AddressOf Clone).ToList(), sel)
+            MapPoints(list, Function(p)
+                                Dim t = (p.X - x1) * ux + (p.Y - y1) * uy
+                                Return New XY(2 * (x1 + t * ux) - p.X, 2 * (y1 + t * uy) - p.Y)
+                            End Function)
+            If copy Then Reselect(sel, list)
+        End Sub
+
+        ' The current view extents: those of the last zoom, else the drawing's (all 0 for an empty drawing).
+        Public Sub GetCurrentZoom(ByRef x1 As Double, ByRef y1 As Double, ByRef x2 As Double, ByRef y2 As Double)
+            Dim b = If(If(view, Extents(ents.Where(AddressOf Shown))), {0.0, 0.0, 0.0, 0.0})
+            x1 = b(0) : y1 = b(1) : x2 = b(2) : y2 = b(3)
+        End Sub
+
+        ' Maps every point of the entities (an insert moves by its insertion point); text keeps its direction through the map.
+        Private Sub MapPoints(list As List(Of Entity), f As Func(Of XY, XY))
+            For Each e In list
+                If e.Kind = KText AndAlso e.Pts.Count > 0 Then
+                    Dim p = f(e.Pts(0)), q = f(New XY(e.Pts(0).X + Math.Cos(e.Angle), e.Pts(0).Y + Math.Sin(e.Angle)))
+                    e.Angle = Math.Atan2(q.Y - p.Y, q.X - p.X)
+                End If
+                For i As Integer = 0 To e.Pts.Count - 1 : e.Pts(i) = f(e.Pts(i)) : Next
+            Next
+            Changed()
+        End Sub
+
+        Private Shared Function Rot(cx As Double, cy As Double, a As Double) As Func(Of XY, XY)
+            Dim c = Math.Cos(a), s = Math.Sin(a)
+            Return Function(p) New XY(cx + (p.X - cx) * c - (p.Y - cy) * s, cy + (p.X - cx) * s + (p.Y - cy) * c)
+        End Function
+
+        ' Makes made the selection instead of old.
+        Private Shared Sub Reselect(old As List(Of Entity), made As List(Of Entity))
+            For Each e In old : e.Selected = False : Next
+            For Each e In made : e.Selected = True : Next
+        End Sub
 
         '---- layers ----
 
@@ -433,7 +561,7 @@ Namespace CADEngine.NET
             For Each e In Selection()
                 e.Erased = True : e.Selected = False
             Next
-            Invalidate()
+            Changed()
         End Sub
 
         Public Sub PurgeErased()
@@ -446,7 +574,7 @@ Namespace CADEngine.NET
             ents.Clear() : defs.Clear() : layers.Clear() : byHandle.Clear()
             section = ents : walkPos = 0 : defIter = 0 : curEntity = -1
             view = Nothing : viewStack.Clear()
-            Invalidate()
+            Changed()
         End Sub
 
         '---- symbols ----
@@ -466,7 +594,7 @@ Namespace CADEngine.NET
             Dim ins = NewEntity(KBlock)
             ins.SymName = name : ins.Pts.Add(New XY(x, y))
             ents.Add(ins)
-            Invalidate()
+            Changed()
             Return True
         End Function
 
@@ -560,23 +688,33 @@ Namespace CADEngine.NET
                         n.Pts.Add(New XY(p.X + s * dist * (p.X - ox) / r, p.Y + s * dist * (p.Y - oy) / r))
                     Next
                 Else
-                    n.Pts.AddRange(OffsetPolyline(e.Pts, dist, cx, cy, mitre))
+                    ' To the side away from the selection centre.
+                    Dim side As Double = 0
+                    For i As Integer = 0 To e.Pts.Count - 2
+                        Dim nv = Normal(e.Pts(i), e.Pts(i + 1))
+                        side += nv.X * ((e.Pts(i).X + e.Pts(i + 1).X) / 2 - cx) + nv.Y * ((e.Pts(i).Y + e.Pts(i + 1).Y) / 2 - cy)
+                    Next
+                    n.Pts.AddRange(OffsetPolyline(e.Pts, If(side >= 0, dist, -dist), mitre))
                 End If
                 ents.Add(n)
             Next
-            Invalidate()
+            Changed()
             Return True
         End Function
 
-        Private Shared Function OffsetPolyline(pts As List(Of XY), dist As Double, cx As Double, cy As Double, mitre As Boolean) As List(Of XY)
-            Dim nrm As New List(Of XY), side As Double = 0
-            For i As Integer = 0 To pts.Count - 2
-                Dim dx = pts(i + 1).X - pts(i).X, dy = pts(i + 1).Y - pts(i).Y, l = Math.Sqrt(dx * dx + dy * dy)
-                Dim nv = If(l = 0, New XY(0, 0), New XY(-dy / l, dx / l))
-                nrm.Add(nv)
-                side += nv.X * ((pts(i).X + pts(i + 1).X) / 2 - cx) + nv.Y * ((pts(i).Y + pts(i + 1).Y) / 2 - cy)
-            Next
-            Dim d = If(side >= 0, dist, -dist)
+        ' Unit normal to the left of a->b (0,0 for a zero-length segment).
+        Private Shared Function Normal(a As XY, b As XY) As XY
+            Dim l = Dist(a, b)
+            Return If(l = 0, New XY(0, 0), New XY(-(b.Y - a.Y) / l, (b.X - a.X) / l))
+        End Function
+
+        Private Shared Function Dist(a As XY, b As XY) As Double
+            Return Math.Sqrt((b.X - a.X) ^ 2 + (b.Y - a.Y) ^ 2)
+        End Function
+
+        ' The points offset by d to the left of their direction (negative d: to the right).
+        Private Shared Function OffsetPolyline(pts As List(Of XY), d As Double, mitre As Boolean) As List(Of XY)
+            Dim nrm = Enumerable.Range(0, pts.Count - 1).Select(Function(i) Normal(pts(i), pts(i + 1))).ToList()
             Dim res As New List(Of XY)
             For i As Integer = 0 To pts.Count - 1
                 Dim p = pts(i)
@@ -596,10 +734,10 @@ Namespace CADEngine.NET
             Return res
         End Function
 
-        '---- interactive tools: they record the tool and what it was given ----
+        '---- interactive tools: they record the tool and act at once on the selection with the values set ----
 
         Private Sub StartTool(id As Long, name As String)
-            toolId = id : toolName = name : toolState = 1
+            toolId = id : toolName = name : toolState = 1 : pending = False
         End Sub
         Public Function GetCurrentToolId() As Long
             Return toolId
@@ -608,7 +746,7 @@ Namespace CADEngine.NET
             Return toolState
         End Function
         Public Sub AbortTool()
-            toolId = 0 : toolName = "" : toolState = 0
+            toolId = 0 : toolName = "" : toolState = 0 : pending = False
         End Sub
         Public Sub AbortOperation()
             AbortTool()
@@ -628,17 +766,34 @@ Namespace CADEngine.NET
         Public Sub SelectWindowTool()
             selectMode = "Window" : StartTool(4, "SelectWindow")
         End Sub
+        ' Copy and radial copy use a copy count once. Without one set before them they wait for the count,
+        ' since the program starts them first and sets their values just after (modDockerEvents CopyObjectsEvent).
         Public Sub CopyTool()
             StartTool(10, "Copy")
+            If toolCopies > 0 Then CopySelection() Else pending = True
         End Sub
         Public Sub SetToolNumCopies(n As Integer)
             toolCopies = n
+            If pending AndAlso toolId = 10 AndAlso n > 0 Then CopySelection()
+        End Sub
+
+        ' Copy k of the selection lies k units to the right (no points are picked); the copies become the selection.
+        Private Sub CopySelection()
+            Dim sel = Selection(), made As New List(Of Entity)
+            For k As Integer = 1 To toolCopies
+                Dim c = sel.Select(AddressOf Clone).ToList(), dx As Double = k
+                MapPoints(c, Function(p) New XY(p.X + dx, p.Y))
+                made.AddRange(c)
+            Next
+            Reselect(sel, made)
+            toolCopies = 0 : pending = False
         End Sub
         Public Sub SetUseToolDialogs(use As Boolean)
             useToolDialogs = use
         End Sub
         Public Sub ChamferTool()
             StartTool(11, "Chamfer")
+            CutCorner(chamfer1, chamfer2, -1)
         End Sub
         Public Sub SetChamferDist1(d As Double)
             chamfer1 = d
@@ -648,22 +803,87 @@ Namespace CADEngine.NET
         End Sub
         Public Sub FilletTool()
             StartTool(12, "Fillet")
+            If filletRadius > 0 Then CutCorner(0, 0, filletRadius)
         End Sub
+
+        ' Two selected lines that share an end point (else the first two): the end of each nearer the corner
+        ' (where the lines meet) moves d1/d2 from it, and a joining line is added in the first line's style;
+        ' with a radius the ends move the tangent distance and the join is an arc through 3 points.
+        Private Sub CutCorner(d1 As Double, d2 As Double, radius As Double)
+            Dim ls = Selection().Where(Function(e) e.Kind = KLine AndAlso e.Pts.Count = 2).ToList()
+            If ls.Count < 2 Then Return
+            Dim Touch = Function(e1 As Entity, e2 As Entity) e1.Pts.Any(Function(p) e2.Pts.Any(Function(q) Dist(p, q) < 0.000001))
+            Dim pair = (From i In Enumerable.Range(0, ls.Count) From j In Enumerable.Range(i + 1, ls.Count - i - 1)
+                        Where Touch(ls(i), ls(j)) Select {ls(i), ls(j)}).FirstOrDefault()
+            If pair Is Nothing Then pair = {ls(0), ls(1)}
+            Dim a = pair(0), b = pair(1), c As XY
+            If Not Meet(a.Pts(0), a.Pts(1), b.Pts(0), b.Pts(1), c) Then Return
+            Dim ia = If(Dist(a.Pts(0), c) <= Dist(a.Pts(1), c), 0, 1), ib = If(Dist(b.Pts(0), c) <= Dist(b.Pts(1), c), 0, 1)
+            Dim la = Dist(a.Pts(1 - ia), c), lb = Dist(b.Pts(1 - ib), c)
+            If la = 0 OrElse lb = 0 Then Return
+            Dim u1 = New XY((a.Pts(1 - ia).X - c.X) / la, (a.Pts(1 - ia).Y - c.Y) / la), u2 = New XY((b.Pts(1 - ib).X - c.X) / lb, (b.Pts(1 - ib).Y - c.Y) / lb)
+            Dim phi = Math.Acos(Math.Max(-1, Math.Min(1, u1.X * u2.X + u1.Y * u2.Y)))
+            If radius >= 0 Then
+                If phi < 0.000001 OrElse phi > Math.PI - 0.000001 Then Return
+                d1 = radius / Math.Tan(phi / 2) : d2 = d1
+            End If
+            a.Pts(ia) = New XY(c.X + d1 * u1.X, c.Y + d1 * u1.Y) : b.Pts(ib) = New XY(c.X + d2 * u2.X, c.Y + d2 * u2.Y)
+            If radius < 0 Then
+                AddStyled(KLine, a, {a.Pts(ia), b.Pts(ib)})
+            Else
+                ' The arc's middle lies on the bisector, radius short of its centre.
+                Dim bl = Math.Sqrt((u1.X + u2.X) ^ 2 + (u1.Y + u2.Y) ^ 2), m = radius / Math.Sin(phi / 2) - radius
+                AddStyled(KArc, a, {a.Pts(ia), New XY(c.X + m * (u1.X + u2.X) / bl, c.Y + m * (u1.Y + u2.Y) / bl), b.Pts(ib)})
+            End If
+        End Sub
+
+        ' Where the lines through a0-a1 and b0-b1 meet; False when they are parallel.
+        Private Shared Function Meet(a0 As XY, a1 As XY, b0 As XY, b1 As XY, ByRef p As XY) As Boolean
+            Dim rx = a1.X - a0.X, ry = a1.Y - a0.Y, sx = b1.X - b0.X, sy = b1.Y - b0.Y, den = rx * sy - ry * sx
+            If Math.Abs(den) < 0.000000000001 Then Return False
+            Dim t = ((b0.X - a0.X) * sy - (b0.Y - a0.Y) * sx) / den
+            p = New XY(a0.X + t * rx, a0.Y + t * ry)
+            Return True
+        End Function
         Public Sub SetFilletRadius(r As Double)
             filletRadius = r
         End Sub
         Public Sub RadialCopyTool()
             StartTool(13, "RadialCopy")
+            If radCopyCount > 0 Then RadialCopySelection() Else pending = True
         End Sub
         Public Sub SetRadCopySpanAngle(degrees As Double)
             radCopySpan = degrees
+            If pending AndAlso toolId = 13 AndAlso radCopyCount > 0 Then RadialCopySelection()
         End Sub
         Public Sub SetRadCopyNumCopies(n As Integer)
             radCopyCount = n
+            If pending AndAlso toolId = 13 AndAlso n > 0 Then RadialCopySelection()
         End Sub
+
+        ' Copy k is the selection turned k steps about the centre of its extents; n copies share the span
+        ' (a full turn n+1 ways, so none lies on the original). The copies become the selection.
+        Private Sub RadialCopySelection()
+            Dim sel = Selection(), b = Extents(sel), n = radCopyCount, made As New List(Of Entity)
+            radCopyCount = 0 : pending = False
+            If b Is Nothing Then Return
+            Dim stp = If(Math.Abs(radCopySpan) >= 360, radCopySpan / (n + 1), radCopySpan / n) * Math.PI / 180
+            For k As Integer = 1 To n
+                Dim c = sel.Select(AddressOf Clone).ToList()
+                MapPoints(c, Rot((b(0) + b(2)) / 2, (b(1) + b(3)) / 2, k * stp))
+                made.AddRange(c)
+            Next
+            Reselect(sel, made)
+        End Sub
+
+        ' Adds for each selected line or polyline a copy offset dist to the left of its direction, with the style given.
         Public Sub FixedDistOffsetTool(dist As Double, c As Color, layer As Integer, lineType As Integer, width As Integer)
             offDist = dist : offColor = c : offLayer = layer : offStyle = lineType : offWidth = width
             StartTool(14, "FixedDistOffset")
+            For Each e In Selection().Where(Function(x) (x.Kind = KLine OrElse x.Kind = KPoly) AndAlso x.Pts.Count >= 2)
+                Dim n = AddEntity(e.Kind, OffsetPolyline(e.Pts, dist, True))
+                n.Layer = layer : n.Color = c : n.ColorCode = -1 : n.LineType = lineType : n.Width = width
+            Next
         End Sub
 
         ' User tool n: the application handles its clicks.
@@ -680,15 +900,19 @@ Namespace CADEngine.NET
             previewMode = preview
             If preview Then Invalidate()
         End Sub
+        ' Zoom tools set the view extents at once (GetCurrentZoom): the drawing's, the selection's, or the previous.
         Public Sub ZoomAllTool()
+            StartTool(20, "ZoomAll")
             viewStack.Push(view) : view = Extents(ents.Where(AddressOf Shown)) : Invalidate()
         End Sub
         Public Sub ZoomSelectedTool()
+            StartTool(21, "ZoomSelected")
             viewStack.Push(view)
             view = If(Extents(Selection()), Extents(ents.Where(AddressOf Shown)))
             Invalidate()
         End Sub
         Public Sub ZoomPreviousTool()
+            StartTool(22, "ZoomPrevious")
             If viewStack.Count > 0 Then view = viewStack.Pop() : Invalidate()
         End Sub
         Public Function GetConstructionPoint() As Boolean
@@ -707,7 +931,7 @@ Namespace CADEngine.NET
             autoFocus = auto
         End Sub
 
-        '---- printing: the settings are held; PrintFile records the file ----
+        '---- printing: the settings are held; PrintFile prints to no device ----
 
         Public Sub SetPrintScale(scale As Integer)
             printScale = scale
@@ -742,9 +966,20 @@ Namespace CADEngine.NET
         Public Sub SetReprint(flag As Boolean)
             reprint = flag
         End Sub
+        ' Records the file printed with the settings held above. A print (not a reprint) keeps a copy of the file
+        ' in the restore-print folder, when one is set, for a later reprint; the caller may delete its own file then.
         Public Function PrintFile(file As String) As Boolean
+            Dim isReprint = reprint
             lastPrintFile = file : reprint = False
-            Return True
+            If isReprint OrElse String.IsNullOrEmpty(restorePrintFolder) OrElse String.IsNullOrEmpty(file) Then Return True
+            Try
+                Dim src = Path.GetFullPath(Norm(file)), dst = Path.GetFullPath(Path.Combine(Norm(restorePrintFolder), Path.GetFileName(src)))
+                If Not System.IO.File.Exists(src) Then Return False
+                If src <> dst Then Directory.CreateDirectory(Path.GetDirectoryName(dst)) : System.IO.File.Copy(src, dst, True)
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
         End Function
 
         '---- files ----
@@ -861,7 +1096,7 @@ Namespace CADEngine.NET
                 If Not IsNative(lines) Then Return False
                 ClearDrawing()
                 ReadNative(lines, False)
-                Invalidate()
+                Changed()
                 Return True
             Catch ex As Exception
                 Return False
@@ -886,7 +1121,7 @@ Namespace CADEngine.NET
                 Dim lines = System.IO.File.ReadAllLines(Norm(file))
                 ClearDrawing()
                 If IsNative(lines) Then ReadNative(lines, False) Else ReadDXF(lines, False)
-                Invalidate()
+                Changed()
                 Return True
             Catch ex As Exception
                 Return False
@@ -1033,7 +1268,7 @@ Namespace CADEngine.NET
                 e.Pts.Add(New XY(pic.Width / If(pic.HorizontalResolution > 0, pic.HorizontalResolution, 96),
                                  pic.Height / If(pic.VerticalResolution > 0, pic.VerticalResolution, 96)))
                 ents.Add(e)
-                Invalidate()
+                Changed()
                 Return True
             Catch ex As Exception
                 Return False
