@@ -38,12 +38,11 @@ Public Class FileToolsTests
         Dim fWelcome As frmWelcome = QuanoNix.My.Forms.frmWelcome
         fWelcome.Show()
 
-        WithAnswers(AddressOf fWelcome.btnRecent.PerformClick, Sub(f)
-                                                                  Dim fRecent As frmRecent = CType(f, frmRecent)
-                                                                  Assert.Equal(1, fRecent.lstRecentFiles.Items.Count)
-                                                                  fRecent.lstRecentFiles.SelectedIndex = 0
-                                                                  fRecent.btnOpen.PerformClick()
-                                                              End Sub)
+        fWelcome.btnRecent.PerformClick()
+        Dim fRecent As frmRecent = QuanoNix.My.Forms.frmRecent
+        Assert.Equal(1, fRecent.lstRecentFiles.Items.Count)
+        fRecent.lstRecentFiles.SelectedIndex = 0
+        fRecent.btnOpen.PerformClick()
 
         Assert.Single(Entities())
         Assert.Equal("dress.pat", gsDrawingName)

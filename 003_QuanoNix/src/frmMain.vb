@@ -39,8 +39,8 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuRecent_Click(sender As Object, e As EventArgs) Handles mnuRecent.Click
-        frmRecent.ShowDialog()
-        frmPatterns.OpenFromWelcome()
+        AddHandler frmRecent.Disposed, Sub() frmPatterns.OpenFromWelcome()
+        frmRecent.Show()
     End Sub
 
     Private Sub mnuSaveAs_Click(sender As Object, e As EventArgs) Handles mnuSaveAs.Click

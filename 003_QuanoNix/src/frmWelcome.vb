@@ -5,8 +5,8 @@
 Public Class frmWelcome
 
     Private Sub btnRecent_Click(sender As Object, e As EventArgs) Handles btnRecent.Click
-        frmRecent.ShowDialog()
-        frmPatterns.OpenFromWelcome()
+        AddHandler frmRecent.Disposed, Sub() frmPatterns.OpenFromWelcome()
+        frmRecent.Show()
     End Sub
 
     Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
