@@ -40,6 +40,8 @@ Namespace CameoLYT7
                 LoadCompanyInfo()
 
                 Dim fMain As Form = Global.QuanoNix.My.Forms.frmMain
+                'QuanoNix cannot see CameoMLB7: the start gives the main window the command that opens the style screen
+                Global.QuanoNix.My.Forms.frmMain.mnuTools.DropDownItems.Add("Style Design", Nothing, Sub() Global.CameoMLB7.My.Forms.frmStyle.Show())
                 AddHandler fMain.Shown, Sub() frmSplash.Close()
                 fMain.Show()
 

@@ -194,8 +194,8 @@ Module modEnableFormSettings
                 cmbLength.Enabled = False
                 cmbButton.Enabled = False
                 udtStyle.CollarStyle = 0
-                cmbNeckWidth.Text = System.Math.Round(udtSetting.NeckWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
                 udtSetting.NeckWidth = 1
+                cmbNeckWidth.Text = System.Math.Round(udtSetting.NeckWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
             Case "Tail Coat"
                 Call EnablePeplumStyles(False)
                 Call ChangeFinishedLength(3)
@@ -214,6 +214,7 @@ Module modEnableFormSettings
             Case "Trench Coat"
                 'add a hemline sweep and flare
                 udtStyle.HemlineSweep = 2
+                udtStyleText.HemlineSweep = OptionCaption("HemSweepBtns", 2) : HemSweepBtns(2).Checked = True
                 udtSetting.HemFlare = 3
                 cmbFlare.Text = System.Math.Round(udtSetting.HemFlare * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
                 cmbFlare.Enabled = True

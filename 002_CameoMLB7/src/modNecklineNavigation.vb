@@ -675,6 +675,7 @@ JUMP:
 					LapelBtns(3).Enabled = False
 					If udtStyle.LapelStyle = 3 Then '--Cutaway
 						udtStyle.LapelStyle = 1 '--Traditional
+						udtStyleText.LapelStyle = "Traditional"
 						LapelBtns(1).Checked = True
 					End If
 					CollarRollBtns(1).Enabled = bPleats

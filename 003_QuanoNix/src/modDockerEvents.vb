@@ -1365,8 +1365,9 @@ Module modDockerEvents
         Dim bChangeFont As Boolean = False
 
         Try
-            ' White means no colour was chosen, so text cannot be recoloured to white from here.
-            If frmDocker.cboTEColorEdit.Color <> Color.White Then
+            ' White or no colour at all means none was chosen, so text cannot be recoloured to
+            ' white from here.
+            If frmDocker.cboTEColorEdit.Color <> Color.White And Not frmDocker.cboTEColorEdit.Color.IsEmpty Then
                 udtText.TextColor = frmDocker.cboTEColorEdit.Color
                 bChangeColor = True
             End If

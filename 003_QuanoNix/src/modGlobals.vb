@@ -32,13 +32,65 @@ Module modGlobals
     Friend giUndoLevel As Integer
     Friend glPrevUndoTool(100) As Long
 
-    'Picked and work points
-    Friend gdpP0, gdpP1 As Point2d
+    'Picked and work points, entities and values the tools share
+    Friend gdpP0, gdpP1, gdpP2 As Point2d
+    Friend gdpAlignPt0, gdpAlignPt1, gdpAlignPt2, gdpAlignPt3 As Point2d
+    Friend gdpScaleValues As Point2d
+    Friend gdRAngle As Double = Math.PI / 2
+    Friend glEHandle0 As Long
+    Friend gTempEHandles() As Long
+    Friend glToolID As Long
+    Friend glPrevAlignTool As Long
+    Friend glClickCount As Long
+    Friend gdNTDist As Double
+    Friend gdPrevLocateDist As Double
+    Friend gdPrevOffsetDist As Double
+    Friend gdPasteLength As Double
+    Friend gbShowDocker As Boolean
+    Friend gbDockerSelect As Boolean
+    Friend gbUnAlignSelected As Boolean
 
     'Drawing defaults
     Friend LineStyleArray(7) As Integer
     Friend colBoundary, colInternalLine, colInternalCutOut, colDartLeg, colGradeLine As Color
     Friend colStripeLine, colPlaidLine, colNotches, colDrillHole, colSymbols As Color
+
+    'Pattern layers
+    Friend Enum ePatLayer As Integer
+        NotchLine = 4
+        GradeLine = 5
+        InternalLine = 8
+        Grommet = 13
+        SewLine = 14
+        BiasGrainline = 17
+        FastenerLine = 20
+        PlacketLine = 21
+        PlaceLine = 22
+        DartPoint = 23
+        BlockLine = 24
+        Bartack = 25
+        PartID = 26
+        PatternID = 27
+        Message = 28
+        PieceMark = 29
+        Stripe = 30
+        NicheLine = 31
+        DartLeg = 40
+        FoldLine = 49
+    End Enum
+
+    Friend Enum eLayers As Integer
+        Layer01_SewLine = 1
+        Layer08_InternalLines = 8
+    End Enum
+
+    'Symbol formats written to XData slot 5
+    Friend Const SYMBOL_NORMAL_TYPE As Integer = 101
+    Friend Const SYMBOL_PLACEMENT_TYPE As Integer = 102
+    Friend Const SYMBOL_SEWLINE_TYPE As Integer = 103
+    Friend Const SYMBOL_PIECEMARK_TYPE As Integer = 104
+    Friend Const SYMBOL_STRIPE_TYPE As Integer = 105
+    Friend Const SYMBOL_INTERNAL_TYPE As Integer = 106
 
     'Entity kind of a symbol insert and the cut-file colour codes
     Friend Const damKindSymbol As Integer = 4
@@ -76,6 +128,42 @@ Module modGlobals
     Friend ReadOnly Property lblCmd As Label
         Get
             Return frmMain.lblCmd
+        End Get
+    End Property
+
+    Friend ReadOnly Property txtCopyLength As DevExpress.XtraBars.BarEditItem
+        Get
+            Return frmMain.txtCopyLength
+        End Get
+    End Property
+
+    Friend ReadOnly Property sbcboType As DevExpress.XtraBars.BarEditItem
+        Get
+            Return frmMain.sbcboType
+        End Get
+    End Property
+
+    Friend ReadOnly Property sbColorEdit As DevExpress.XtraBars.BarEditItem
+        Get
+            Return frmMain.sbColorEdit
+        End Get
+    End Property
+
+    Friend ReadOnly Property sbcboWidth As DevExpress.XtraBars.BarEditItem
+        Get
+            Return frmMain.sbcboWidth
+        End Get
+    End Property
+
+    Friend ReadOnly Property sbcboStyle As DevExpress.XtraBars.BarEditItem
+        Get
+            Return frmMain.sbcboStyle
+        End Get
+    End Property
+
+    Friend ReadOnly Property ricboStyle As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+        Get
+            Return frmMain.ricboStyle
         End Get
     End Property
 

@@ -48,7 +48,7 @@ Module modLearnPDSHelp
             Case "11: Add Drill Holes"
                 sName = "PDS11.htm"
             Case "12: Add Grainlines"
-                sName = "PDS4.htm"
+                sName = "PDS12.htm"
             Case "13: Print Patterns"
                 sName = "PDS13.htm"
             ' Any other label, such as the "Project" folder node, returns an empty string, so

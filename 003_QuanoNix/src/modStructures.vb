@@ -230,6 +230,91 @@ Module modStructures
         Friend WaistEase As Double
         Friend HipEase As Double
         Friend CrotchEase As Double
+
+        'Style design settings (002): distances in inches
+        Friend ArmDropSetting As Double
+        Friend BChestLevel As Double
+        Friend BChestWidth As Double
+        Friend BCrotchHeight As Double
+        Friend BCrotchWidth As Double
+        Friend BNeckDepth As Double
+        Friend BNeckHeight As Double
+        Friend BNeckWidth As Double
+        Friend BTorsoDartPosition As Double
+        Friend ButtonWidth As Double
+        Friend BYokeDepth As Double
+        Friend CbExtension As Double
+        Friend CfExtension As Double
+        Friend CollarBandHeight As Double
+        Friend CollarBandWidth As Double
+        Friend CollarSpread As Double
+        Friend CollarWidth As Double
+        Friend FacingWidth As Double
+        Friend FChestLevel As Double
+        Friend FChestWidth As Double
+        Friend FCrotchHeight As Double
+        Friend FCrotchWidth As Double
+        Friend FinLength As Double
+        Friend FNeckDepth As Double
+        Friend FNeckHeight As Double
+        Friend FNeckWidth As Double
+        Friend FrontHemDepth As Double
+        Friend FTorsoDartPosition As Double
+        Friend FYokeDepth As Double
+        Friend HemFlare As Double
+        Friend HemWidth As Double
+        Friend HipDepth As Double
+        Friend KneeDepth As Double
+        Friend LFDartLength As Double
+        Friend NeckWidth As Double
+        Friend NotchDepth As Double
+        Friend PantHemMove As Double
+        Friend RaiseWaist As Double
+        Friend SeamAll As Double
+        Friend ShoulderHeight As Double
+        Friend SleeveElbowDepth As Double
+        Friend SleeveHemCir As Double
+        Friend SleeveLength As Double
+        Friend SsDrop As Double
+        Friend TummyAdj As Double
+        Friend YokeGathers As Double
+        'Settings only the style screen's combos write (distances in inches; LapelAngle and
+        'NotchAngle in degrees)
+        Friend BCrotchExt As Double
+        Friend FCrotchExt As Double
+        Friend LBDartLength As Double
+        Friend UBDartLength As Double
+        Friend UFDartLength As Double
+        Friend BeltWidth As Double
+        Friend CasingWidth As Double
+        Friend CollarPoints As Double
+        Friend CrotchWidth As Double
+        Friend DartWidth As Double
+        Friend HemCir As Double
+        Friend HipShape As Double
+        Friend KickPleat As Double
+        Friend KneeWidth As Double
+        Friend LapelAngle As Double
+        Friend LapelWidth As Double
+        Friend NeckPoint As Double
+        Friend NeckSplit As Double
+        Friend NotchAngle As Double
+        Friend NotchPoint As Double
+        Friend NotchWidth As Double
+        Friend PeakDepth As Double
+        Friend PleatWidth As Double
+        Friend RuffleWidth As Double
+        Friend ShoulderDartPos As Double
+        Friend ShoulderLength As Double
+        Friend ShoulderPoint As Double
+        Friend SideArmPoint As Double
+        Friend SleeveCapHeight As Double
+        Friend SleeveCuffLength As Double
+        Friend SleeveCuffWidth As Double
+        Friend SleeveElbowCirc As Double
+        Friend SleeveFlare As Double
+        Friend SleeveHemWidth As Double
+        Friend SleevePleatWidth As Double
     End Structure
 
     'object paths
@@ -402,6 +487,80 @@ Module modStructures
         Friend ColorPalette As String
 
         Friend Upgraded As Boolean
+
+        'Style design options (002): option numbers are the indexes of the style screen's
+        'option buttons; Boolean fields are its check boxes.
+        Friend ArmholeType As Integer
+        Friend BClosure As Integer
+        Friend BDarts As Integer
+        Friend BNeckline As Integer
+        Friend CbBackStyle As Integer
+        Friend CollarStyle As Integer
+        Friend CollarStyleLine As Integer
+        Friend CrotchCut As Integer
+        Friend FDarts As Integer
+        Friend FNeckline As Integer
+        Friend HemlineSweep As Integer
+        Friend HemlineTreatment As Integer
+        Friend HemShape As Integer
+        Friend LapelShape As Integer
+        Friend LapelStyle As Integer
+        Friend LClosure As Integer
+        Friend LDarts As Integer
+        Friend LeotardLegStyle As Integer
+        Friend Lining As Integer
+        Friend LPocket As Integer
+        Friend LWaist As Integer
+        Friend NeckFinish As Integer
+        Friend NotchShape As Integer
+        Friend NumBTorsoDarts As Integer
+        Friend NumBWaistDarts As Integer
+        Friend NumFTorsoDarts As Integer
+        Friend NumFWaistDarts As Integer
+        Friend PantLegStyle As Integer
+        Friend PantLenOption As Integer
+        Friend PantsHemline As Integer
+        Friend PeplumStyle As Integer
+        Friend Pocket1 As Integer
+        Friend Pocket2 As Integer
+        Friend Pocket3 As Integer
+        Friend Pocket4 As Integer
+        Friend Pocket5 As Integer
+        Friend Pocket6 As Integer
+        Friend Pocket7 As Integer
+        Friend Pocket8 As Integer
+        Friend RaglanStyle As Integer
+        Friend ShawlType As Integer
+        Friend SleeveCuff As Integer
+        Friend SleeveHemShape As Integer
+        Friend SleeveLenOption As Integer
+        Friend SleevePlacket As Integer
+        Friend SleeveSeam As Integer
+        Friend SleeveStyle As Integer
+        Friend UClosure As Integer
+        Friend ULength As Integer
+        Friend WaistFit As Integer
+        Friend YokeSeam As Integer
+        Friend YokeStyle As Integer
+        Friend BeltedBack As Boolean
+        Friend BeltedFront As Boolean
+        Friend BeltLoops As Boolean
+        Friend BKickPleat As Boolean
+        Friend BYoke As Boolean
+        Friend Casing As Boolean
+        Friend CbBoxPleat As Boolean
+        Friend CFBoxPleat As Boolean
+        Friend CollarBand As Boolean
+        Friend FKickPleat As Boolean
+        Friend FYoke As Boolean
+        Friend PantGusset As Boolean
+        Friend ShoulderPlacket As Boolean
+        Friend SleeveDetachable As Boolean
+        Friend SleeveGusset As Boolean
+        'Options only the style screen sets (kimono style, collar roll, shawl notch)
+        Friend KimonoStyle As Integer
+        Friend CollarRoll As Integer
+        Friend ShawlNotch As Integer
     End Structure
 
     'Current CEA Tech File

@@ -94,24 +94,54 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
     End Class
 
-    ' Shown as its caption followed by its value.
+    ' Shown as its caption followed by its value; with an Edit (a combo box or colour editor) the bar shows a
+    ' drop-down after the caption, and picking in it sets EditValue. EditValueChanged follows every change.
     Public Class BarEditItem
         Inherits BarItem
         Private _editValue As Object
+        Private _box As ComboBox
+
+        Public Property Edit As RepositoryItem
+
+        Public Event EditValueChanged As EventHandler
 
         Public Property EditValue As Object
             Get
                 Return _editValue
             End Get
             Set(value As Object)
+                If Object.Equals(value, _editValue) Then Return
                 _editValue = value
                 ShowState()
+                ShowValue()
+                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
         Friend Overrides Function DisplayText() As String
+            If _box IsNot Nothing Then Return Caption
             Return (Caption & " " & If(_editValue Is Nothing, "", _editValue.ToString())).Trim()
         End Function
+
+        ' The drop-down shown for Edit: the combo box's items, or the colour list.
+        Friend Function MakeEditor() As ToolStripItem
+            Dim combo = TryCast(Edit, RepositoryItemComboBox)
+            If TypeOf Edit Is RepositoryItemColorEdit Then
+                _box = New DevExpress.XtraEditors.ColorEdit()
+            Else
+                _box = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
+                If combo IsNot Nothing Then _box.Items.AddRange(combo.Items.ToArray()) : combo.Items.Mirror = _box.Items
+            End If
+            ShowValue()
+            AddHandler _box.SelectionChangeCommitted, Sub(sender, e) EditValue = _box.SelectedItem
+            Return New ToolStripControlHost(_box) With {.Name = Name & "Edit"}
+        End Function
+
+        Private Sub ShowValue()
+            If _box Is Nothing Then Return
+            Dim colorBox = TryCast(_box, DevExpress.XtraEditors.ColorEdit)
+            If colorBox IsNot Nothing Then colorBox.EditValue = _editValue Else _box.SelectedIndex = If(_editValue Is Nothing, -1, _box.Items.IndexOf(_editValue))
+        End Sub
     End Class
 
     Public Class LinkPersistInfo
@@ -217,6 +247,8 @@ Namespace DevExpress.XtraBars
                 strip.Text = bar.Text
                 For Each link In bar.LinksPersistInfo
                     If link.Item IsNot Nothing Then strip.Items.Add(MakeToolItem(link.Item))
+                    Dim editItem = TryCast(link.Item, BarEditItem)
+                    If editItem IsNot Nothing AndAlso editItem.Edit IsNot Nothing Then strip.Items.Add(editItem.MakeEditor())
                 Next
                 Dim host = DockControls.FirstOrDefault(Function(d) d.Dock = side AndAlso d.Width > 0 AndAlso d.Height > 0)
                 If host IsNot Nothing Then
