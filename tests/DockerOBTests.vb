@@ -5,6 +5,7 @@ Imports System.IO
 ''' test, the properties bar of the main window, and the XData rules they rest on.
 ''' </summary>
 Public Class DockerOBTests
+    Implements IDisposable
 
     Private ReadOnly f As frmDockerOB
 
@@ -19,6 +20,17 @@ Public Class DockerOBTests
         gdpP0 = New Point2d
         CloseDocker()
         f = QuanoNix.My.Forms.frmDockerOB
+    End Sub
+
+    ''' <summary>
+    ''' Gives the next tests the engine's first defaults for new objects and no docker.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        gActiveCAD.SetLayer(-1, 0)
+        gActiveCAD.SetColor(-1, Color.Black)
+        gActiveCAD.SetLineWidth(-1, 1)
+        gActiveCAD.SetLineType(-1, 0)
+        CloseDocker()
     End Sub
 
     Private Function Pt(ByVal lHandle As Long) As PointF
@@ -87,6 +99,21 @@ Public Class DockerOBTests
         Dim placed As List(Of Long) = Inserts()
         Assert.Equal({1.0F, 3.0F, 5.0F}, placed.Select(Function(h) Pt(h).X))
         Assert.All(placed, Sub(h) Assert.Equal("Button", gActiveCAD.GetSymbolName(h)))
+    End Sub
+
+    <Fact>
+    Public Sub SavingOverAnExistingSymbolAsksAndOnlyYesOverwrites()
+        Dim sFile As String = Path.Combine(gsSystemPath, "Patterns", "Symbols", "Button.sym")
+        File.WriteAllText(sFile, "old")
+        DrawLine(0, 0, 1, 1)
+        gActiveCAD.SelectAll()
+        StartUserTool(eToolNum.SAVESYMBOL)
+        f.txtSY.Text = "Button"
+
+        WithAnswers(AddressOf f.cmdSYApply.PerformClick, Press("No"))
+        Assert.Equal("old", File.ReadAllText(sFile))
+        WithAnswers(AddressOf f.cmdSYApply.PerformClick, Press("Yes"))
+        Assert.NotEqual("old", File.ReadAllText(sFile))
     End Sub
 
     <Theory>

@@ -174,7 +174,6 @@ Partial Class frmStyle
         Me.tabStyle.TabPages.Add(Me.pgSketch)
 
         Dim flow As FlowLayoutPanel
-        Dim tbl As TableLayoutPanel
         Dim grp As DevExpress.XtraEditors.GroupControl
 
         'Neckline page
@@ -184,38 +183,34 @@ Partial Class frmStyle
         Me.tabStyle.TabPages.Add(Me.pgNeckline)
         flow.Controls.Add(AddOptionGroup("FNeckBtns"))
         flow.Controls.Add(AddOptionGroup("BNeckBtns"))
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        tbl = New TableLayoutPanel With {.ColumnCount = 2, .AutoSize = True, .Dock = DockStyle.Fill}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings"}
         Me.cmbFNeckDepth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbFNeckDepth", .Width = 90}
-        AddSettingRow(tbl, "Front neck depth", Me.cmbFNeckDepth)
+        AddSettingRow(grp, "Front neck depth", Me.cmbFNeckDepth)
         Me.cmbBNeckDepth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbBNeckDepth", .Width = 90}
-        AddSettingRow(tbl, "Back neck depth", Me.cmbBNeckDepth)
+        AddSettingRow(grp, "Back neck depth", Me.cmbBNeckDepth)
         Me.cmbNeckWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbNeckWidth", .Width = 90}
-        AddSettingRow(tbl, "Neck width", Me.cmbNeckWidth)
+        AddSettingRow(grp, "Neck width", Me.cmbNeckWidth)
         Me.cmbNeckPoint = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbNeckPoint", .Width = 90}
-        AddSettingRow(tbl, "Neck point", Me.cmbNeckPoint)
+        AddSettingRow(grp, "Neck point", Me.cmbNeckPoint)
         Me.cmbNeckSplit = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbNeckSplit", .Width = 90}
-        AddSettingRow(tbl, "Neck split", Me.cmbNeckSplit)
+        AddSettingRow(grp, "Neck split", Me.cmbNeckSplit)
         Me.seFNeckUpDown = New DevExpress.XtraEditors.SpinEdit With {.Name = "seFNeckUpDown", .Width = 90}
-        AddSettingRow(tbl, "Front neck up/down", Me.seFNeckUpDown)
+        AddSettingRow(grp, "Front neck up/down", Me.seFNeckUpDown)
         Me.seFNeckLeftRight = New DevExpress.XtraEditors.SpinEdit With {.Name = "seFNeckLeftRight", .Width = 90}
-        AddSettingRow(tbl, "Front neck left/right", Me.seFNeckLeftRight)
+        AddSettingRow(grp, "Front neck left/right", Me.seFNeckLeftRight)
         Me.seBNeckUpDown = New DevExpress.XtraEditors.SpinEdit With {.Name = "seBNeckUpDown", .Width = 90}
-        AddSettingRow(tbl, "Back neck up/down", Me.seBNeckUpDown)
+        AddSettingRow(grp, "Back neck up/down", Me.seBNeckUpDown)
         Me.seBNeckLeftRight = New DevExpress.XtraEditors.SpinEdit With {.Name = "seBNeckLeftRight", .Width = 90}
-        AddSettingRow(tbl, "Back neck left/right", Me.seBNeckLeftRight)
-        grp.Controls.Add(tbl)
+        AddSettingRow(grp, "Back neck left/right", Me.seBNeckLeftRight)
         flow.Controls.Add(grp)
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        Dim pnlpgNeckline As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .Dock = DockStyle.Fill}
-        Me.chkShoulderPlacket = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkShoulderPlacket", .AutoSize = True}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options"}
+        Me.chkShoulderPlacket = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkShoulderPlacket" }
         Me.chkShoulderPlacket.Properties.Caption = "Shoulder placket"
-        pnlpgNeckline.Controls.Add(Me.chkShoulderPlacket)
-        Me.btnFNeckReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnFNeckReset", .Text = "Reset front neck", .AutoSize = True}
-        pnlpgNeckline.Controls.Add(Me.btnFNeckReset)
-        Me.btnBNeckReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnBNeckReset", .Text = "Reset back neck", .AutoSize = True}
-        pnlpgNeckline.Controls.Add(Me.btnBNeckReset)
-        grp.Controls.Add(pnlpgNeckline)
+        AddGroupRow(grp, Me.chkShoulderPlacket)
+        Me.btnFNeckReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnFNeckReset", .Text = "Reset front neck"}
+        AddGroupRow(grp, Me.btnFNeckReset)
+        Me.btnBNeckReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnBNeckReset", .Text = "Reset back neck"}
+        AddGroupRow(grp, Me.btnBNeckReset)
         flow.Controls.Add(grp)
 
         'Collar page
@@ -232,40 +227,36 @@ Partial Class frmStyle
         flow.Controls.Add(AddOptionGroup("LapelShapeBtns"))
         flow.Controls.Add(AddOptionGroup("CollarNotchBtns"))
         flow.Controls.Add(AddOptionGroup("LiningBtns"))
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        tbl = New TableLayoutPanel With {.ColumnCount = 2, .AutoSize = True, .Dock = DockStyle.Fill}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings"}
         Me.cmbCollar = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbCollar", .Width = 90}
-        AddSettingRow(tbl, "Collar width", Me.cmbCollar)
+        AddSettingRow(grp, "Collar width", Me.cmbCollar)
         Me.cmbCollarBandWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbCollarBandWidth", .Width = 90}
-        AddSettingRow(tbl, "Collar band width", Me.cmbCollarBandWidth)
+        AddSettingRow(grp, "Collar band width", Me.cmbCollarBandWidth)
         Me.cmbCollarBandHeight = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbCollarBandHeight", .Width = 90}
-        AddSettingRow(tbl, "Collar band height", Me.cmbCollarBandHeight)
+        AddSettingRow(grp, "Collar band height", Me.cmbCollarBandHeight)
         Me.cmbCollarPoints = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbCollarPoints", .Width = 90}
-        AddSettingRow(tbl, "Collar points", Me.cmbCollarPoints)
+        AddSettingRow(grp, "Collar points", Me.cmbCollarPoints)
         Me.cmbCollarSpread = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbCollarSpread", .Width = 90}
-        AddSettingRow(tbl, "Collar spread", Me.cmbCollarSpread)
+        AddSettingRow(grp, "Collar spread", Me.cmbCollarSpread)
         Me.cmbNotchWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbNotchWidth", .Width = 90}
-        AddSettingRow(tbl, "Notch width", Me.cmbNotchWidth)
+        AddSettingRow(grp, "Notch width", Me.cmbNotchWidth)
         Me.cmbNotchDepth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbNotchDepth", .Width = 90}
-        AddSettingRow(tbl, "Notch depth", Me.cmbNotchDepth)
+        AddSettingRow(grp, "Notch depth", Me.cmbNotchDepth)
         Me.cmbNotchAngle = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbNotchAngle", .Width = 90}
-        AddSettingRow(tbl, "Notch angle", Me.cmbNotchAngle)
+        AddSettingRow(grp, "Notch angle", Me.cmbNotchAngle)
         Me.cmbNotchPoint = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbNotchPoint", .Width = 90}
-        AddSettingRow(tbl, "Notch point", Me.cmbNotchPoint)
+        AddSettingRow(grp, "Notch point", Me.cmbNotchPoint)
         Me.cmbLapelWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbLapelWidth", .Width = 90}
-        AddSettingRow(tbl, "Lapel width", Me.cmbLapelWidth)
+        AddSettingRow(grp, "Lapel width", Me.cmbLapelWidth)
         Me.cmbLapelAngle = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbLapelAngle", .Width = 90}
-        AddSettingRow(tbl, "Lapel angle", Me.cmbLapelAngle)
+        AddSettingRow(grp, "Lapel angle", Me.cmbLapelAngle)
         Me.cmbPeakDepth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbPeakDepth", .Width = 90}
-        AddSettingRow(tbl, "Peak depth", Me.cmbPeakDepth)
-        grp.Controls.Add(tbl)
+        AddSettingRow(grp, "Peak depth", Me.cmbPeakDepth)
         flow.Controls.Add(grp)
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        Dim pnlpgCollar As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .Dock = DockStyle.Fill}
-        Me.chkCollarBand = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkCollarBand", .AutoSize = True}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options"}
+        Me.chkCollarBand = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkCollarBand" }
         Me.chkCollarBand.Properties.Caption = "Collar band"
-        pnlpgCollar.Controls.Add(Me.chkCollarBand)
-        grp.Controls.Add(pnlpgCollar)
+        AddGroupRow(grp, Me.chkCollarBand)
         flow.Controls.Add(grp)
 
         'Closures and Darts page
@@ -279,27 +270,25 @@ Partial Class frmStyle
         flow.Controls.Add(AddOptionGroup("BTorsoDartBtns"))
         flow.Controls.Add(AddOptionGroup("UBDartBtns"))
         flow.Controls.Add(AddOptionGroup("CbStyleBtns"))
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        tbl = New TableLayoutPanel With {.ColumnCount = 2, .AutoSize = True, .Dock = DockStyle.Fill}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings"}
         Me.cmbButton = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbButton", .Width = 90}
-        AddSettingRow(tbl, "Button size", Me.cmbButton)
+        AddSettingRow(grp, "Button size", Me.cmbButton)
         Me.cmbDartWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbDartWidth", .Width = 90}
-        AddSettingRow(tbl, "Dart width", Me.cmbDartWidth)
+        AddSettingRow(grp, "Dart width", Me.cmbDartWidth)
         Me.cmbFUDartLength = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbFUDartLength", .Width = 90}
-        AddSettingRow(tbl, "Front upper dart length", Me.cmbFUDartLength)
+        AddSettingRow(grp, "Front upper dart length", Me.cmbFUDartLength)
         Me.cmbFLDartLength = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbFLDartLength", .Width = 90}
-        AddSettingRow(tbl, "Front lower dart length", Me.cmbFLDartLength)
+        AddSettingRow(grp, "Front lower dart length", Me.cmbFLDartLength)
         Me.cmbBUDartLength = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbBUDartLength", .Width = 90}
-        AddSettingRow(tbl, "Back upper dart length", Me.cmbBUDartLength)
+        AddSettingRow(grp, "Back upper dart length", Me.cmbBUDartLength)
         Me.cmbBLDartLength = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbBLDartLength", .Width = 90}
-        AddSettingRow(tbl, "Back lower dart length", Me.cmbBLDartLength)
+        AddSettingRow(grp, "Back lower dart length", Me.cmbBLDartLength)
         Me.cmbShoulderDartPos = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbShoulderDartPos", .Width = 90}
-        AddSettingRow(tbl, "Shoulder dart position", Me.cmbShoulderDartPos)
+        AddSettingRow(grp, "Shoulder dart position", Me.cmbShoulderDartPos)
         Me.cmbCfExtension = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbCfExtension", .Width = 90}
-        AddSettingRow(tbl, "Centre front extension", Me.cmbCfExtension)
+        AddSettingRow(grp, "Centre front extension", Me.cmbCfExtension)
         Me.cmbCbExtension = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbCbExtension", .Width = 90}
-        AddSettingRow(tbl, "Centre back extension", Me.cmbCbExtension)
-        grp.Controls.Add(tbl)
+        AddSettingRow(grp, "Centre back extension", Me.cmbCbExtension)
         flow.Controls.Add(grp)
 
         'Body and Hem page
@@ -313,80 +302,76 @@ Partial Class frmStyle
         flow.Controls.Add(AddOptionGroup("HemBtns"))
         flow.Controls.Add(AddOptionGroup("PeplumBtns"))
         flow.Controls.Add(AddOptionGroup("KimonoStyleBtns"))
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        tbl = New TableLayoutPanel With {.ColumnCount = 2, .AutoSize = True, .Dock = DockStyle.Fill}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings"}
         Me.cmbLength = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbLength", .Width = 90}
-        AddSettingRow(tbl, "Finished length", Me.cmbLength)
+        AddSettingRow(grp, "Finished length", Me.cmbLength)
         Me.cmbFlare = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbFlare", .Width = 90}
-        AddSettingRow(tbl, "Hem flare", Me.cmbFlare)
+        AddSettingRow(grp, "Hem flare", Me.cmbFlare)
         Me.cmbHemWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbHemWidth", .Width = 90}
-        AddSettingRow(tbl, "Hem width", Me.cmbHemWidth)
+        AddSettingRow(grp, "Hem width", Me.cmbHemWidth)
         Me.cmbFHemDepth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbFHemDepth", .Width = 90}
-        AddSettingRow(tbl, "Front hem depth", Me.cmbFHemDepth)
+        AddSettingRow(grp, "Front hem depth", Me.cmbFHemDepth)
         Me.cmbRuffleWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbRuffleWidth", .Width = 90}
-        AddSettingRow(tbl, "Ruffle width", Me.cmbRuffleWidth)
+        AddSettingRow(grp, "Ruffle width", Me.cmbRuffleWidth)
         Me.cmbChestEase = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbChestEase", .Width = 90}
-        AddSettingRow(tbl, "Chest ease", Me.cmbChestEase)
+        AddSettingRow(grp, "Chest ease", Me.cmbChestEase)
         Me.cmbWaistEase = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbWaistEase", .Width = 90}
-        AddSettingRow(tbl, "Waist ease", Me.cmbWaistEase)
+        AddSettingRow(grp, "Waist ease", Me.cmbWaistEase)
         Me.cmbHipEase = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbHipEase", .Width = 90}
-        AddSettingRow(tbl, "Hip ease", Me.cmbHipEase)
+        AddSettingRow(grp, "Hip ease", Me.cmbHipEase)
         Me.cmbTummyAdj = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbTummyAdj", .Width = 90}
-        AddSettingRow(tbl, "Tummy adjustment", Me.cmbTummyAdj)
+        AddSettingRow(grp, "Tummy adjustment", Me.cmbTummyAdj)
         Me.cmbRaiseWaistline = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbRaiseWaistline", .Width = 90}
-        AddSettingRow(tbl, "Raise waistline", Me.cmbRaiseWaistline)
+        AddSettingRow(grp, "Raise waistline", Me.cmbRaiseWaistline)
         Me.cmbBeltWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbBeltWidth", .Width = 90}
-        AddSettingRow(tbl, "Belt width", Me.cmbBeltWidth)
+        AddSettingRow(grp, "Belt width", Me.cmbBeltWidth)
         Me.cmbCasingWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbCasingWidth", .Width = 90}
-        AddSettingRow(tbl, "Casing width", Me.cmbCasingWidth)
+        AddSettingRow(grp, "Casing width", Me.cmbCasingWidth)
         Me.cmbFacings = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbFacings", .Width = 90}
-        AddSettingRow(tbl, "Facing width", Me.cmbFacings)
+        AddSettingRow(grp, "Facing width", Me.cmbFacings)
         Me.cmbShoulderLength = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbShoulderLength", .Width = 90}
-        AddSettingRow(tbl, "Shoulder length", Me.cmbShoulderLength)
+        AddSettingRow(grp, "Shoulder length", Me.cmbShoulderLength)
         Me.cmbShoulderPoint = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbShoulderPoint", .Width = 90}
-        AddSettingRow(tbl, "Shoulder point", Me.cmbShoulderPoint)
+        AddSettingRow(grp, "Shoulder point", Me.cmbShoulderPoint)
         Me.cmbShoulderHeight = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbShoulderHeight", .Width = 90}
-        AddSettingRow(tbl, "Shoulder height", Me.cmbShoulderHeight)
+        AddSettingRow(grp, "Shoulder height", Me.cmbShoulderHeight)
         Me.cmbArmhole = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbArmhole", .Width = 90}
-        AddSettingRow(tbl, "Armhole drop", Me.cmbArmhole)
+        AddSettingRow(grp, "Armhole drop", Me.cmbArmhole)
         Me.cmbSideArmPoint = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSideArmPoint", .Width = 90}
-        AddSettingRow(tbl, "Side arm point", Me.cmbSideArmPoint)
+        AddSettingRow(grp, "Side arm point", Me.cmbSideArmPoint)
         Me.cmbKickPleat = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbKickPleat", .Width = 90}
-        AddSettingRow(tbl, "Kick pleat", Me.cmbKickPleat)
+        AddSettingRow(grp, "Kick pleat", Me.cmbKickPleat)
         Me.cmbPleatWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbPleatWidth", .Width = 90}
-        AddSettingRow(tbl, "Pleat width", Me.cmbPleatWidth)
+        AddSettingRow(grp, "Pleat width", Me.cmbPleatWidth)
         Me.seFArmUpDown = New DevExpress.XtraEditors.SpinEdit With {.Name = "seFArmUpDown", .Width = 90}
-        AddSettingRow(tbl, "Front armhole up/down", Me.seFArmUpDown)
+        AddSettingRow(grp, "Front armhole up/down", Me.seFArmUpDown)
         Me.seFArmLeftRight = New DevExpress.XtraEditors.SpinEdit With {.Name = "seFArmLeftRight", .Width = 90}
-        AddSettingRow(tbl, "Front armhole left/right", Me.seFArmLeftRight)
+        AddSettingRow(grp, "Front armhole left/right", Me.seFArmLeftRight)
         Me.seBArmUpDown = New DevExpress.XtraEditors.SpinEdit With {.Name = "seBArmUpDown", .Width = 90}
-        AddSettingRow(tbl, "Back armhole up/down", Me.seBArmUpDown)
+        AddSettingRow(grp, "Back armhole up/down", Me.seBArmUpDown)
         Me.seBArmLeftRight = New DevExpress.XtraEditors.SpinEdit With {.Name = "seBArmLeftRight", .Width = 90}
-        AddSettingRow(tbl, "Back armhole left/right", Me.seBArmLeftRight)
-        grp.Controls.Add(tbl)
+        AddSettingRow(grp, "Back armhole left/right", Me.seBArmLeftRight)
         flow.Controls.Add(grp)
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        Dim pnlpgBody As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .Dock = DockStyle.Fill}
-        Me.chkBeltFront = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkBeltFront", .AutoSize = True}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options"}
+        Me.chkBeltFront = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkBeltFront" }
         Me.chkBeltFront.Properties.Caption = "Belted front"
-        pnlpgBody.Controls.Add(Me.chkBeltFront)
-        Me.chkBeltBack = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkBeltBack", .AutoSize = True}
+        AddGroupRow(grp, Me.chkBeltFront)
+        Me.chkBeltBack = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkBeltBack" }
         Me.chkBeltBack.Properties.Caption = "Belted back"
-        pnlpgBody.Controls.Add(Me.chkBeltBack)
-        Me.chkCasing = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkCasing", .AutoSize = True}
+        AddGroupRow(grp, Me.chkBeltBack)
+        Me.chkCasing = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkCasing" }
         Me.chkCasing.Properties.Caption = "Casing"
-        pnlpgBody.Controls.Add(Me.chkCasing)
-        Me.chkCbBoxPleat = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkCbBoxPleat", .AutoSize = True}
+        AddGroupRow(grp, Me.chkCasing)
+        Me.chkCbBoxPleat = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkCbBoxPleat" }
         Me.chkCbBoxPleat.Properties.Caption = "Centre back box pleat"
-        pnlpgBody.Controls.Add(Me.chkCbBoxPleat)
-        Me.chkBKickPleat = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkBKickPleat", .AutoSize = True}
+        AddGroupRow(grp, Me.chkCbBoxPleat)
+        Me.chkBKickPleat = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkBKickPleat" }
         Me.chkBKickPleat.Properties.Caption = "Back kick pleat"
-        pnlpgBody.Controls.Add(Me.chkBKickPleat)
-        Me.btnFArmReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnFArmReset", .Text = "Reset front armhole", .AutoSize = True}
-        pnlpgBody.Controls.Add(Me.btnFArmReset)
-        Me.btnBArmReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnBArmReset", .Text = "Reset back armhole", .AutoSize = True}
-        pnlpgBody.Controls.Add(Me.btnBArmReset)
-        grp.Controls.Add(pnlpgBody)
+        AddGroupRow(grp, Me.chkBKickPleat)
+        Me.btnFArmReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnFArmReset", .Text = "Reset front armhole"}
+        AddGroupRow(grp, Me.btnFArmReset)
+        Me.btnBArmReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnBArmReset", .Text = "Reset back armhole"}
+        AddGroupRow(grp, Me.btnBArmReset)
         flow.Controls.Add(grp)
 
         'Yokes page
@@ -396,23 +381,19 @@ Partial Class frmStyle
         Me.tabStyle.TabPages.Add(Me.pgYokes)
         flow.Controls.Add(AddOptionGroup("YokeSeamBtns"))
         flow.Controls.Add(AddOptionGroup("YokeStyleBtns"))
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        tbl = New TableLayoutPanel With {.ColumnCount = 2, .AutoSize = True, .Dock = DockStyle.Fill}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings"}
         Me.cmbFYokeDepth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbFYokeDepth", .Width = 90}
-        AddSettingRow(tbl, "Front yoke depth", Me.cmbFYokeDepth)
+        AddSettingRow(grp, "Front yoke depth", Me.cmbFYokeDepth)
         Me.cmbBYokeDepth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbBYokeDepth", .Width = 90}
-        AddSettingRow(tbl, "Back yoke depth", Me.cmbBYokeDepth)
-        grp.Controls.Add(tbl)
+        AddSettingRow(grp, "Back yoke depth", Me.cmbBYokeDepth)
         flow.Controls.Add(grp)
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        Dim pnlpgYokes As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .Dock = DockStyle.Fill}
-        Me.chkFYoke = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkFYoke", .AutoSize = True}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options"}
+        Me.chkFYoke = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkFYoke" }
         Me.chkFYoke.Properties.Caption = "Front yoke"
-        pnlpgYokes.Controls.Add(Me.chkFYoke)
-        Me.chkBYoke = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkBYoke", .AutoSize = True}
+        AddGroupRow(grp, Me.chkFYoke)
+        Me.chkBYoke = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkBYoke" }
         Me.chkBYoke.Properties.Caption = "Back yoke"
-        pnlpgYokes.Controls.Add(Me.chkBYoke)
-        grp.Controls.Add(pnlpgYokes)
+        AddGroupRow(grp, Me.chkBYoke)
         flow.Controls.Add(grp)
 
         'Sleeves page
@@ -427,45 +408,41 @@ Partial Class frmStyle
         flow.Controls.Add(AddOptionGroup("SleeveCuffBtns"))
         flow.Controls.Add(AddOptionGroup("SleevePlacketBtns"))
         flow.Controls.Add(AddOptionGroup("SleeveRaglanBtns"))
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        tbl = New TableLayoutPanel With {.ColumnCount = 2, .AutoSize = True, .Dock = DockStyle.Fill}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings"}
         Me.cmbSleeveLength = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSleeveLength", .Width = 90}
-        AddSettingRow(tbl, "Sleeve length", Me.cmbSleeveLength)
+        AddSettingRow(grp, "Sleeve length", Me.cmbSleeveLength)
         Me.cmbSleeveHemCir = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSleeveHemCir", .Width = 90}
-        AddSettingRow(tbl, "Sleeve hem circumference", Me.cmbSleeveHemCir)
+        AddSettingRow(grp, "Sleeve hem circumference", Me.cmbSleeveHemCir)
         Me.cmbSleeveHemWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSleeveHemWidth", .Width = 90}
-        AddSettingRow(tbl, "Sleeve hem width", Me.cmbSleeveHemWidth)
+        AddSettingRow(grp, "Sleeve hem width", Me.cmbSleeveHemWidth)
         Me.cmbSleeveCapHeight = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSleeveCapHeight", .Width = 90}
-        AddSettingRow(tbl, "Cap height", Me.cmbSleeveCapHeight)
+        AddSettingRow(grp, "Cap height", Me.cmbSleeveCapHeight)
         Me.cmbSleeveFlare = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSleeveFlare", .Width = 90}
-        AddSettingRow(tbl, "Sleeve flare", Me.cmbSleeveFlare)
+        AddSettingRow(grp, "Sleeve flare", Me.cmbSleeveFlare)
         Me.cmbSleevePleatWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSleevePleatWidth", .Width = 90}
-        AddSettingRow(tbl, "Sleeve pleat width", Me.cmbSleevePleatWidth)
+        AddSettingRow(grp, "Sleeve pleat width", Me.cmbSleevePleatWidth)
         Me.cmbSleeveElbowDepth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSleeveElbowDepth", .Width = 90}
-        AddSettingRow(tbl, "Elbow depth", Me.cmbSleeveElbowDepth)
+        AddSettingRow(grp, "Elbow depth", Me.cmbSleeveElbowDepth)
         Me.cmbSleeveElbowCirc = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSleeveElbowCirc", .Width = 90}
-        AddSettingRow(tbl, "Elbow circumference", Me.cmbSleeveElbowCirc)
+        AddSettingRow(grp, "Elbow circumference", Me.cmbSleeveElbowCirc)
         Me.cmbSleeveCuffWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSleeveCuffWidth", .Width = 90}
-        AddSettingRow(tbl, "Cuff width", Me.cmbSleeveCuffWidth)
+        AddSettingRow(grp, "Cuff width", Me.cmbSleeveCuffWidth)
         Me.cmbSleeveCuffLength = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbSleeveCuffLength", .Width = 90}
-        AddSettingRow(tbl, "Cuff length", Me.cmbSleeveCuffLength)
-        grp.Controls.Add(tbl)
+        AddSettingRow(grp, "Cuff length", Me.cmbSleeveCuffLength)
         flow.Controls.Add(grp)
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        Dim pnlpgSleeves As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .Dock = DockStyle.Fill}
-        Me.chkDetachableSleeve = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkDetachableSleeve", .AutoSize = True}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options"}
+        Me.chkDetachableSleeve = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkDetachableSleeve" }
         Me.chkDetachableSleeve.Properties.Caption = "Detachable sleeve"
-        pnlpgSleeves.Controls.Add(Me.chkDetachableSleeve)
-        Me.chkSleeveGusset = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkSleeveGusset", .AutoSize = True}
+        AddGroupRow(grp, Me.chkDetachableSleeve)
+        Me.chkSleeveGusset = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkSleeveGusset" }
         Me.chkSleeveGusset.Properties.Caption = "Sleeve gusset"
-        pnlpgSleeves.Controls.Add(Me.chkSleeveGusset)
-        Me.cmdCapUp = New DevExpress.XtraEditors.SimpleButton With {.Name = "cmdCapUp", .Text = "Cap up", .AutoSize = True}
-        pnlpgSleeves.Controls.Add(Me.cmdCapUp)
-        Me.cmdCapDown = New DevExpress.XtraEditors.SimpleButton With {.Name = "cmdCapDown", .Text = "Cap down", .AutoSize = True}
-        pnlpgSleeves.Controls.Add(Me.cmdCapDown)
-        Me.cmdCapReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "cmdCapReset", .Text = "Reset cap", .AutoSize = True}
-        pnlpgSleeves.Controls.Add(Me.cmdCapReset)
-        grp.Controls.Add(pnlpgSleeves)
+        AddGroupRow(grp, Me.chkSleeveGusset)
+        Me.cmdCapUp = New DevExpress.XtraEditors.SimpleButton With {.Name = "cmdCapUp", .Text = "Cap up"}
+        AddGroupRow(grp, Me.cmdCapUp)
+        Me.cmdCapDown = New DevExpress.XtraEditors.SimpleButton With {.Name = "cmdCapDown", .Text = "Cap down"}
+        AddGroupRow(grp, Me.cmdCapDown)
+        Me.cmdCapReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "cmdCapReset", .Text = "Reset cap"}
+        AddGroupRow(grp, Me.cmdCapReset)
         flow.Controls.Add(grp)
 
         'Pants page
@@ -475,48 +452,44 @@ Partial Class frmStyle
         Me.tabStyle.TabPages.Add(Me.pgPants)
         flow.Controls.Add(AddOptionGroup("PantLegStyleBtns"))
         flow.Controls.Add(AddOptionGroup("BikiniStyleBtns"))
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        tbl = New TableLayoutPanel With {.ColumnCount = 2, .AutoSize = True, .Dock = DockStyle.Fill}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings"}
         Me.cmbCrotchEase = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbCrotchEase", .Width = 90}
-        AddSettingRow(tbl, "Crotch ease", Me.cmbCrotchEase)
+        AddSettingRow(grp, "Crotch ease", Me.cmbCrotchEase)
         Me.cmbCrotchWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbCrotchWidth", .Width = 90}
-        AddSettingRow(tbl, "Crotch width", Me.cmbCrotchWidth)
+        AddSettingRow(grp, "Crotch width", Me.cmbCrotchWidth)
         Me.cmbFCrotchExt = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbFCrotchExt", .Width = 90}
-        AddSettingRow(tbl, "Front crotch extension", Me.cmbFCrotchExt)
+        AddSettingRow(grp, "Front crotch extension", Me.cmbFCrotchExt)
         Me.cmbBCrotchExt = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbBCrotchExt", .Width = 90}
-        AddSettingRow(tbl, "Back crotch extension", Me.cmbBCrotchExt)
+        AddSettingRow(grp, "Back crotch extension", Me.cmbBCrotchExt)
         Me.cmbHipDepth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbHipDepth", .Width = 90}
-        AddSettingRow(tbl, "Hip depth", Me.cmbHipDepth)
+        AddSettingRow(grp, "Hip depth", Me.cmbHipDepth)
         Me.cmbHipShape = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbHipShape", .Width = 90}
-        AddSettingRow(tbl, "Hip shape", Me.cmbHipShape)
+        AddSettingRow(grp, "Hip shape", Me.cmbHipShape)
         Me.cmbKneeDepth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbKneeDepth", .Width = 90}
-        AddSettingRow(tbl, "Knee depth", Me.cmbKneeDepth)
+        AddSettingRow(grp, "Knee depth", Me.cmbKneeDepth)
         Me.cmbKneeWidth = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbKneeWidth", .Width = 90}
-        AddSettingRow(tbl, "Knee width", Me.cmbKneeWidth)
+        AddSettingRow(grp, "Knee width", Me.cmbKneeWidth)
         Me.cmbHemCir = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbHemCir", .Width = 90}
-        AddSettingRow(tbl, "Hem circumference", Me.cmbHemCir)
+        AddSettingRow(grp, "Hem circumference", Me.cmbHemCir)
         Me.cmbPantHemMove = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "cmbPantHemMove", .Width = 90}
-        AddSettingRow(tbl, "Pant hem move", Me.cmbPantHemMove)
+        AddSettingRow(grp, "Pant hem move", Me.cmbPantHemMove)
         Me.seFPantUpDown = New DevExpress.XtraEditors.SpinEdit With {.Name = "seFPantUpDown", .Width = 90}
-        AddSettingRow(tbl, "Front crotch up/down", Me.seFPantUpDown)
+        AddSettingRow(grp, "Front crotch up/down", Me.seFPantUpDown)
         Me.seFPantLeftRight = New DevExpress.XtraEditors.SpinEdit With {.Name = "seFPantLeftRight", .Width = 90}
-        AddSettingRow(tbl, "Front crotch left/right", Me.seFPantLeftRight)
+        AddSettingRow(grp, "Front crotch left/right", Me.seFPantLeftRight)
         Me.seBPantUpDown = New DevExpress.XtraEditors.SpinEdit With {.Name = "seBPantUpDown", .Width = 90}
-        AddSettingRow(tbl, "Back crotch up/down", Me.seBPantUpDown)
+        AddSettingRow(grp, "Back crotch up/down", Me.seBPantUpDown)
         Me.seBPantLeftRight = New DevExpress.XtraEditors.SpinEdit With {.Name = "seBPantLeftRight", .Width = 90}
-        AddSettingRow(tbl, "Back crotch left/right", Me.seBPantLeftRight)
-        grp.Controls.Add(tbl)
+        AddSettingRow(grp, "Back crotch left/right", Me.seBPantLeftRight)
         flow.Controls.Add(grp)
-        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options", .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        Dim pnlpgPants As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .Dock = DockStyle.Fill}
-        Me.chkPantGusset = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkPantGusset", .AutoSize = True}
+        grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Options"}
+        Me.chkPantGusset = New DevExpress.XtraEditors.CheckEdit With {.Name = "chkPantGusset" }
         Me.chkPantGusset.Properties.Caption = "Pant gusset"
-        pnlpgPants.Controls.Add(Me.chkPantGusset)
-        Me.btnFPantReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnFPantReset", .Text = "Reset front crotch", .AutoSize = True}
-        pnlpgPants.Controls.Add(Me.btnFPantReset)
-        Me.btnBPantReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnBPantReset", .Text = "Reset back crotch", .AutoSize = True}
-        pnlpgPants.Controls.Add(Me.btnBPantReset)
-        grp.Controls.Add(pnlpgPants)
+        AddGroupRow(grp, Me.chkPantGusset)
+        Me.btnFPantReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnFPantReset", .Text = "Reset front crotch"}
+        AddGroupRow(grp, Me.btnFPantReset)
+        Me.btnBPantReset = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnBPantReset", .Text = "Reset back crotch"}
+        AddGroupRow(grp, Me.btnBPantReset)
         flow.Controls.Add(grp)
 
         Me.Controls.Add(Me.tabStyle)
@@ -524,33 +497,46 @@ Partial Class frmStyle
         Me.ResumeLayout(False)
     End Sub
 
-    ''' <summary>A captioned group of radio-style CheckEdits, one per option the group has.</summary>
+    ''' <summary>A captioned group of radio-style CheckEdits, one per option the group has, in columns of 12.</summary>
     Private Function AddOptionGroup(ByVal sGroup As String) As Control
         Dim iGroup As Integer = Array.IndexOf(OptionGroupNames, sGroup)
-        Dim grp As New DevExpress.XtraEditors.GroupControl With {.Name = "grp" & sGroup, .Text = OptionGroupTitle(sGroup),
-                                                             .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-        Dim pnl As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .Dock = DockStyle.Fill,
-                                             .MaximumSize = New Size(0, 330), .WrapContents = True}
+        Dim grp As New DevExpress.XtraEditors.GroupControl With {.Name = "grp" & sGroup, .Text = OptionGroupTitle(sGroup)}
         Dim buttons As New OptionButtonArray()
         Dim captions() As String = OptionCaptions(sGroup)
+        Dim n As Integer = 0
         For i As Integer = 0 To captions.Length - 1
             If captions(i) Is Nothing Then Continue For
-            Dim btn As New DevExpress.XtraEditors.CheckEdit With {.Name = sGroup & "_" & i, .AutoSize = True, .Tag = i}
+            Dim btn As New DevExpress.XtraEditors.CheckEdit With {.Name = sGroup & "_" & i, .Tag = i,
+                .Location = New Point(8 + (n \ 12) * 170, 20 + (n Mod 12) * 23), .Size = New Size(165, 22)}
             btn.Properties.Caption = captions(i)
             btn.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
             btn.Properties.RadioGroupIndex = iGroup
             buttons.SetButton(i, btn)
-            pnl.Controls.Add(btn)
+            grp.Controls.Add(btn)
+            n += 1
         Next
+        grp.Size = New Size(16 + ((n + 11) \ 12) * 170, 28 + Math.Min(n, 12) * 23)
         OptionGroups(sGroup) = buttons
-        grp.Controls.Add(pnl)
         Return grp
     End Function
 
-    ''' <summary>One row of a settings table: a caption and its control.</summary>
-    Private Sub AddSettingRow(ByVal tbl As TableLayoutPanel, ByVal sCaption As String, ByVal ctl As Control)
-        tbl.Controls.Add(New DevExpress.XtraEditors.LabelControl With {.Text = sCaption, .AutoSize = True, .Margin = New Padding(3, 6, 3, 3)})
-        tbl.Controls.Add(ctl)
+    ''' <summary>One row of a settings group: a caption and its box.</summary>
+    Private Sub AddSettingRow(ByVal grp As Control, ByVal sCaption As String, ByVal ctl As Control)
+        Dim y As Integer = 22 + (grp.Controls.Count \ 2) * 26
+        grp.Controls.Add(New DevExpress.XtraEditors.LabelControl With {.Text = sCaption, .Location = New Point(8, y + 3), .Size = New Size(170, 20)})
+        ctl.Location = New Point(180, y)
+        ctl.Width = 90
+        grp.Controls.Add(ctl)
+        grp.Size = New Size(280, y + 34)
+    End Sub
+
+    ''' <summary>One row of an options group: a check box or a button.</summary>
+    Private Sub AddGroupRow(ByVal grp As Control, ByVal ctl As Control)
+        Dim y As Integer = 20 + grp.Controls.Count * 28
+        ctl.Location = New Point(8, y)
+        ctl.Size = New Size(190, 24)
+        grp.Controls.Add(ctl)
+        grp.Size = New Size(206, y + 34)
     End Sub
 
 End Class

@@ -125,7 +125,6 @@ Partial Module modDrawings
                                     PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case 2
                                     'No Symbol for This Yet
-                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case 3
                                     SymbolName = "ZipFormalVestShawl"
                                     PlaceDrawingSymbolBP(SymbolName, dpP0)

@@ -279,10 +279,13 @@ Module modStyleHelpers
         End Try
     End Sub
 
-    ''' <summary>The pant length box (the pant length options have no buttons on the screen).</summary>
+    ''' <summary>
+    ''' The pant lengths (PantLenOption 1-5 of the sketches) have no buttons on the screen; switched
+    ''' off, a style has no pant leg length (0), unless it is loading.
+    ''' </summary>
     Friend Sub EnablePantLengths(ByVal bEnabled As Boolean)
         Try
-            cmbLength.Enabled = bEnabled
+            If Not bEnabled And Not gbLoadStyle Then udtStyle.PantLenOption = 0
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try
@@ -299,11 +302,15 @@ Module modStyleHelpers
         End Try
     End Sub
 
-    ''' <summary>The pant hemline: the hem circumference and hem move boxes.</summary>
+    ''' <summary>
+    ''' The pant hemline: the hem circumference and hem move boxes; switched off (not loading) the
+    ''' hemline goes back to 0, none (the hemlines have no buttons on the screen).
+    ''' </summary>
     Friend Sub EnablePantsHemlines(ByVal bEnabled As Boolean)
         Try
             cmbHemCir.Enabled = bEnabled
             cmbPantHemMove.Enabled = bEnabled
+            If Not bEnabled And Not gbLoadStyle Then udtStyle.PantsHemline = 0
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try

@@ -131,8 +131,13 @@ Module modStyleSetup
             EnablePantsLegStyle(bPants)
             EnablePantsHemlines(bPants)
             EnablePantsCrotchCut(bPants)
-            EnablePantLengths(True)
+            EnablePantLengths(bPants)
             chkPantGusset.Enabled = bPants
+            For Each c As Control In New Control() {cmbCrotchEase, cmbCrotchWidth, cmbHipShape, cmbKneeDepth, cmbKneeWidth}
+                c.Enabled = bPants
+            Next
+
+            If Not gbLoadStyle Then SetFirstChoices()
 
             If IsUpperGarment() Or giGarmentType = GarmentSloper Then
                 EnableUpperStyleSettings()
@@ -184,6 +189,33 @@ Module modStyleSetup
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A new style starts each group the Reset routines do not cover at the choice the routines fall
+    ''' back to: hem shape 1 "Straight", hem treatment 0 "None", sleeve length 4 "Wrist", cuff 0,
+    ''' placket 0, sleeve hem 1 "Straight", underarm seam 1 "Tapered", no torso darts, centre back
+    ''' 1 "Straight", notch shape 1 "Straight", lapel 1 "Traditional", lining 1 "Facings Only".
+    ''' </summary>
+    Friend Sub SetFirstChoices()
+        Try
+            udtStyle.HemShape = 1 : udtStyleText.HemShape = OptionCaption("HemShapeBtns", 1) : CheckOption(HemShapeBtns, 1)
+            udtStyle.HemlineTreatment = 0 : udtStyleText.HemlineTreatment = OptionCaption("HemBtns", 0) : CheckOption(HemBtns, 0)
+            udtStyle.SleeveLenOption = 4 : udtStyleText.SleeveLenOption = OptionCaption("SleeveLengthBtns", 4) : CheckOption(SleeveLengthBtns, 4)
+            udtSetting.SleeveLength = udtDefault.SleeveWristLen
+            udtStyle.SleeveCuff = 0 : udtStyleText.SleeveCuff = OptionCaption("SleeveCuffBtns", 0) : CheckOption(SleeveCuffBtns, 0)
+            udtStyle.SleevePlacket = 0 : udtStyleText.SleevePlacket = OptionCaption("SleevePlacketBtns", 0) : CheckOption(SleevePlacketBtns, 0)
+            udtStyle.SleeveHemShape = 1 : udtStyleText.SleeveHemShape = OptionCaption("SleeveHemShapeBtns", 1) : CheckOption(SleeveHemShapeBtns, 1)
+            udtStyle.SleeveSeam = 1 : udtStyleText.SleeveSeam = OptionCaption("SleeveSeamBtns", 1) : CheckOption(SleeveSeamBtns, 1)
+            udtStyle.NumFTorsoDarts = 0 : udtStyleText.NumFTorsoDarts = OptionCaption("FTorsoDartBtns", 0) : CheckOption(FTorsoDartBtns, 0)
+            udtStyle.NumBTorsoDarts = 0 : udtStyleText.NumBTorsoDarts = OptionCaption("BTorsoDartBtns", 0) : CheckOption(BTorsoDartBtns, 0)
+            udtStyle.CbBackStyle = 1 : udtStyleText.CbBackStyle = OptionCaption("CbStyleBtns", 1) : CheckOption(CbStyleBtns, 1)
+            udtStyle.NotchShape = 1 : udtStyleText.NotchShape = OptionCaption("CollarNotchBtns", 1) : CheckOption(CollarNotchBtns, 1)
+            udtStyle.LapelStyle = 1 : udtStyleText.LapelStyle = OptionCaption("LapelBtns", 1) : CheckOption(LapelBtns, 1)
+            udtStyle.Lining = 1 : udtStyleText.Lining = OptionCaption("LiningBtns", 1) : CheckOption(LiningBtns, 1)
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
     ''' <summary>The screen as it starts: every option and box on, except the groups only some styles use.</summary>
     Friend Sub EnableAllOptions()
         Try
@@ -196,6 +228,9 @@ Module modStyleSetup
             For Each c As Control In AllSettingControls()
                 c.Enabled = True
             Next
+            'EnableUpperStyleSettings turns these on for every garment type but 1
+            cmbFacings.Enabled = False
+            cmbHemWidth.Enabled = False
             For Each sGroup As String In {"KimonoStyleBtns", "BikiniStyleBtns", "PeplumBtns"}
                 Dim group As OptionButtonArray = GetOptionGroup(sGroup)
                 For i As Integer = 0 To group.Count - 1

@@ -279,10 +279,11 @@ Module Settings
 
         udtGlobal.formMainSize = New Size(udtGlobal.formMainWidth, udtGlobal.formMainHeight)
         udtGlobal.formMainPt = New Point(udtGlobal.formMainX, udtGlobal.formMainY)
-        ' Docker, text and tape-measure points get no default, so zero stays zero.
+        ' Docker, text, tape-measure and help points get no default, so zero stays zero.
         udtGlobal.formDockerPt = New Point(udtGlobal.formDockerX, udtGlobal.formDockerY)
         udtGlobal.formTextPt = New Point(udtGlobal.formTextX, udtGlobal.formTextY)
         udtGlobal.formTapeMeasPt = New Point(udtGlobal.formTapeMeasX, udtGlobal.formTapeMeasY)
+        udtGlobal.formHelpPt = New Point(udtGlobal.formHelpX, udtGlobal.formHelpY)
 
         ' A negative width is raised to 0; Layer is not read from the database, so 0 becomes 14.
         If Obj.Width < 0 Then Obj.Width = 0

@@ -156,7 +156,6 @@ Public Class frmDockerOB
                 gActiveCAD.InsertSymbol(cboYP.Text, gdpP0.X + k * dOffset, gdpP0.Y)
             Next
             gActiveCAD.RedrawTool()
-            gbDrawingHasChanged = True
 
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)

@@ -30,10 +30,7 @@ Public Class frmHelp
             gbShowHelp = True
             LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
 
-            ' LoadPDSSettings reads formHelpX/Y but builds no point from them; UpdatePDSSettings
-            ' saves formHelpPt, so the point is built here. A window never placed (0, 0) stays
-            ' centred.
-            udtGlobal.formHelpPt = New Point(udtGlobal.formHelpX, udtGlobal.formHelpY)
+            ' A window never placed (0, 0) stays centred.
             If udtGlobal.formHelpWidth > 0 AndAlso udtGlobal.formHelpHeight > 0 Then
                 Me.Size = New Size(udtGlobal.formHelpWidth, udtGlobal.formHelpHeight)
             End If

@@ -661,8 +661,8 @@ Module modDockerEvents
             If System.IO.File.Exists(gsSystemPath & "\Patterns\Symbols\" & sSymName & ".sym") Then
                 sMsg = "Symbol already exists. Overwrite existing symbol?"
                 iResponse = CustomBox(sMsg, 2)
-                ' Only Cancel stops the save. Any other answer overwrites the existing file.
-                If iResponse = vbCancel Then
+                ' Only Yes (2) overwrites the existing file; any other answer stops the save.
+                If iResponse <> 2 Then
                     Return
                 End If
             End If
@@ -1557,7 +1557,7 @@ Module modDockerEvents
             'SET BACK TO ORIGINAL SETTINGS
             gActiveCAD.SetLayer(-1, Obj.Layer)
             gActiveCAD.SetColor(-1, Obj.Color)
-            gActiveCAD.SetLineWidth(-1, Obj.Width)
+            gActiveCAD.SetLineWidth(-1, Obj.Width + 1)
             gActiveCAD.SetLineType(-1, Obj.Style)
 
             ' Apply is disabled after drawing, so the same notch is not added twice by a second
