@@ -13,6 +13,7 @@ Partial Class frmStyle
         Try
             gbStyleScreenBusy = True
             ConnectStyleControls(Me)
+            gStyleChanged = AddressOf RedrawStyleSketches
 
             For Each group As OptionButtonArray In OptionGroups.Values
                 For i As Integer = 0 To group.Count - 1

@@ -91,7 +91,8 @@ Module modSketches
     ''' sketch reads as the list of the parts the style is made of.
     ''' </summary>
     Private Sub MakePlaceholderSymbol(ByVal cad As CADEngine.NET.CADControl, ByVal sName As String, ByVal dpPt As Point2d)
-        Const dWidth As Double = 3, dHeight As Double = 0.4, dStep As Double = 0.5
+        Const dHeight As Double = 0.4, dStep As Double = 0.5
+        Dim dWidth As Double = 0.2 + 0.2 * sName.Length
         Dim x0 As Double = dpPt.X
         Dim y0 As Double = dpPt.Y - cad.GetSymbolDefinitionCount() * dStep
         Dim lHandles As New List(Of Long) From {

@@ -1395,16 +1395,26 @@ Namespace CADEngine.NET
                     If en.Selected Then pen.DashStyle = DashStyle.Dash
                     For Each part In parts
                         If en.Kind = KText AndAlso en.Text <> "" Then
-                            Using f As New Font(FontFamily.GenericSansSerif, CSng(Math.Max(1, en.TextHeight * s)), GraphicsUnit.Pixel), br As New SolidBrush(en.Color)
-                                Dim q = Pt(part(0))
-                                g.DrawString(en.Text, f, br, q.X, q.Y - f.Height)
-                            End Using
+                            DrawText(g, en, Pt(part(0)), s)
                         ElseIf part.Count > 1 Then
                             g.DrawLines(pen, part.Select(Pt).ToArray())
                         End If
                     Next
                 End Using
+                ' The texts of a symbol's definition, at the insert.
+                Dim d = If(en.Kind = KBlock AndAlso en.Pts.Count > 0, FindDef(en.SymName), Nothing)
+                If d IsNot Nothing Then
+                    For Each c In d.Ents.Where(Function(x) x.Kind = KText AndAlso Not x.Erased AndAlso x.Pts.Count > 0 AndAlso x.Text <> "")
+                        DrawText(g, c, Pt(New XY(c.Pts(0).X + en.Pts(0).X, c.Pts(0).Y + en.Pts(0).Y)), s)
+                    Next
+                End If
             Next
+        End Sub
+
+        Private Sub DrawText(g As Graphics, en As Entity, q As PointF, s As Double)
+            Using f As New Font(FontFamily.GenericSansSerif, CSng(Math.Max(1, en.TextHeight * s)), GraphicsUnit.Pixel), br As New SolidBrush(en.Color)
+                g.DrawString(en.Text, f, br, q.X, q.Y - f.Height)
+            End Using
         End Sub
 
         '---- colour codes (AutoCAD colour index) ----
