@@ -94,4 +94,20 @@ Partial Class frmStyle
         ApplyToolButton(DirectCast(sender, Control).Name)
     End Sub
 
+#Region "Draft command (issue 12)"
+
+    ''' <summary>Draft: drafts the style's neckline facings and yokes into the drawing window (modDraftStyle).</summary>
+    Friend WithEvents btnDraft As DevExpress.XtraEditors.SimpleButton
+
+    Private Sub AddDraftButton(sender As Object, e As EventArgs) Handles MyBase.Load
+        btnDraft = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnDraft", .Text = "Draft", .Margin = New Padding(12, 3, 3, 3)}
+        pnlTop.Controls.Add(btnDraft)
+    End Sub
+
+    Private Sub btnDraft_Click(sender As Object, e As EventArgs) Handles btnDraft.Click
+        DraftStyle()
+    End Sub
+
+#End Region
+
 End Class

@@ -23,7 +23,7 @@ Module modDraftStyle
     ''' </summary>
     Friend Function LoadMeasurements(ByVal sFile As String) As Boolean
         Try
-            Dim boxed As Object = udtMeas
+            Dim boxed As ValueType = udtMeas  'a ValueType, so SetValue changes this box and not a copy
             For Each sLine As String In File.ReadAllLines(sFile)
                 sLine = sLine.Trim()
                 If sLine = "" OrElse sLine.StartsWith("#") Then Continue For

@@ -256,7 +256,6 @@ Module modNecklineFacings
 
 			' finish drawing neckline facing
 			Call DrawFacingFrontShoulderLine(CfNeckPt, CbNeckPt)
-			Call DrawUpperOutsideEdge(CfNeckPt, CbNeckPt)
 			Call DrawLowerOutsideEdge(CfNeckPt, CbNeckPt, FinLength - udtSetting.CfExtension, BackFinLength - udtSetting.CbExtension)
 
 			' add haem allowance

@@ -222,4 +222,12 @@ Module modDrawingTools
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The midpoint of dp0 and dp1.
+    ''' </summary>
+    Friend Sub LocateMid(ByVal dp0 As Point2d, ByVal dp1 As Point2d, ByRef dpOut As Point2d)
+        dpOut.X = (dp0.X + dp1.X) / 2
+        dpOut.Y = (dp0.Y + dp1.Y) / 2
+    End Sub
+
 End Module
