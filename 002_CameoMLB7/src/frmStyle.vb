@@ -12,6 +12,7 @@ Partial Class frmStyle
     Private Sub frmStyle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             gbStyleScreenBusy = True
+            If udtMeas.ChestCir = 0 Then LoadMeasurements(MeasurementsPath())
             ConnectStyleControls(Me)
             gStyleChanged = AddressOf RedrawStyleSketches
 
