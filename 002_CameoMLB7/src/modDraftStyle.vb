@@ -19,8 +19,7 @@ Module modDraftStyle
     ''' <summary>
     ''' Reads a measurement set into udtMeas: one "Field,Value" a line, the field named as in
     ''' Measures (inches), or Sideseam for gdSideseam; blank lines and lines starting with # are
-    ''' skipped. False when the file
-    ''' cannot be read.
+    ''' skipped. False when the file cannot be read.
     ''' </summary>
     Friend Function LoadMeasurements(ByVal sFile As String) As Boolean
         Try
