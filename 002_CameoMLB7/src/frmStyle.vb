@@ -13,6 +13,8 @@ Partial Class frmStyle
         Try
             gbStyleScreenBusy = True
             If udtMeas.ChestCir = 0 Then LoadMeasurements(MeasurementsPath())
+            'the style's seam allowance starts as the program's (PDSSettings.SeamAll)
+            If udtSetting.SeamAll = 0 Then udtSetting.SeamAll = udtGlobal.SeamAll
             ConnectStyleControls(Me)
             gStyleChanged = AddressOf RedrawStyleSketches
 
