@@ -292,19 +292,10 @@ Module modDraftingTools
     End Sub
 
     ''' <summary>Closure 12 (diagonal): the edge straight from the centre-front neck point across to
-    ''' the extension at the hem.</summary>
+    ''' the extension at the hem, drawn as the surplice edge is.</summary>
     Friend Sub DrawDiagonalClosure(ByVal FExtension As Double, ByVal CfNeckPt As Point2d, ByVal CfHem As Point2d,
                                    ByVal HemAllowance As Double, ByVal iLayer As Integer, ByVal colour As Color)
-        Dim dpEnd As Point2d
-        Try
-            SelectLayer(iLayer, colour)
-            dpEnd.X = CfHem.X + FExtension
-            dpEnd.Y = CfHem.Y
-            AddLineBP(CfNeckPt, dpEnd)
-            MarkHemAllowance(dpEnd, CfNeckPt.Y - udtSetting.FacingWidth, HemAllowance)
-        Catch ex As Exception
-            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
-        End Try
+        DrawSurpliceClosure(FExtension, CfNeckPt, CfHem, HemAllowance, iLayer, colour)
     End Sub
 
     ''' <summary>Back closure 0: the centre-back edge (a fold) from the neck to CbHem, on the current layer.</summary>
