@@ -309,11 +309,7 @@ Module modDraftingTools
 
     ''' <summary>Back closures 1, 2 (zipper): the centre-back edge (the zipper seam) from the neck to CbHem.</summary>
     Friend Sub DrawBackZipperClosure(ByVal BExtension As Double, ByVal CbNeckPt As Point2d, ByVal B1 As Point2d, ByVal CbHem As Point2d, ByVal HemAllowance As Double)
-        Try
-            DrawCentreEdge(CbNeckPt.X - BExtension, CbNeckPt, CbHem, CbNeckPt.Y - udtSetting.FacingWidth, HemAllowance)
-        Catch ex As Exception
-            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
-        End Try
+        DrawBackNoClosure(BExtension, CbNeckPt, B1, CbHem, HemAllowance)
     End Sub
 
     ''' <summary>Back closure 4 (overlap): the edge out at the extension and the centre-back line marked.</summary>
