@@ -93,11 +93,11 @@ Public Class DockerOBTests
         f.cboYP.EditValue = "Button"
         f.txtYPCopies.Text = "3"
         f.txtYPOffset.Text = "2"
-        gdpP0 = New Point2d With {.X = 1, .Y = 1}
         f.cmdYPApply.PerformClick()
+        ClickAt(1, 1)
 
         Dim placed As List(Of Long) = Inserts()
-        Assert.Equal({1.0F, 3.0F, 5.0F}, placed.Select(Function(h) Pt(h).X))
+        Assert.Equal({1.0, 3.0, 5.0}, placed.Select(Function(h) Math.Round(Pt(h).X, 1)))
         Assert.All(placed, Sub(h) Assert.Equal("Button", gActiveCAD.GetSymbolName(h)))
     End Sub
 

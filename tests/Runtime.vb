@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>
 ''' Gives each test its own copy of the program's runtime folder, as the build ships it.
@@ -54,6 +55,21 @@ Friend Module Runtime
         End While
         Return found
     End Function
+
+    ''' <summary>
+    ''' A left click at the drawing point (x, y), where the engine paints it in the current view.
+    ''' </summary>
+    Friend Sub ClickAt(ByVal x As Double, ByVal y As Double)
+        Dim x0, y0, x1, y1 As Double
+        If gActiveCAD.ClientSize.Width < 200 Then gActiveCAD.Size = New Size(800, 600)
+        gActiveCAD.GetCurrentZoom(x0, y0, x1, y1)
+        Dim w As Integer = gActiveCAD.ClientSize.Width, h As Integer = gActiveCAD.ClientSize.Height
+        Dim s As Double = 0.95 * Math.Min(w / Math.Max(x1 - x0, 0.000001), h / Math.Max(y1 - y0, 0.000001))
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, CInt(w / 2 + (x - (x0 + x1) / 2) * s), CInt(h / 2 - (y - (y0 + y1) / 2) * s), 0)
+        For Each sName As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(CADEngine.NET.CADControl).GetMethod(sName, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(gActiveCAD, {e})
+        Next
+    End Sub
 
     ''' <summary>
     ''' Runs one statement on the test's database.

@@ -130,12 +130,11 @@ Public Class frmDockerOB
     End Sub
 
     ''' <summary>
-    ''' Loads the symbol and starts its placing tool; the stand-in has no clicks, so the copies are
-    ''' placed at once at gdpP0.
+    ''' Loads the symbol and starts its placing tool; each click in the drawing places the copies
+    ''' there (frmPatterns).
     ''' </summary>
     Private Sub cmdYPApply_Click(sender As Object, e As EventArgs) Handles cmdYPApply.Click
         Call SymbolPlaceEvent()
-        Call PlaceSymbolCopies()
     End Sub
 
     ''' <summary>

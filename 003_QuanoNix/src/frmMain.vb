@@ -26,8 +26,8 @@ Public Class frmMain
                         {eToolNum.SEAMALLOWANCE, eToolNum.OFFSET, eToolNum.COPYOBJECTS, eToolNum.RADIALCOPY, eToolNum.MITRE, eToolNum.ROUNDING, eToolNum.SPECIFICATION, eToolNum.SEGMENT, eToolNum.LOCATEPOINTS, eToolNum.TEXTCHANGE, eToolNum.SELECTION, eToolNum.PRINTPLOT, eToolNum.SELECTSYMBOL, eToolNum.FILLSYMBOL, eToolNum.GRID, eToolNum.ROTATEANGLE, eToolNum.ROTATEUNITS, eToolNum.SCALE, eToolNum.SQUARELINE, eToolNum.FOLDOUT, eToolNum.SLASHSPREAD, eToolNum.SLASHPIVOT, eToolNum.DARTTRANSFER, eToolNum.MOVEDARTPOINT})
         AddToolCommands(mnuObjects, {"Name Group", "Save Symbol", "Place Symbol", "Notches", "Reference Lines", "Change Properties", "Object Manager", "Size Manager", "Select Similar Layer", "Select Similar Line Type", "Select Similar Width", "Select Similar Kind"},
                         {eToolNum.NAMEGROUP, eToolNum.SAVESYMBOL, eToolNum.SYMBOLPLACE, eToolNum.NOTCHES, eToolNum.REFERENCELINES, eToolNum.CHANGEPROPERTIES, eToolNum.OBJECTMANAGER, eToolNum.SIZEMANAGER, 4000, 4001, 4002, 4004})
-        AddToolCommands(mnuMeasure, {"Measure Distance", "Measure X/Y", "Measure Angle", "Decimal Chart", "Unalign", "Flip Top to Bottom", "Flip Left to Right"},
-                        {eToolNum.MEASURE, eToolNum.MEASUREXY, eToolNum.MEASUREANGLE, eToolNum.DECIMALCHART, toolUnAlign, 2083, 2089})
+        AddToolCommands(mnuMeasure, {"Measure Distance", "Measure X/Y", "Measure Angle", "Decimal Chart", "Align 2 Points", "Align 1 Point", "Unalign", "Flip Top to Bottom", "Flip Left to Right"},
+                        {eToolNum.MEASURE, eToolNum.MEASUREXY, eToolNum.MEASUREANGLE, eToolNum.DECIMALCHART, eToolNum.ALIGN2PT, eToolNum.ALIGN1PT, toolUnAlign, 2083, 2089})
     End Sub
 
     ''' <summary>

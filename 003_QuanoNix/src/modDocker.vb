@@ -148,7 +148,8 @@ Module modDocker
     End Sub
 
     ''' <summary>
-    ''' Starts the tool in glCurrUserTool: a tool with a panel shows it, the others act at once.
+    ''' Starts the tool in glCurrUserTool: a tool with a panel shows it, the others act at once;
+    ''' the tools that take a point or a line from the drawing start the engine's user tool.
     ''' </summary>
     Friend Sub ProcessCommands()
         Try
@@ -160,6 +161,17 @@ Module modDocker
                 Case eToolNum.MEASURE, eToolNum.MEASUREXY, eToolNum.MEASUREANGLE
                     MeasureSelection()
                     ShowDocker()
+                    gActiveCAD.UserTool(1)
+                Case eToolNum.ROTATEANGLE, eToolNum.ROTATEUNITS, eToolNum.SLASHPIVOT, eToolNum.FOLDOUT, eToolNum.SQUARELINE,
+                     eToolNum.LOCATEPOINTS, eToolNum.NOTCHES, eToolNum.SAVESYMBOL, eToolNum.NAMEGROUP
+                    'The panel's tool takes its point and line from a click in the drawing (frmPatterns)
+                    ShowDocker()
+                    gActiveCAD.UserTool(1)
+                Case eToolNum.ALIGN2PT, eToolNum.ALIGN1PT
+                    If CheckForSelected() Then
+                        gActiveCAD.UserTool(1)
+                        lblCmd.Text = "Click the point the selection turns about."
+                    End If
                 Case Else
                     ShowDocker()
             End Select
@@ -206,6 +218,7 @@ Module modDocker
     Friend Sub StartUserTool(ByVal lTool As Long)
         glPrevUserTool = glCurrUserTool
         glCurrUserTool = lTool
+        glClickCount = 0
         ProcessCommands()
     End Sub
 

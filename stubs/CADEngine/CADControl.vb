@@ -82,7 +82,7 @@ Namespace CADEngine.NET
         Private toolId, toolState As Long, toolName As String = ""
         Private selectMode As String = "Object"
         Private chamfer1, chamfer2, filletRadius, radCopySpan As Double
-        Private radCopyCount, toolCopies As Integer, useToolDialogs As Boolean = True, pending As Boolean
+        Private radCopyCount, toolCopies As Integer, useToolDialogs As Boolean = True
         Private offDist As Double, offColor As Color, offLayer, offStyle, offWidth As Integer
         Private saLayer As Integer = 1, saColor As Color = Color.Black, saStyle As Integer, saWidth As Integer = 1
 
@@ -443,9 +443,9 @@ Namespace CADEngine.NET
             If copy Then Reselect(sel, list)
         End Sub
 
-        ' The current view extents: those of the last zoom, else the drawing's (all 0 for an empty drawing).
+        ' The current view extents (ViewBox).
         Public Sub GetCurrentZoom(ByRef x1 As Double, ByRef y1 As Double, ByRef x2 As Double, ByRef y2 As Double)
-            Dim b = If(If(view, Extents(ents.Where(AddressOf Shown))), {0.0, 0.0, 0.0, 0.0})
+            Dim b = ViewBox()
             x1 = b(0) : y1 = b(1) : x2 = b(2) : y2 = b(3)
         End Sub
 
@@ -734,10 +734,10 @@ Namespace CADEngine.NET
             Return res
         End Function
 
-        '---- interactive tools: they record the tool and act at once on the selection with the values set ----
+        '---- interactive tools: they record the tool; copy and radial copy wait for their clicks, the others act at once ----
 
         Private Sub StartTool(id As Long, name As String)
-            toolId = id : toolName = name : toolState = 1 : pending = False
+            toolId = id : toolName = name : toolState = 1
         End Sub
         Public Function GetCurrentToolId() As Long
             Return toolId
@@ -746,7 +746,7 @@ Namespace CADEngine.NET
             Return toolState
         End Function
         Public Sub AbortTool()
-            toolId = 0 : toolName = "" : toolState = 0 : pending = False
+            toolId = 0 : toolName = "" : toolState = 0
         End Sub
         Public Sub AbortOperation()
             AbortTool()
@@ -766,27 +766,25 @@ Namespace CADEngine.NET
         Public Sub SelectWindowTool()
             selectMode = "Window" : StartTool(4, "SelectWindow")
         End Sub
-        ' Copy and radial copy use a copy count once. Without one set before them they wait for the count,
-        ' since the program starts them first and sets their values just after (modDockerEvents CopyObjectsEvent).
+        ' Copy takes its two clicks (from, to) and then makes the copies with the count set.
         Public Sub CopyTool()
             StartTool(10, "Copy")
-            If toolCopies > 0 Then CopySelection() Else pending = True
+            picks.Clear()
         End Sub
         Public Sub SetToolNumCopies(n As Integer)
             toolCopies = n
-            If pending AndAlso toolId = 10 AndAlso n > 0 Then CopySelection()
         End Sub
 
-        ' Copy k of the selection lies k units to the right (no points are picked); the copies become the selection.
-        Private Sub CopySelection()
+        ' Copy k of the selection lies k times from -> to away; the copies become the selection.
+        Private Sub CopySelection(from As XY, [to] As XY)
             Dim sel = Selection(), made As New List(Of Entity)
             For k As Integer = 1 To toolCopies
-                Dim c = sel.Select(AddressOf Clone).ToList(), dx As Double = k
-                MapPoints(c, Function(p) New XY(p.X + dx, p.Y))
+                Dim c = sel.Select(AddressOf Clone).ToList(), dx = k * ([to].X - from.X), dy = k * ([to].Y - from.Y)
+                MapPoints(c, Function(p) New XY(p.X + dx, p.Y + dy))
                 made.AddRange(c)
             Next
             Reselect(sel, made)
-            toolCopies = 0 : pending = False
+            toolCopies = 0 : AbortTool()
         End Sub
         Public Sub SetUseToolDialogs(use As Boolean)
             useToolDialogs = use
@@ -848,29 +846,27 @@ Namespace CADEngine.NET
         Public Sub SetFilletRadius(r As Double)
             filletRadius = r
         End Sub
+        ' Radial copy takes its centre click and then makes the copies with the span and count set.
         Public Sub RadialCopyTool()
             StartTool(13, "RadialCopy")
-            If radCopyCount > 0 Then RadialCopySelection() Else pending = True
         End Sub
         Public Sub SetRadCopySpanAngle(degrees As Double)
             radCopySpan = degrees
-            If pending AndAlso toolId = 13 AndAlso radCopyCount > 0 Then RadialCopySelection()
         End Sub
         Public Sub SetRadCopyNumCopies(n As Integer)
             radCopyCount = n
-            If pending AndAlso toolId = 13 AndAlso n > 0 Then RadialCopySelection()
         End Sub
 
-        ' Copy k is the selection turned k steps about the centre of its extents; n copies share the span
+        ' Copy k is the selection turned k steps about the centre c; n copies share the span
         ' (a full turn n+1 ways, so none lies on the original). The copies become the selection.
-        Private Sub RadialCopySelection()
-            Dim sel = Selection(), b = Extents(sel), n = radCopyCount, made As New List(Of Entity)
-            radCopyCount = 0 : pending = False
-            If b Is Nothing Then Return
+        Private Sub RadialCopySelection(c0 As XY)
+            Dim sel = Selection(), n = radCopyCount, made As New List(Of Entity)
+            radCopyCount = 0 : AbortTool()
+            If n <= 0 Then Return
             Dim stp = If(Math.Abs(radCopySpan) >= 360, radCopySpan / (n + 1), radCopySpan / n) * Math.PI / 180
             For k As Integer = 1 To n
                 Dim c = sel.Select(AddressOf Clone).ToList()
-                MapPoints(c, Rot((b(0) + b(2)) / 2, (b(1) + b(3)) / 2, k * stp))
+                MapPoints(c, Rot(c0.X, c0.Y, k * stp))
                 made.AddRange(c)
             Next
             Reselect(sel, made)
@@ -890,6 +886,101 @@ Namespace CADEngine.NET
         Public Sub UserTool(n As Integer)
             StartTool(1000 + n, "User" & n)
         End Sub
+
+        '---- the mouse: a click is a drawing point and the entity under it ----
+
+        ' Raised for each click while a user tool runs: the drawing point and the entity under it (0 for none).
+        Public Event UserToolClick(x As Double, y As Double, handle As Long)
+
+        Private downAt As Point
+        Private picks As New List(Of XY)
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            downAt = e.Location
+        End Sub
+
+        ' Left button: the selection tools (and no tool) select, copy and radial copy take their picks, a user tool hands the click on.
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            MyBase.OnMouseUp(e)
+            If e.Button <> MouseButtons.Left Then Return
+            Dim q = ToDrawing(e.Location), hit = EntityAt(q, 5 * UnitsPerPixel())
+            If toolId >= 1000 Then
+                RaiseEvent UserToolClick(q.X, q.Y, If(hit Is Nothing, 0, hit.Handle))
+            ElseIf toolId = 10 Then
+                picks.Add(q)
+                If picks.Count = 2 Then CopySelection(picks(0), picks(1))
+            ElseIf toolId = 13 Then
+                RadialCopySelection(q)
+            ElseIf selectMode <> "Object" AndAlso (Math.Abs(e.X - downAt.X) > 4 OrElse Math.Abs(e.Y - downAt.Y) > 4) Then
+                SelectInside(ToDrawing(downAt), q, selectMode = "Crossing")
+            ElseIf hit IsNot Nothing Then
+                hit.Selected = Not hit.Selected
+            End If
+            Invalidate()
+        End Sub
+
+        ' The view painted now: the last zoom, else the drawing's extents (a 10 x 10 square at the origin for an empty drawing).
+        Private Function ViewBox() As Double()
+            Return If(If(view, Extents(ents.Where(AddressOf Shown))), {0.0, 0.0, 10.0, 10.0})
+        End Function
+
+        ' Drawing units per pixel.
+        Private Function UnitsPerPixel() As Double
+            Dim s, mx, my As Double
+            Fit(Math.Max(ClientSize.Width, 1), Math.Max(ClientSize.Height, 1), ViewBox(), s, mx, my)
+            Return 1 / s
+        End Function
+
+        ' The inverse of Render's transform.
+        Private Function ToDrawing(p As Point) As XY
+            Dim s, mx, my As Double
+            Fit(Math.Max(ClientSize.Width, 1), Math.Max(ClientSize.Height, 1), ViewBox(), s, mx, my)
+            Return New XY(mx + (p.X - ClientSize.Width / 2) / s, my - (p.Y - ClientSize.Height / 2) / s)
+        End Function
+
+        ' The shown entity nearest q within tol, Nothing when there is none.
+        Private Function EntityAt(q As XY, tol As Double) As Entity
+            Dim best As Entity = Nothing, bestD = tol
+            For Each en In ents.Where(AddressOf Shown)
+                Dim parts As New List(Of List(Of XY))
+                Outline(en, 0, 0, 0, parts)
+                For Each part In parts
+                    For i As Integer = 0 To part.Count - 1
+                        Dim d = SegDist(q, part(i), part(Math.Min(i + 1, part.Count - 1)))
+                        If d <= bestD Then best = en : bestD = d
+                    Next
+                Next
+            Next
+            Return best
+        End Function
+
+        Private Shared Function SegDist(q As XY, a As XY, b As XY) As Double
+            Dim l2 = (b.X - a.X) ^ 2 + (b.Y - a.Y) ^ 2
+            Dim t = If(l2 = 0, 0, Math.Max(0, Math.Min(1, ((q.X - a.X) * (b.X - a.X) + (q.Y - a.Y) * (b.Y - a.Y)) / l2)))
+            Return Dist(q, New XY(a.X + t * (b.X - a.X), a.Y + t * (b.Y - a.Y)))
+        End Function
+
+        ' Window: selects the entities wholly inside the rectangle p0-p1; crossing: those with a point inside it or a segment across it.
+        Private Sub SelectInside(p0 As XY, p1 As XY, crossing As Boolean)
+            Dim x0 = Math.Min(p0.X, p1.X), x1 = Math.Max(p0.X, p1.X), y0 = Math.Min(p0.Y, p1.Y), y1 = Math.Max(p0.Y, p1.Y)
+            Dim Inside = Function(p As XY) p.X >= x0 AndAlso p.X <= x1 AndAlso p.Y >= y0 AndAlso p.Y <= y1
+            Dim corners = {New XY(x0, y0), New XY(x1, y0), New XY(x1, y1), New XY(x0, y1)}
+            For Each en In ents.Where(AddressOf Shown)
+                Dim parts As New List(Of List(Of XY))
+                Outline(en, 0, 0, 0, parts)
+                Dim pts = parts.SelectMany(Function(x) x).ToList()
+                If pts.Count = 0 Then Continue For
+                If pts.All(Inside) OrElse (crossing AndAlso (pts.Any(Inside) OrElse parts.Any(Function(part) Enumerable.Range(0, part.Count - 1).Any(
+                    Function(i) Enumerable.Range(0, 4).Any(Function(k) Crosses(part(i), part(i + 1), corners(k), corners((k + 1) Mod 4))))))) Then en.Selected = True
+            Next
+        End Sub
+
+        ' True when the segments a0-a1 and b0-b1 cross.
+        Private Shared Function Crosses(a0 As XY, a1 As XY, b0 As XY, b1 As XY) As Boolean
+            Dim Side = Function(p As XY, q As XY, r As XY) Math.Sign((q.X - p.X) * (r.Y - p.Y) - (q.Y - p.Y) * (r.X - p.X))
+            Return Side(a0, a1, b0) * Side(a0, a1, b1) <= 0 AndAlso Side(b0, b1, a0) * Side(b0, b1, a1) <= 0
+        End Function
 
         '---- view ----
 
@@ -1371,6 +1462,12 @@ Namespace CADEngine.NET
             Return {all.Min(Function(q) q.X), all.Min(Function(q) q.Y), all.Max(Function(q) q.X), all.Max(Function(q) q.Y)}
         End Function
 
+        ' The scale s and the centre mx,my that fit the rectangle b into w x h.
+        Private Shared Sub Fit(w As Integer, h As Integer, b As Double(), ByRef s As Double, ByRef mx As Double, ByRef my As Double)
+            Dim bw = Math.Max(b(2) - b(0), 0.000001), bh = Math.Max(b(3) - b(1), 0.000001)
+            s = 0.95 * Math.Min(w / bw, h / bh) : mx = (b(0) + b(2)) / 2 : my = (b(1) + b(3)) / 2
+        End Sub
+
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
             Render(e.Graphics, ClientSize.Width, ClientSize.Height, If(view, Extents(ents.Where(AddressOf Shown))))
@@ -1379,8 +1476,8 @@ Namespace CADEngine.NET
         ' Draws the shown entities as plain lines, fitting the rectangle b into w x h (y up).
         Private Sub Render(g As Graphics, w As Integer, h As Integer, b As Double())
             If b Is Nothing OrElse w <= 0 OrElse h <= 0 Then Return
-            Dim bw = Math.Max(b(2) - b(0), 0.000001), bh = Math.Max(b(3) - b(1), 0.000001)
-            Dim s = 0.95 * Math.Min(w / bw, h / bh), mx = (b(0) + b(2)) / 2, my = (b(1) + b(3)) / 2
+            Dim s, mx, my As Double
+            Fit(w, h, b, s, mx, my)
             Dim Pt As Func(Of XY, PointF) = Function(q As XY) New PointF(CSng(w / 2 + (q.X - mx) * s), CSng(h / 2 - (q.Y - my) * s))
             For Each en In ents.Where(AddressOf Shown)
                 If en.Kind = KBitmap AndAlso en.Picture Is Nothing Then en.Picture = LoadPicture(en.Text)
