@@ -102,18 +102,24 @@ Public Class DockerOBTests
     End Sub
 
     <Fact>
-    Public Sub SavingOverAnExistingSymbolAsksAndOnlyYesOverwrites()
+    Public Sub SavingOverAnExistingSymbolAsksAndOnlyYesReplacesItsDefinition()
         Dim sFile As String = Path.Combine(gsSystemPath, "Patterns", "Symbols", "Button.sym")
-        File.WriteAllText(sFile, "old")
         DrawLine(0, 0, 1, 1)
         gActiveCAD.SelectAll()
         StartUserTool(eToolNum.SAVESYMBOL)
         f.txtSY.Text = "Button"
+        f.cmdSYApply.PerformClick()
+        Dim sOld As String = File.ReadAllText(sFile)
+        DrawLine(0, 0, 2, 0)
+        gActiveCAD.SetSelected(Entities().Last(), True)
+        StartUserTool(eToolNum.SAVESYMBOL)
 
         WithAnswers(AddressOf f.cmdSYApply.PerformClick, Press("No"))
-        Assert.Equal("old", File.ReadAllText(sFile))
+        Assert.Equal(sOld, File.ReadAllText(sFile))
         WithAnswers(AddressOf f.cmdSYApply.PerformClick, Press("Yes"))
-        Assert.NotEqual("old", File.ReadAllText(sFile))
+        Assert.NotEqual(sOld, File.ReadAllText(sFile))
+        Assert.Equal(2, Inserts().Count)
+        Assert.Equal(2, Entities().Count)
     End Sub
 
     <Theory>
@@ -187,8 +193,11 @@ Public Class DockerOBTests
         StartUserTool(eToolNum.CHANGEPROPERTIES)
         f.chkCHType.Checked = True
         f.cboCHType.EditValue = "Sew Lines"
+        gbDrawingHasChanged = False
 
         WithAnswers(AddressOf f.cmdCHApply.PerformClick, Press("OK"))
+
+        Assert.True(gbDrawingHasChanged)
 
         Dim ents As List(Of Long) = Entities()
         Assert.Equal(ePatLayer.SewLine, CType(gActiveCAD.GetLayer(ents(0)), ePatLayer))

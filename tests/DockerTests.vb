@@ -185,10 +185,10 @@ Public Class DockerTests
     '---- Darts ----
 
     <Fact>
-    Public Sub DartTransferTurnsTheSelectionByHalfTheDartAngle()
+    Public Sub DartTransferClosesTheSecondLegHalfwayOntoTheFirstAboutTheDartPoint()
         NewDrawing()
-        DrawLine(0, 0, -1, 10)
-        DrawLine(0, 0, 1, 10)
+        DrawLine(4, 6, 3, 2)
+        DrawLine(4, 6, 5, 2)
         gActiveCAD.SelectAll()
         Dim d As frmDocker = Panel(eToolNum.DARTTRANSFER)
 
@@ -196,7 +196,8 @@ Public Class DockerTests
         d.optDT0.Checked = True
         d.cmdDTApply.PerformClick()
 
-        Assert.Equal(Rounded(Pt(0, Math.Sqrt(101))), PointOf(Entities()(1), 1))
+        Assert.Equal(Pt(3, 2), PointOf(Entities()(0), 1))
+        Assert.Equal(Rounded(Pt(4, 6 - Math.Sqrt(17))), PointOf(Entities()(1), 1))
         Assert.Equal("100", d.txtDT.Text)
     End Sub
 

@@ -74,6 +74,32 @@ Public Class FileToolsTests
     End Sub
 
     <Fact>
+    Public Sub OpenOnAChangedNewDrawingSavesItThroughSaveAsThenShowsTheFolderView()
+        Dim sDir As String = NewRuntimeFolder()
+        DrawLine(0, 0, 10, 0)
+
+        WithAnswers(AddressOf QuanoNix.My.Forms.frmMain.mnuOpen.PerformClick, Press("Yes"),
+                    SaveAs(Path.Combine(sDir, "Patterns", "cape.pat"), 1), Sub(f) CType(f, frmOpen).Close())
+
+        Assert.True(File.Exists(Path.Combine(sDir, "Patterns", "cape.pat")))
+        Assert.Equal(toolNone, glCurrUserTool)
+    End Sub
+
+    <Fact>
+    Public Sub RecentFilesOnAChangedDrawingAsksAndSavesItFirst()
+        Dim sDir As String = NewRuntimeFolder()
+        gsDrawingName = "coat.pat"
+        udtGlobal.CurrPath = sDir & "\Patterns\"
+        DrawLine(0, 0, 10, 0)
+
+        WithAnswers(AddressOf QuanoNix.My.Forms.frmMain.mnuRecent.PerformClick, Press("Yes"))
+
+        Assert.True(File.Exists(Path.Combine(sDir, "Patterns", "coat.pat")))
+        Assert.True(QuanoNix.My.Forms.frmRecent.Visible)
+        QuanoNix.My.Forms.frmRecent.Close()
+    End Sub
+
+    <Fact>
     Public Sub NewDrawingAfterAChangeAsksAndClears()
         NewRuntimeFolder()
         gsDrawingName = "coat.pat"

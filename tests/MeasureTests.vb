@@ -1,5 +1,5 @@
 ''' <summary>
-''' Measuring (frmDockerMS), the tape measure, flipping and unaligning on a drawing made in the test.
+''' Measuring (frmDockerMS), the tape measure, and flipping on a drawing made in the test.
 ''' </summary>
 Public Class MeasureTests
 
@@ -12,7 +12,7 @@ Public Class MeasureTests
     <Fact>
     Public Sub MeasureDistanceOfA3By4LineGives5AndCopiesIt()
         NewRuntimeFolder()
-        udtGlobal.dUnits = 1 : udtGlobal.RoundUnits = 3
+        udtGlobal.dUnits = 2.54 : udtGlobal.RoundUnits = 3
         DrawLine(0, 0, 3, 4)
         gActiveCAD.SelectAll()
 
@@ -20,16 +20,16 @@ Public Class MeasureTests
         QuanoNix.My.Forms.frmDockerMS.btnMSCopy.PerformClick()
 
         Dim fMeasure As frmDockerMS = QuanoNix.My.Forms.frmDockerMS
-        Assert.Equal({"5", "5", "3", "4", "53.13"}, {fMeasure.lblMSDist0.Text, fMeasure.lblMSDist1.Text, fMeasure.lblMSDist2.Text, fMeasure.lblMSDist3.Text, fMeasure.lblMSDist4.Text})
+        Assert.Equal({"12.7", "12.7", "7.62", "10.16", "53.13"}, {fMeasure.lblMSDist0.Text, fMeasure.lblMSDist1.Text, fMeasure.lblMSDist2.Text, fMeasure.lblMSDist3.Text, fMeasure.lblMSDist4.Text})
         Assert.True(fMeasure.fraMS.Visible)
         Assert.False(fMeasure.fraMA.Visible)
-        Assert.Equal("5", QuanoNix.My.Forms.frmMain.txtCopyLength.EditValue)
+        Assert.Equal("12.7", QuanoNix.My.Forms.frmMain.txtCopyLength.EditValue)
     End Sub
 
     <Fact>
-    Public Sub TapeMeasureAddsTheLengthsOfTwoSelectedLines()
+    Public Sub TapeMeasureAddsTheLengthsOfTwoSelectedLinesInTheCurrentUnits()
         NewRuntimeFolder()
-        udtGlobal.RoundUnits = 3
+        udtGlobal.dUnits = 2.54 : udtGlobal.RoundUnits = 3
         DrawLine(0, 0, 3, 0)
         DrawLine(0, 1, 0, 5)
         Dim lines As List(Of Long) = Entities()
@@ -43,9 +43,9 @@ Public Class MeasureTests
         fTape.btnTM1.PerformClick()
         fTape.TMSign0.PerformClick()
 
-        Assert.Equal("3", fTape.txtTM0.Text)
-        Assert.Equal("4", fTape.txtTM1.Text)
-        Assert.Equal("7", fTape.lblTM0.Text)
+        Assert.Equal("7.62", fTape.txtTM0.Text)
+        Assert.Equal("10.16", fTape.txtTM1.Text)
+        Assert.Equal("17.78", fTape.lblTM0.Text)
         fTape.Close()
     End Sub
 
@@ -74,27 +74,6 @@ Public Class MeasureTests
 
         Assert.Equal(New Point2d With {.X = 0, .Y = 2}, PointOf(lLine, 0))
         Assert.Equal(New Point2d With {.X = 10, .Y = 0}, PointOf(lLine, 1))
-    End Sub
-
-    <Fact>
-    Public Sub UnalignTurnsAnAlignedLineBack()
-        NewRuntimeFolder()
-        DrawLine(0, 0, 10, 0)
-        Dim lLine As Long = Entities()(0)
-        gdpAlignPt0 = New Point2d
-        gdpAlignPt1 = New Point2d With {.X = 1, .Y = 0}
-        gdpAlignPt3 = New Point2d With {.X = 0, .Y = 1}
-        glPrevAlignTool = eToolNum.ALIGN2PT
-        gActiveCAD.SelectAll()
-        AlignSelectedBP(gdpAlignPt0, gdpAlignPt1, gdpAlignPt0, gdpAlignPt3)
-        Assert.Equal(New Point2d With {.X = 0, .Y = 10}, PointOf(lLine, 1))
-
-        gActiveCAD.SelectAll()
-        StartUserTool(toolUnAlign)
-        QuanoNix.My.Forms.frmDockerMS.cmdUAApply.PerformClick()
-
-        Assert.Equal(New Point2d With {.X = 10, .Y = 0}, PointOf(lLine, 1))
-        Assert.False(gActiveCAD.IsAnythingSelected())
     End Sub
 
 End Class

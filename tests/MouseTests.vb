@@ -73,6 +73,7 @@ Public Class MouseTests
         gActiveCAD.GetPoint(lLine, 1, x, y)
         Assert.Equal(6.0, x, 6)
         Assert.Equal(2.0, y, 6)
+        Assert.False(gActiveCAD.IsAnythingSelected())
     End Sub
 
 End Class

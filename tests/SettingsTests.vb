@@ -23,6 +23,9 @@ Public Class SettingsTests
         Assert.True(fMain.Visible)
         Assert.Same(fMain, fPatterns.MdiParent)
         Assert.Equal("Drawing Name:  Drawing 1", fPatterns.sbDrawingName.Caption)
+        Assert.Equal("Sew Lines", fMain.sbcboType.EditValue)
+        DrawLine(0, 0, 1, 0)
+        Assert.Equal(ePatLayer.SewLine, CType(gActiveCAD.GetLayer(Entities().Last()), ePatLayer))
         fMain.TimerSave.Stop()
     End Sub
 

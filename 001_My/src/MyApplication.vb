@@ -44,6 +44,7 @@ Namespace My
                     ' Shown before settings load so it stays visible while they load and the
                     ' program starts.
                     .Show()
+                    .Refresh()
                 End With
 
                 'Get the system culture

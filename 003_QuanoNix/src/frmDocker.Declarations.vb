@@ -4,6 +4,7 @@ Partial Public Class frmDocker
 
     Public Sub New()
         InitializeComponent()
+        cboOFStyle.Properties.Items.AddRange(ricboStyle.Items.ToArray())
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -106,6 +106,7 @@ Partial Public Class frmDocker
     '---- Apply buttons ----
 
     Private Sub cmdSLApply_Click(sender As Object, e As EventArgs) Handles cmdSLApply.Click
+        If chkSLSetColor.Checked And Not cboSLColorEdit.Color.IsEmpty Then colBoundary = cboSLColorEdit.Color
         Call SeamAllowanceEvent(chkSLMitre.Checked)
     End Sub
 
@@ -191,6 +192,15 @@ Partial Public Class frmDocker
 
     Private Sub cmdRNApply_Click(sender As Object, e As EventArgs) Handles cmdRNApply.Click
         Call RoundingEvent()
+    End Sub
+
+''' <summary>
+    ''' Set Color opens the colour box; the colour chosen there is the one the seam allowance is
+    ''' drawn in (colBoundary, SeamAllowanceEvent).
+    ''' </summary>
+    Private Sub chkSLSetColor_CheckedChanged(sender As Object, e As EventArgs) Handles chkSLSetColor.CheckedChanged
+        cboSLColorEdit.Enabled = chkSLSetColor.Checked
+        If chkSLSetColor.Checked Then cboSLColorEdit.ShowPopup()
     End Sub
 
     Private Sub cmdFDApply_Click(sender As Object, e As EventArgs) Handles cmdFDApply.Click

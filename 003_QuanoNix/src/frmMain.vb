@@ -13,11 +13,15 @@ Public Class frmMain
             frmPatterns.MdiParent = Me
             frmPatterns.WindowState = FormWindowState.Maximized
             frmPatterns.Show()
-            frmWelcome.Show(Me)
+            ShowObjectDefaults()
 
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
         End Try
+    End Sub
+
+    Private Sub frmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        frmWelcome.Show(Me)
     End Sub
 
     Public Sub New()
@@ -67,19 +71,39 @@ Public Class frmMain
 
     Private Sub mnuNew_Click(sender As Object, e As EventArgs) Handles mnuNew.Click
         ClearCurrentDrawing()
+        frmPatterns.Text = gsDrawingName
     End Sub
 
+    ''' <summary>
+    ''' The Open command runs as tool toolFileOpen, so a Save As asked for on the way is followed
+    ''' by the folder view (SaveCADFile).
+    ''' </summary>
     Private Sub mnuOpen_Click(sender As Object, e As EventArgs) Handles mnuOpen.Click
+        glCurrUserTool = toolFileOpen
         OpenDrawing()
+        glCurrUserTool = toolNone
     End Sub
 
+    ''' <summary>
+    ''' As File > Open, a changed drawing is offered for saving first; Cancel keeps it.
+    ''' </summary>
     Private Sub mnuRecent_Click(sender As Object, e As EventArgs) Handles mnuRecent.Click
+        If gActiveCAD.IsDrawingEmpty() = False And gbDrawingHasChanged Then
+            Select Case CustomBox(My.Resources.str11083, 2)   'Save drawing?
+                Case 2
+                    If gsDrawingName = "Drawing 1" Then SaveFileAs() Else gActiveCAD.SaveLAS(udtGlobal.CurrPath + gsDrawingName)
+                Case 1
+                Case Else
+                    Exit Sub
+            End Select
+        End If
         AddHandler frmRecent.Disposed, Sub() frmPatterns.OpenFromWelcome()
         frmRecent.Show()
     End Sub
 
     Private Sub mnuSaveAs_Click(sender As Object, e As EventArgs) Handles mnuSaveAs.Click
         SaveFileAs()
+        frmPatterns.Text = gsDrawingName
     End Sub
 
     Private Sub mnuPrint_Click(sender As Object, e As EventArgs) Handles mnuPrint.Click
@@ -109,6 +133,7 @@ Public Class frmMain
 
     Private Sub mnuFactorySettings_Click(sender As Object, e As EventArgs) Handles mnuFactorySettings.Click
         FactorySettings()
+        ShowObjectDefaults()
     End Sub
 
 #Region "Properties bar"
@@ -138,6 +163,19 @@ Public Class frmMain
 
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        Finally
+            bSettingProperties = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The new-object defaults loaded (Obj) go to the engine and the properties bar.
+    ''' </summary>
+    Friend Sub ShowObjectDefaults()
+        bSettingProperties = True
+        Try
+            Dim iType As Integer = Array.IndexOf(frmDockerOB.PatTypeLayers, CType(Obj.Type, ePatLayer))
+            PropertiesEvent(If(iType < 0, "", frmDockerOB.PatTypeNames(iType)), Obj.Type, Obj.Color, Obj.Width, Obj.Style)
         Finally
             bSettingProperties = False
         End Try

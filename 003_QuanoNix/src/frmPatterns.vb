@@ -7,6 +7,13 @@ Public Class frmPatterns
         OpenFromWelcome()
     End Sub
 
+''' <summary>
+    ''' The drawing window stays while the program runs: its X does not close it.
+    ''' </summary>
+    Private Sub frmPatterns_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing And Not gbProgramClosing Then e.Cancel = True
+    End Sub
+
     Private Sub gActiveCAD_DrawingChanged(sender As Object, e As EventArgs) Handles gActiveCAD.DrawingChanged
         gbDrawingHasChanged = True
     End Sub

@@ -200,16 +200,16 @@ Module modDocker
             dTotal = GetEntityLength()
         Else
             dSegment = Math.Sqrt((dp1.X - dp0.X) ^ 2 + (dp1.Y - dp0.Y) ^ 2)
-            dTotal = dSegment
+            dTotal = dSegment * udtGlobal.dUnits
         End If
         Dim dAngle As Double = Math.Round(Math.Atan2(dp1.Y - dp0.Y, dp1.X - dp0.X) * 180 / Math.PI, 2)
 
         frmDockerMS.lblMSDist0.Text = Math.Round(dSegment * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-        frmDockerMS.lblMSDist1.Text = Math.Round(dTotal * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+        frmDockerMS.lblMSDist1.Text = Math.Round(dTotal, udtGlobal.RoundUnits).ToString
         frmDockerMS.lblMSDist2.Text = Math.Round(Math.Abs(dp1.X - dp0.X) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
         frmDockerMS.lblMSDist3.Text = Math.Round(Math.Abs(dp1.Y - dp0.Y) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
         frmDockerMS.lblMSDist4.Text = dAngle.ToString
-        gdPasteLength = If(glCurrUserTool = eToolNum.MEASUREANGLE, dAngle, Math.Round(dTotal * udtGlobal.dUnits, udtGlobal.RoundUnits))
+        gdPasteLength = If(glCurrUserTool = eToolNum.MEASUREANGLE, dAngle, Math.Round(dTotal, udtGlobal.RoundUnits))
     End Sub
 
     ''' <summary>

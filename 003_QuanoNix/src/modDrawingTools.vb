@@ -100,7 +100,7 @@ Module modDrawingTools
     End Sub
 
     ''' <summary>
-    ''' The length of the selected lines and arcs together.
+    ''' The length of the selected lines and arcs together, in the current units.
     ''' </summary>
     Friend Function GetEntityLength() As Double
         Dim lHandle As Long
@@ -110,7 +110,7 @@ Module modDrawingTools
             dLength += gActiveCAD.GetEntityLength(lHandle)
             bItem = gActiveCAD.NextSelected(lHandle)
         End While
-        Return dLength
+        Return dLength * udtGlobal.dUnits
     End Function
 
     ''' <summary>

@@ -26,7 +26,8 @@ Module modGlobals
 
     'Tools
     Friend Const toolNone As Long = 0
-    Friend Const toolFileOpen As Long = 2084
+    'The Open command's tool; 2084, which OpenDrawing checks, opens without asking to save
+    Friend Const toolFileOpen As Long = 2085
     Friend glCurrUserTool As Long
     Friend glPrevUserTool As Long
     Friend giUndoLevel As Integer

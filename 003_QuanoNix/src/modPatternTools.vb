@@ -189,9 +189,9 @@ Module modPatternTools
     End Sub
 
     ''' <summary>
-    ''' Turns the selection about gdpP0 by dPercent percent of the dart angle (the angle between
-    ''' the first two selected lines at the end they share): counter-clockwise for iDirection 0,
-    ''' clockwise for 1.
+    ''' Closes the dart by dPercent percent: the selection but the first leg turns about the dart
+    ''' point (the end the first two selected lines share) so that the second leg closes onto the
+    ''' first; the first leg stays where it is.
     ''' </summary>
     Friend Sub DartTransfer(ByVal dPercent As Double, ByVal iDirection As Integer)
         Dim lLeg0, lLeg1 As Long
@@ -200,11 +200,12 @@ Module modPatternTools
 
         Try
             If Not GetDartLegs(lLeg0, lLeg1, dpDart, dpFar0, dpFar1) Then Exit Sub
-            dAngle = Math.Abs(Math.Atan2(dpFar1.Y - dpDart.Y, dpFar1.X - dpDart.X) - Math.Atan2(dpFar0.Y - dpDart.Y, dpFar0.X - dpDart.X))
-            If dAngle > Math.PI Then dAngle = 2 * Math.PI - dAngle
-            dAngle = dAngle * dPercent / 100
-            If iDirection = 1 Then dAngle = -dAngle
-            RotateSelectedBP(gdpP0, dAngle)
+            dAngle = Math.Atan2(dpFar0.Y - dpDart.Y, dpFar0.X - dpDart.X) - Math.Atan2(dpFar1.Y - dpDart.Y, dpFar1.X - dpDart.X)
+            If dAngle > Math.PI Then dAngle -= 2 * Math.PI
+            If dAngle < -Math.PI Then dAngle += 2 * Math.PI
+            gActiveCAD.SetSelected(lLeg0, False)
+            RotateSelectedBP(dpDart, dAngle * dPercent / 100)
+            gActiveCAD.SetSelected(lLeg0, True)
             gActiveCAD.RedrawTool()
 
         Catch ex As Exception

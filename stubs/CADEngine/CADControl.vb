@@ -267,7 +267,7 @@ Namespace CADEngine.NET
                 defLayer = CInt(layer)
             Else
                 Dim e = Find(h)
-                If e IsNot Nothing Then e.Layer = CInt(layer)
+                If e IsNot Nothing Then e.Layer = CInt(layer) : Changed()
             End If
         End Sub
 
@@ -276,7 +276,7 @@ Namespace CADEngine.NET
                 defColor = c : defColorCode = -1
             Else
                 Dim e = Find(h)
-                If e IsNot Nothing Then e.Color = c : e.ColorCode = -1
+                If e IsNot Nothing Then e.Color = c : e.ColorCode = -1 : Changed()
             End If
         End Sub
 
@@ -286,7 +286,7 @@ Namespace CADEngine.NET
                 defColor = AciColor(c) : defColorCode = c
             Else
                 Dim e = Find(h)
-                If e IsNot Nothing Then e.Color = AciColor(c) : e.ColorCode = c
+                If e IsNot Nothing Then e.Color = AciColor(c) : e.ColorCode = c : Changed()
             End If
         End Sub
 
@@ -295,7 +295,7 @@ Namespace CADEngine.NET
                 defStyle = CInt(lineType)
             Else
                 Dim e = Find(h)
-                If e IsNot Nothing Then e.LineType = CInt(lineType)
+                If e IsNot Nothing Then e.LineType = CInt(lineType) : Changed()
             End If
         End Sub
 
@@ -304,7 +304,7 @@ Namespace CADEngine.NET
                 defWidth = CInt(width)
             Else
                 Dim e = Find(h)
-                If e IsNot Nothing Then e.Width = CInt(width)
+                If e IsNot Nothing Then e.Width = CInt(width) : Changed()
             End If
         End Sub
 
@@ -328,17 +328,17 @@ Namespace CADEngine.NET
 
         Public Sub SetTextFont(h As Long, font As String)
             Dim e = Find(h)
-            If h = -1 Then defFont = font Else If e IsNot Nothing Then e.Font = font
+            If h = -1 Then defFont = font Else If e IsNot Nothing Then e.Font = font : Changed()
         End Sub
 
         Public Sub SetTextHeight(h As Long, height As Double)
             Dim e = Find(h)
-            If h = -1 Then defTextHeight = height Else If e IsNot Nothing Then e.TextHeight = height
+            If h = -1 Then defTextHeight = height Else If e IsNot Nothing Then e.TextHeight = height : Changed()
         End Sub
 
         Public Sub SetTextAngle(h As Long, radians As Double)
             Dim e = Find(h)
-            If h = -1 Then defAngle = radians Else If e IsNot Nothing Then e.Angle = radians
+            If h = -1 Then defAngle = radians Else If e IsNot Nothing Then e.Angle = radians : Changed()
         End Sub
 
         Public Function GetXData(h As Long, slot As Integer) As Long
@@ -579,11 +579,11 @@ Namespace CADEngine.NET
 
         '---- symbols ----
 
-        ' Moves the selection into a new definition (relative to x,y) and puts an insert at x,y, which becomes Last.
+        ' Moves the selection into a new definition (relative to x,y), replacing one of the same name, and puts an insert at x,y, which becomes Last.
         Public Function SymbolCreate(name As String, x As Double, y As Double) As Boolean
-            If String.IsNullOrEmpty(name) OrElse FindDef(name) IsNot Nothing Then Return False
             Dim sel = Selection()
-            If sel.Count = 0 Then Return False
+            If String.IsNullOrEmpty(name) OrElse sel.Count = 0 Then Return False
+            If FindDef(name) IsNot Nothing Then RemoveDef(FindDef(name))
             Dim d As New SymbolDef With {.Name = name, .RefX = x, .RefY = y}
             For Each e In sel
                 ents.Remove(e) : e.Selected = False
