@@ -32,6 +32,7 @@ Friend Module Runtime
     Friend Sub UseRuntimeFolder(ByVal sDir As String)
         gsSystemPath = sDir
         gsStylesData = "Data Source=" & gsSystemPath & "\Databases\CameoStyles" & gsChartsExt & ";"
+        gsGradingData = "Data Source=" & gsSystemPath & "\Databases\CameoGrading" & gsChartsExt & ";"
     End Sub
 
     ''' <summary>

@@ -8,6 +8,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub StartLoadsTheShippedDatabaseAndShowsTheMainWindow()
         Dim sDir As String = NewRuntimeFolder()
+        udtSizeRange = Nothing
         Dim app As New Global.My.MyApplication()
         Dim startup = GetType(Global.My.MyApplication).GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 
@@ -18,6 +19,9 @@ Public Class SettingsTests
         Assert.True(File.Exists(Path.Combine(sDir, "Databases", "CameoStyles.sdf")))
         Assert.Equal("in", udtGlobal.sUnits)
         Assert.Equal(Color.DarkBlue.ToArgb, objCameo.SEColor.ToArgb)
+        Assert.Equal({"6", "8", "10", "12", "14", "16"}, udtSizeRange.Sizes)
+        Assert.Equal(6, udtSizeRange.SizeCount)
+        Assert.Equal(2, udtSizeRange.iBaseSize)
         Assert.Equal(1200000, fMain.TimerSave.Interval)
         Assert.True(fMain.TimerSave.Enabled)
         Assert.True(fMain.Visible)

@@ -77,6 +77,7 @@ Module Settings
         ' values come from PDSSettings, not Settings.
         Call LoadPDSSettings()
         Call LoadConfigSettings()
+        Call LoadSizeRange()
         Call GetRecentFiles()
         Call ClearRecentFiles()
 
@@ -646,6 +647,50 @@ Module Settings
         Finally
             data.Dispose()
             cn.Dispose()
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Reads the size range of the grading database: its name and base size, and its sizes with
+    ''' their colours in ID order; size i is drawn on layer 50 + i.
+    ''' </summary>
+    Friend Sub LoadSizeRange()
+        Dim cn As New SqlCeConnection(gsGradingData)
+        Dim strSQL As String = ""
+        Dim data As New DataTable
+        Dim sizes As New DataTable
+        Dim dr As DataRow
+        Dim i As Integer = 0
+
+        Try
+            strSQL = "SELECT * FROM SizeRange WHERE ID = 0"
+            Dim da As New SqlCeDataAdapter(strSQL, cn)
+            da.Fill(data)
+            If data.Rows.Count = 0 Then Exit Try Else dr = data.Rows(0)
+
+            udtSizeRange.SizeRangeName = dr("SizeRangeName")
+            udtSizeRange.BaseSizeName = dr("BaseSizeName")
+
+            strSQL = "SELECT * FROM Sizes ORDER BY ID"
+            da = New SqlCeDataAdapter(strSQL, cn)
+            da.Fill(sizes)
+            udtSizeRange.SizeCount = sizes.Rows.Count
+            ReDim udtSizeRange.Sizes(sizes.Rows.Count - 1)
+            ReDim udtSizeRange.Colors(sizes.Rows.Count - 1)
+
+            For Each dr In sizes.Rows
+                udtSizeRange.Sizes(i) = dr("SizeName")
+                udtSizeRange.Colors(i) = Color.FromArgb(dr("SizeColor"))
+                If udtSizeRange.Sizes(i) = udtSizeRange.BaseSizeName Then udtSizeRange.iBaseSize = i
+                i += 1
+            Next
+
+        Catch ex As Exception
+            Call GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        Finally
+            data.Dispose()
+            sizes.Dispose()
         End Try
 
     End Sub
