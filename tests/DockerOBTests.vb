@@ -10,13 +10,12 @@ Public Class DockerOBTests
     Private ReadOnly f As frmDockerOB
 
     ''' <summary>
-    ''' A new runtime folder, inch units, sizes 10 and 12, the docker hidden.
+    ''' A new runtime folder, inch units, the shipped size range, the docker hidden.
     ''' </summary>
     Public Sub New()
         NewRuntimeFolder()
         udtGlobal.dUnits = 1
-        udtSizeRange.Sizes = {"10", "12"}
-        udtSizeRange.SizeCount = 2
+        Settings.LoadSizeRange()
         gdpP0 = New Point2d
         CloseDocker()
         f = QuanoNix.My.Forms.frmDockerOB
@@ -61,6 +60,7 @@ Public Class DockerOBTests
         gActiveCAD.SelectAll()
         StartUserTool(eToolNum.NAMEGROUP)
         Assert.True(f.fraNG.Visible)
+        Assert.Equal(udtSizeRange.Sizes, f.cboNGSize.Properties.Items.Cast(Of String)())
         f.txtPatternName.Text = "Front"
         f.cboNGSize.SelectedIndex = 1
 
@@ -213,8 +213,10 @@ Public Class DockerOBTests
     End Sub
 
     <Fact>
-    Public Sub ChoosingASizeHidesItsLayer()
+    Public Sub ChoosingASizeHidesItsLayerAndChoosingItAgainShowsIt()
         StartUserTool(eToolNum.SIZEMANAGER)
+        Assert.Equal("Size 8", f.lstSizes.Items(1).ToString())
+        Assert.Equal(udtSizeRange.SizeCount, f.lstSizes.Items.Count)
         Assert.Equal(8, f.lstSizes.Items(1).ImageIndex)
 
         f.lstSizes.SelectedIndex = 1
@@ -222,6 +224,11 @@ Public Class DockerOBTests
         Assert.False(gActiveCAD.GetLayerDisplay(51))
         Assert.Equal(9, f.lstSizes.Items(1).ImageIndex)
         Assert.True(gActiveCAD.GetLayerDisplay(50))
+
+        f.lstSizes.SelectedIndex = 1
+
+        Assert.True(gActiveCAD.GetLayerDisplay(51))
+        Assert.Equal(8, f.lstSizes.Items(1).ImageIndex)
     End Sub
 
     <Fact>
