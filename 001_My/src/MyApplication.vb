@@ -44,7 +44,7 @@ Namespace My
                     ' Shown before settings load so it stays visible while they load and the
                     ' program starts.
                     .Show()
-                    .Refresh()
+                    Application.DoEvents()
                 End With
 
                 'Get the system culture
