@@ -119,6 +119,19 @@ Public Class StyleTests
     End Sub
 
     <Fact>
+    Public Sub TheCollarPageOpensTheShawlTypesOfAShawlNeckline()
+        Dim f As frmStyle = OpenStyleScreen()
+        Choose(f, "Classic")
+        ClickOption(f, "FNeckBtns", 11)
+        Assert.False(CollarShawlBtns(1).Enabled)
+
+        WithAnswers(Sub() f.tabStyle.SelectedTab = f.pgCollar)
+
+        Assert.True(CollarShawlBtns(1).Enabled)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ASurpliceNecklineBringsItsClosureAndTakesItAway()
         Dim f As frmStyle = OpenStyleScreen()
         Choose(f, "Classic")

@@ -68,6 +68,19 @@ Partial Class frmStyle
         ApplyStyle(DirectCast(cboStyle.SelectedItem, StyleInfo))
     End Sub
 
+    ''' <summary>The Collar page shown: its buttons as the style, neckline and closures allow (EnableCollarsTab).</summary>
+    Private Sub tabStyle_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabStyle.SelectedIndexChanged
+        If gbStyleScreenBusy OrElse tabStyle.SelectedTab IsNot pgCollar OrElse Not (IsUpperGarment() Or giGarmentType = GarmentSloper) Then Exit Sub
+        Try
+            gbStyleScreenBusy = True
+            EnableCollarsTab()
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        Finally
+            gbStyleScreenBusy = False
+        End Try
+    End Sub
+
     Private Sub cboUnits_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboUnits.SelectedIndexChanged
         If gbStyleScreenBusy OrElse cboUnits.SelectedIndex < 0 Then Exit Sub
         ChangeUnits(cboUnits.SelectedIndex)
