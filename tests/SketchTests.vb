@@ -12,15 +12,15 @@ Public Class SketchTests
     End Function
 
     ''' <summary>
-    ''' A new runtime folder, a client's measures and lengths (inches: knee depth 22, side seam 40,
-    ''' finished length dFinLength), then the style screen opened through "Style Design".
+    ''' A new runtime folder, a client's measures and finished length dFinLength (inches), then the
+    ''' style screen opened through "Style Design", which reads the shipped set (knee depth 22, side
+    ''' seam 40).
     ''' </summary>
     Private Shared Function OpenStyleScreen(Optional ByVal dFinLength As Double = 30) As frmStyle
         NewRuntimeFolder()
         udtGlobal.iUnits = 0 : udtGlobal.dUnits = 1 : udtGlobal.RoundUnits = 3
         udtMeas = New Measures With {.Cb = 16, .Cf = 14, .Bicep = 11, .BWidth = 14, .ShWrist = 23}
-        udtSetting = New NewSettings With {.FNeckHeight = 0.25, .FChestLevel = 0.5, .KneeDepth = 22, .FinLength = dFinLength}
-        gdSideseam = 40
+        udtSetting = New NewSettings With {.FNeckHeight = 0.25, .FChestLevel = 0.5, .FinLength = dFinLength}
         udtStyle = New NewStyle
         udtStyleText = New NewStyleText
         gbLoadStyle = False
@@ -96,6 +96,16 @@ Public Class SketchTests
 
         Assert.Equal({"Classic", sRibbing}, Inserts(gsDrawFrontCAD).Take(2))
         Assert.Equal({"Classic", sRibbing}, Inserts(gsDrawBackCAD).Take(2))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ALengthAboveTheKneeDrawsTheShortParts()
+        Dim f As frmStyle = OpenStyleScreen(3.5)
+        Choose(f, "Dress Shirt", 2)
+
+        Assert.Contains("StraightHemShort", Inserts(gsDrawFrontCAD))
+        Assert.DoesNotContain("StraightKnee", Inserts(gsDrawFrontCAD))
         f.Close()
     End Sub
 

@@ -18,8 +18,8 @@ Module modDraftStyle
 
     ''' <summary>
     ''' Reads a measurement set into udtMeas: one "Field,Value" a line, the field named as in
-    ''' Measures (inches), or Sideseam for gdSideseam; blank lines and lines starting with # are
-    ''' skipped. False when the file cannot be read.
+    ''' Measures (inches), Sideseam for gdSideseam or KneeDepth for udtSetting.KneeDepth; blank
+    ''' lines and lines starting with # are skipped. False when the file cannot be read.
     ''' </summary>
     Friend Function LoadMeasurements(ByVal sFile As String) As Boolean
         Try
@@ -30,6 +30,7 @@ Module modDraftStyle
                 Dim parts() As String = sLine.Split(","c)
                 If parts.Length < 2 Then Continue For
                 If parts(0).Trim() = "Sideseam" Then gdSideseam = Double.Parse(parts(1).Trim(), CultureInfo.InvariantCulture) : Continue For
+                If parts(0).Trim() = "KneeDepth" Then udtSetting.KneeDepth = Double.Parse(parts(1).Trim(), CultureInfo.InvariantCulture) : Continue For
                 Dim field = GetType(Measures).GetField(parts(0).Trim(), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
                 If field Is Nothing Then Continue For
                 Dim sValue As String = parts(1).Trim()
