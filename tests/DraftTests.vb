@@ -87,6 +87,33 @@ Public Class DraftTests
     End Sub
 
     <Fact>
+    Public Sub TheStartingYokeDepthsDraftABackYokeWhoseArmholeMeetsTheArmscye()
+        NewDraft()
+        udtSetting = New NewSettings
+        udtGlobal.iUnits = 0 : udtGlobal.dUnits = 1 : udtGlobal.RoundUnits = 3
+        Dim f As frmStyle = Global.CameoMLB7.My.Forms.frmStyle
+        WithAnswers(AddressOf f.Show)
+        WithAnswers(Sub() Assert.True(f.ChooseStyle("Classic", 2)))
+        For Each chk As Control In {f.chkFYoke, f.chkBYoke}
+            WithAnswers(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chk, {EventArgs.Empty}))
+        Next
+        Assert.Equal(3, udtStyle.YokeSeam)
+
+        WithAnswers(AddressOf f.btnDraft.PerformClick)
+
+        'the armhole arc runs from the shoulder point down to the yoke line, 3 below centre back
+        '(the back piece is moved 5 up)
+        Assert.Equal(3.0, udtSetting.BYokeDepth)
+        Assert.Contains(Edges(132), Function(h)
+                                        Dim dp0, dp1 As Point2d
+                                        GetPointBP(h, 0, dp0) : GetPointBP(h, gActiveCAD.GetPointCount(h) - 1, dp1)
+                                        Return gActiveCAD.GetKind(h) = CADEngineCameo.NET.ObjectKind.eArc AndAlso dp0.X = gdpBShldPt.X AndAlso
+                                            dp0.Y = gdpBShldPt.Y + 5 AndAlso Math.Abs(dp1.Y - (udtMeas.Cb - 3 + 5)) < 0.000001
+                                    End Function)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TheGeometryOfLinesAndArcs()
         Dim dp1, dp2 As Point2d
         Dim lCount As Long

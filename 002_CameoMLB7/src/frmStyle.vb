@@ -15,6 +15,9 @@ Partial Class frmStyle
             If udtMeas.ChestCir = 0 Then LoadMeasurements(MeasurementsPath())
             'the style's seam allowance starts as the program's (PDSSettings.SeamAll)
             If udtSetting.SeamAll = 0 Then udtSetting.SeamAll = udtGlobal.SeamAll
+            'the yoke depths start where EnableYokeSeams puts them back (3)
+            If udtSetting.FYokeDepth = 0 Then udtSetting.FYokeDepth = 3
+            If udtSetting.BYokeDepth = 0 Then udtSetting.BYokeDepth = 3
             ConnectStyleControls(Me)
             gStyleChanged = AddressOf RedrawStyleSketches
 
