@@ -109,6 +109,20 @@ Public Class SketchTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub AFrontDartKindIsSketchedAndDraftsTheSheathFacing()
+        Dim f As frmStyle = OpenStyleScreen()
+        Choose(f, "Classic", 2)
+
+        ClickOption(f, "FDartBtns", 1)
+
+        Assert.Equal(1, udtStyle.FDarts)
+        Assert.Contains("ShoulderPrincess", Inserts(gsDrawFrontCAD))
+        WithAnswers(AddressOf f.btnDraft.PerformClick)
+        Assert.Contains(Entities(), Function(h) gActiveCAD.GetLayer(h) = 129)
+        f.Close()
+    End Sub
+
     <Theory>
     <InlineData(6)>
     <InlineData(7)>

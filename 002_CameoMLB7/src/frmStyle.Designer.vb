@@ -268,6 +268,7 @@ Partial Class frmStyle
         flow.Controls.Add(AddOptionGroup("BClosureBtns"))
         flow.Controls.Add(AddOptionGroup("FTorsoDartBtns"))
         flow.Controls.Add(AddOptionGroup("BTorsoDartBtns"))
+        flow.Controls.Add(AddOptionGroup("FDartBtns"))
         flow.Controls.Add(AddOptionGroup("UBDartBtns"))
         flow.Controls.Add(AddOptionGroup("CbStyleBtns"))
         grp = New DevExpress.XtraEditors.GroupControl With {.Text = "Settings"}

@@ -57,6 +57,8 @@ Module modStyleCaptions
                 Return {Nothing, "Straight", "Shaped"}
             Case "FTorsoDartBtns", "BTorsoDartBtns"
                 Return {"No Darts", "1 Dart", "2 Darts"}
+            Case "FDartBtns"        'GetFrontDartsDrawing: 0 the torso darts, 1-4 the princess seams
+                Return {"Waist Darts", "Shoulder Princess", "Armscye Princess", "Neckline Princess", "Center Princess"}
             Case "UBDartBtns"       'EnableYokeSeams: 0 "No Darts"; SetBackNeckStyles: 2 CM, 4 CL
                 Return {"No Darts", "Back Dart 1", "CM Dart", "Back Dart 3", "CL Dart", "Back Dart 5",
                         "Back Dart 6", "Back Dart 7", "Back Dart 8", "Back Dart 9"}
@@ -126,6 +128,7 @@ Module modStyleCaptions
             Case "CbStyleBtns" : Return "Centre Back"
             Case "FTorsoDartBtns" : Return "Front Torso Darts"
             Case "BTorsoDartBtns" : Return "Back Torso Darts"
+            Case "FDartBtns" : Return "Front Darts"
             Case "UBDartBtns" : Return "Back Darts"
             Case "KimonoStyleBtns" : Return "Kimono Style"
             Case "BikiniStyleBtns" : Return "Leg Cut"

@@ -17,6 +17,7 @@ Module modStyleControls
     Friend CollarShawlBtns As New OptionButtonArray()
     Friend CollarShawlNotchBtns As New OptionButtonArray()
     Friend CollarStyleBtns As New OptionButtonArray()
+    Friend FDartBtns As New OptionButtonArray()
     Friend FNeckBtns As New OptionButtonArray()
     Friend FTorsoDartBtns As New OptionButtonArray()
     Friend HemBtns As New OptionButtonArray()
@@ -156,7 +157,7 @@ Module modStyleControls
     Friend gsDrawBackCAD As CADEngine.NET.CADControl
 
     ''' <summary>Names of the option-button groups, as the screen names its buttons (CollarBtns_18).</summary>
-    Friend ReadOnly OptionGroupNames As String() = {"BClosureBtns", "BNeckBtns", "BTorsoDartBtns", "BikiniStyleBtns", "CbStyleBtns", "CollarBtns", "CollarNotchBtns", "CollarRollBtns", "CollarShawlBtns", "CollarShawlNotchBtns", "CollarStyleBtns", "FNeckBtns", "FTorsoDartBtns", "HemBtns", "HemShapeBtns", "HemSweepBtns", "KimonoStyleBtns", "LapelBtns", "LapelShapeBtns", "LiningBtns", "PantLegStyleBtns", "PeplumBtns", "SleeveBtns", "SleeveCuffBtns", "SleeveHemShapeBtns", "SleeveLengthBtns", "SleevePlacketBtns", "SleeveRaglanBtns", "SleeveSeamBtns", "UBDartBtns", "UClosureBtns", "WaistFitBtns", "YokeSeamBtns", "YokeStyleBtns"}
+    Friend ReadOnly OptionGroupNames As String() = {"BClosureBtns", "BNeckBtns", "BTorsoDartBtns", "BikiniStyleBtns", "CbStyleBtns", "CollarBtns", "CollarNotchBtns", "CollarRollBtns", "CollarShawlBtns", "CollarShawlNotchBtns", "CollarStyleBtns", "FDartBtns", "FNeckBtns", "FTorsoDartBtns", "HemBtns", "HemShapeBtns", "HemSweepBtns", "KimonoStyleBtns", "LapelBtns", "LapelShapeBtns", "LiningBtns", "PantLegStyleBtns", "PeplumBtns", "SleeveBtns", "SleeveCuffBtns", "SleeveHemShapeBtns", "SleeveLengthBtns", "SleevePlacketBtns", "SleeveRaglanBtns", "SleeveSeamBtns", "UBDartBtns", "UClosureBtns", "WaistFitBtns", "YokeSeamBtns", "YokeStyleBtns"}
 
     ''' <summary>The option-button group of a name in OptionGroupNames.</summary>
     Friend Function GetOptionGroup(sName As String) As OptionButtonArray
@@ -172,6 +173,7 @@ Module modStyleControls
             Case "CollarShawlBtns" : Return CollarShawlBtns
             Case "CollarShawlNotchBtns" : Return CollarShawlNotchBtns
             Case "CollarStyleBtns" : Return CollarStyleBtns
+            Case "FDartBtns" : Return FDartBtns
             Case "FNeckBtns" : Return FNeckBtns
             Case "FTorsoDartBtns" : Return FTorsoDartBtns
             Case "HemBtns" : Return HemBtns

@@ -133,10 +133,11 @@ Module modStyleHelpers
         End Try
     End Sub
 
-    ''' <summary>FDarts has no buttons on the screen: 0 is the plain torso-dart front.</summary>
+    ''' <summary>Front darts back to 0, the plain torso-dart front.</summary>
     Friend Sub ResetFrontDartOption()
         Try
             udtStyle.FDarts = 0
+            CheckOption(FDartBtns, 0)
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try
@@ -201,9 +202,12 @@ Module modStyleHelpers
 
 #Region "Group switches"
 
-    ''' <summary>The front dart lengths; switching them off puts the front darts back to the default.</summary>
+    ''' <summary>The front dart buttons and lengths; switching them off puts the front darts back to the default.</summary>
     Friend Sub EnableFrontDarts(ByVal bEnabled As Boolean)
         Try
+            For i As Integer = 0 To FDartBtns.Count - 1
+                If FDartBtns(i) IsNot Nothing Then FDartBtns(i).Enabled = bEnabled
+            Next
             cmbFUDartLength.Enabled = bEnabled
             cmbFLDartLength.Enabled = bEnabled
             If Not bEnabled And Not gbLoadStyle Then ResetFrontDartOption()

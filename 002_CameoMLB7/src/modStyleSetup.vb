@@ -341,6 +341,9 @@ Module modStyleSetup
                     udtStyle.NumFTorsoDarts = i : udtStyleText.NumFTorsoDarts = sText
                 Case "BTorsoDartBtns"
                     udtStyle.NumBTorsoDarts = i : udtStyleText.NumBTorsoDarts = sText
+                Case "FDartBtns"
+                    udtStyle.FDarts = i
+                    EnableFrontNecklinesByStyle()
                 Case "UBDartBtns"
                     udtStyle.BDarts = i : udtStyleText.BDarts = sText
                     SetBackDartStyles()
