@@ -110,6 +110,19 @@ Public Class SketchTests
     End Sub
 
     <Fact>
+    Public Sub ATypedLengthRedrawsTheSketches()
+        Dim f As frmStyle = OpenStyleScreen()
+        Choose(f, "Dress Shirt", 2)
+        Assert.Contains("StraightHemKnee", Inserts(gsDrawBackCAD))
+
+        f.cmbLength.Text = "20"
+
+        Assert.Equal(3.5, udtSetting.FinLength)
+        Assert.Contains("StraightHemShort", Inserts(gsDrawBackCAD))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub AFrontDartKindIsSketchedAndDraftsTheSheathFacing()
         Dim f As frmStyle = OpenStyleScreen()
         Choose(f, "Classic", 2)

@@ -23,7 +23,7 @@ Module modStyleSetup
     Friend gbStyleScreenBusy As Boolean
 
     ''' <summary>
-    ''' Runs after every style, option or check-box choice of the screen (when set): the place for
+    ''' Runs after every style, option, check-box or setting choice of the screen (when set): the place for
     ''' the sketch builders (GetShirtDrawing, ...) to redraw gsDrawFrontCAD and gsDrawBackCAD.
     ''' </summary>
     Friend gStyleChanged As Action
@@ -634,7 +634,8 @@ Module modStyleSetup
     End Function
 
     ''' <summary>
-    ''' A value typed or picked in a combo: its udtSetting field takes the shown value / dUnits.
+    ''' A value typed or picked in a combo: its udtSetting field takes the shown value / dUnits,
+    ''' then the sketches are redrawn.
     ''' Text that is not a number, or that only shows the stored value again, changes nothing.
     ''' </summary>
     Friend Sub ApplySetting(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit)
@@ -644,6 +645,7 @@ Module modStyleSetup
             If cmb.Text = SettingText(cmb.Name) Then Exit Sub
             If Not IsAngle(cmb.Name) Then d /= udtGlobal.dUnits
             SetSettingValue(cmb.Name, d)
+            RaiseStyleChanged()
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try
