@@ -15,6 +15,9 @@ Partial Class frmStyle
             If udtMeas.ChestCir = 0 Then LoadMeasurements(MeasurementsPath())
             'the style's seam allowance starts as the program's (PDSSettings.SeamAll)
             If udtSetting.SeamAll = 0 Then udtSetting.SeamAll = udtGlobal.SeamAll
+            'the yoke depths start where EnableYokeSeams puts them back (3)
+            If udtSetting.FYokeDepth = 0 Then udtSetting.FYokeDepth = 3
+            If udtSetting.BYokeDepth = 0 Then udtSetting.BYokeDepth = 3
             ConnectStyleControls(Me)
             gStyleChanged = AddressOf RedrawStyleSketches
 
@@ -66,6 +69,19 @@ Partial Class frmStyle
     Private Sub cboStyle_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboStyle.SelectedIndexChanged
         If gbStyleScreenBusy OrElse cboStyle.SelectedIndex < 0 Then Exit Sub
         ApplyStyle(DirectCast(cboStyle.SelectedItem, StyleInfo))
+    End Sub
+
+    ''' <summary>The Collar page shown: its buttons as the style, neckline and closures allow (EnableCollarsTab).</summary>
+    Private Sub tabStyle_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabStyle.SelectedIndexChanged
+        If gbStyleScreenBusy OrElse tabStyle.SelectedTab IsNot pgCollar OrElse Not (IsUpperGarment() Or giGarmentType = GarmentSloper) Then Exit Sub
+        Try
+            gbStyleScreenBusy = True
+            EnableCollarsTab()
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        Finally
+            gbStyleScreenBusy = False
+        End Try
     End Sub
 
     Private Sub cboUnits_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboUnits.SelectedIndexChanged
