@@ -130,9 +130,9 @@ Public Class DockerOBTests
     <InlineData(4, "Castle")>
     Public Sub EachNotchTypeAddsItsSymbolAtTheDistance(ByVal iType As Integer, ByVal sName As String)
         DrawLine(0, 0, 10, 0)
-        glEHandle0 = Entities()(0)
         gActiveCAD.SelectAll()
         StartUserTool(eToolNum.NOTCHES)
+        glEHandle0 = Entities()(0)
         Dim opts() As DevExpress.XtraEditors.CheckEdit = {f.optNT0, f.optNT1, f.optNT2, f.optNT3, f.optNT4}
         opts(iType).Checked = True
         f.txtNTDepth.Text = "0.25"
@@ -153,9 +153,9 @@ Public Class DockerOBTests
     Public Sub NotchDistanceGoesOnAcrossTheNextSelectedLine()
         DrawLine(0, 0, 2, 0)
         DrawLine(2, 5, 2, 0)
-        glEHandle0 = Entities()(0)
         gActiveCAD.SelectAll()
         StartUserTool(eToolNum.NOTCHES)
+        glEHandle0 = Entities()(0)
         f.optNT0.Checked = True
         f.txtNTDepth.Text = "0.25"
         f.txtNTDist.Text = "3"

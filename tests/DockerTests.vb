@@ -239,31 +239,11 @@ Public Class DockerTests
     End Sub
 
     <Fact>
-    Public Sub LocatePointsMarksADistanceOrAPercentAlongTheLine()
-        NewDrawing()
-        DrawLine(0, 0, 10, 0)
-        gActiveCAD.SelectAll()
-        Dim d As frmDocker = Panel(eToolNum.LOCATEPOINTS)
-        d.txtLP0.Text = "2"
-        d.cmdLPApply.PerformClick()
-
-        d = Panel(eToolNum.LOCATEPOINTS)
-        d.optLP1.Checked = True
-        d.txtLP1.Text = "50"
-        d.cmdLPApply.PerformClick()
-
-        Dim marks As List(Of Long) = Entities().Skip(1).ToList()
-        Assert.Equal({2.0, 2.0}, Ends(marks(0)).Select(Function(p) p.X))
-        Assert.Equal({5.0, 5.0}, Ends(marks(1)).Select(Function(p) p.X))
-        Assert.Equal(0.25, gActiveCAD.GetEntityLength(marks(1)), 6)
-    End Sub
-
-    <Fact>
     Public Sub SquareLineThenFlipPutsThePerpendicularOnTheOtherSide()
         NewDrawing()
         DrawLine(0, 0, 10, 0)
-        glEHandle0 = Entities()(0)
         Dim d As frmDocker = Panel(eToolNum.SQUARELINE)
+        glEHandle0 = Entities()(0)
 
         d.txtSQ.Text = "2"
         d.cmdSQApply.PerformClick()

@@ -53,6 +53,32 @@ Public Class MouseTests
     End Sub
 
     <Fact>
+    Public Sub EachLocatePointsRunMarksTheLinePickedInThatRun()
+        DrawLine(0, 0, 10, 0)
+        DrawLine(10, 3, 0, 3)
+        StartUserTool(eToolNum.LOCATEPOINTS)
+        ClickAt(0, 0)
+        QuanoNix.My.Forms.frmDocker.txtLP0.Text = "2"
+        QuanoNix.My.Forms.frmDocker.cmdLPApply.PerformClick()
+        StartUserTool(eToolNum.LOCATEPOINTS)
+        ClickAt(10, 3)
+        QuanoNix.My.Forms.frmDocker.optLP1.Checked = True
+        QuanoNix.My.Forms.frmDocker.txtLP1.Text = "50"
+        QuanoNix.My.Forms.frmDocker.cmdLPApply.PerformClick()
+
+        Dim marks As List(Of Long) = Entities().Skip(2).ToList()
+        Dim x0, y0, x1, y1 As Double
+        Dim dWanted(,) As Double = {{2, 0}, {5, 3}}
+        For Each i As Integer In {0, 1}
+            gActiveCAD.GetPoint(marks(i), 0, x0, y0)
+            gActiveCAD.GetPoint(marks(i), 1, x1, y1)
+            Assert.Equal(dWanted(i, 0), (x0 + x1) / 2, 1)
+            Assert.Equal(dWanted(i, 1), (y0 + y1) / 2, 1)
+        Next
+        Assert.Equal(0.25, gActiveCAD.GetEntityLength(marks(1)), 2)
+    End Sub
+
+    <Fact>
     Public Sub AlignThenUnalignPutsTheSelectionBack()
         DrawLine(2, 2, 6, 2)
         DrawLine(0, 0, 8, 8)

@@ -194,7 +194,7 @@ Partial Public Class frmDocker
         Call RoundingEvent()
     End Sub
 
-''' <summary>
+    ''' <summary>
     ''' Set Color opens the colour box; the colour chosen there is the one the seam allowance is
     ''' drawn in (colBoundary, SeamAllowanceEvent).
     ''' </summary>

@@ -7,7 +7,7 @@ Public Class frmPatterns
         OpenFromWelcome()
     End Sub
 
-''' <summary>
+    ''' <summary>
     ''' The drawing window stays while the program runs: its X does not close it.
     ''' </summary>
     Private Sub frmPatterns_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

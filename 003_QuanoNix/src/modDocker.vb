@@ -219,6 +219,7 @@ Module modDocker
         glPrevUserTool = glCurrUserTool
         glCurrUserTool = lTool
         glClickCount = 0
+        glEHandle0 = 0
         ProcessCommands()
     End Sub
 

@@ -92,16 +92,17 @@ Module modPatternTools
     End Sub
 
     ''' <summary>
-    ''' Marks a point on the first selected object with a short line across it: iType 0 at dDist
-    ''' inches along it from gdpP0, iType 1 at dDist percent of its length from gdpP0.
+    ''' Marks a point on the line picked in this run (glEHandle0) with a short line across it:
+    ''' iType 0 at dDist inches along it from gdpP0, iType 1 at dDist percent of its length from
+    ''' gdpP0.
     ''' </summary>
     Friend Sub LocatePointTool(ByVal dDist As Double, ByVal iType As Integer)
         Const dMarkHalf As Double = 0.125
-        Dim lHandle As Long = -1
+        Dim lHandle As Long = glEHandle0
         Dim dpPt, dpAhead, dpEnd0, dpEnd1 As Point2d
 
         Try
-            If Not gActiveCAD.FirstSelected(lHandle) Then
+            If lHandle = 0 Then
                 CustomBox("Please select the line to locate the point on.", 1)
                 Exit Sub
             End If
