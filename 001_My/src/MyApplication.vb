@@ -58,8 +58,9 @@ Namespace My
 
             Catch ex As Exception
                 Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
-                ' The exception stops here, so startup still goes on to create the main form.
-                GeneralErrorNoDialog(sProcName, ex)
+                ' The exception stops here; startup is cancelled so the main form is not created.
+                GeneralError(sProcName, ex)
+                e.Cancel = True
             End Try
         End Sub
 
