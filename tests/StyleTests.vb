@@ -220,6 +220,12 @@ Public Class StyleTests
         Choose(f, "Dress Shirt")
         Assert.Equal(1, udtStyle.FNeckline)
         Assert.Equal(1, udtStyle.UClosure)
+
+        udtSetting.KneeDepth = 22 : udtSetting.FinLength = 30
+        gbLoadStyle = True
+        Choose(f, "Chevron")
+        gbLoadStyle = False
+        Assert.Equal("46", f.cmbLength.Text)
         f.Close()
     End Sub
 

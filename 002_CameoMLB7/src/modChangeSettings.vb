@@ -235,7 +235,7 @@ Module modChangeSettings
                     If Not gbLoadStyle Or udtSetting.FinLength = 0 Then _
                        udtSetting.FinLength = udtSetting.KneeDepth
 
-                    cmbLength.Text = CInt((udtMeas.Cb + udtSetting.KneeDepth) * udtGlobal.dUnits).ToString
+                    cmbLength.Text = CInt((udtMeas.Cb + udtSetting.FinLength) * udtGlobal.dUnits).ToString
                     gbLengthChanged = True
             End Select
 
