@@ -59,6 +59,7 @@ Module modClosureNavigation
                     ' and 5 enabled.
                     UClosureBtns(5).Enabled = False
                     UClosureBtns(4).Enabled = False
+                    UClosureBtns(0).Enabled = False
 
                     Select Case udtStyle.UClosure
                         Case 0, 4, 5
