@@ -738,7 +738,7 @@ Partial Module modDrawings
                             Select Case udtStyle.LClosure
 
                                 Case 7
-                                    SymbolName = "SideZipper"
+                                    SymbolName = "HipHuggerSideZipper"
                                     Call PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                                 Case 8, 9
