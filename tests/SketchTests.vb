@@ -183,6 +183,8 @@ Public Class SketchTests
 
         Assert.Equal({"FittedLowerSide", "PantCrotch", "FrontCrotch", "SlackFlaredLong", "ChevronFlared", "SlackFlaredHemLong"}, Inserts(gsDrawFrontCAD))
         Assert.Equal({"FittedLowerSide", "PantCrotch", "BackCrotch", "SlackFlaredLong", "ChevronFlared", "SlackFlaredHemLong"}, Inserts(gsDrawBackCAD))
+        WithAnswers(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.chkPantGusset, {EventArgs.Empty}))
+        Assert.Contains("PantGusset", Inserts(gsDrawBackCAD))
         f.Close()
     End Sub
 

@@ -609,7 +609,7 @@ Partial Module modDrawingsBack
 
         If udtStyle.PantGusset Then
             SymbolName = "PantGusset"
-
+            PlaceBackDrawingSymbolBP(SymbolName, dpP0)
         End If
         'place back pant pockets
         GetPantsPocketBackDrawing()
