@@ -147,7 +147,7 @@ Friend Module modSleevesNavigation
 					Call EnableSleeveLengths(True)
 					Call EnableSleeveHemShape(False)
 					Call EnableSleeveUnderarmSeam(False)
-					Call EnableSleevePlacket(False)
+					If gbLoadStyle = False Then Call EnableSleevePlacket(False)
 
 					bEnable = False
 					cmbSleeveLength.Enabled = True
