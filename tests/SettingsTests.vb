@@ -34,6 +34,20 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub TheBackupTimerCopiesTheFoldersAndSavesAnUnnamedDrawingAsDrawing1()
+        Dim sDir As String = NewRuntimeFolder()
+        udtGlobal.DefaultFolder = ""
+        gsBackUpPath = sDir & "\BackUp\"
+        gsDrawingName = ""
+        DrawLine(0, 0, 10, 0)
+
+        GetType(frmMain).GetMethod("TimerSave_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(QuanoNix.My.Forms.frmMain, {Nothing, EventArgs.Empty})
+
+        Assert.True(File.Exists(Path.Combine(sDir, "BackUp", "Databases", "CameoStyles.sql")))
+        Assert.True(File.Exists(Path.Combine(sDir, "BackUp", "Drawing 1.pat")))
+    End Sub
+
+    <Fact>
     Public Sub UnitsOneGivesCentimetres()
         NewRuntimeFolder()
         RunSql("UPDATE Settings SET Units = 1 WHERE ID = 0")

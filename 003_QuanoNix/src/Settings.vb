@@ -752,6 +752,8 @@ Module Settings
         Catch ex As Exception
             ' Errors are logged without a dialog.
             Call GeneralErrorNoDialog(Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        Finally
+            frmMain.Cursor = Cursors.Default
         End Try
 
     End Sub
@@ -764,8 +766,8 @@ Module Settings
 
         Try
             If gbRetailMode Then
-                Dim sName As String = GetFileNameWithoutExtension(gsDrawingName)
                 If gsDrawingName = "" Or gsDrawingName Is Nothing Then gsDrawingName = "Drawing 1"
+                Dim sName As String = GetFileNameWithoutExtension(gsDrawingName)
                 ' gsBackUpPath is joined directly to the name, so it must end with a path
                 ' separator.
                 Dim strSavePath As String = gsBackUpPath & sName & ".pat"
