@@ -41,6 +41,8 @@ Public Class FileToolsTests
         fWelcome.btnRecent.PerformClick()
         Dim fRecent As frmRecent = QuanoNix.My.Forms.frmRecent
         Assert.Equal(1, fRecent.lstRecentFiles.Items.Count)
+        fRecent.btnOpen.PerformClick()
+        Assert.False(fWelcome.IsDisposed)
         fRecent.lstRecentFiles.SelectedIndex = 0
         fRecent.btnOpen.PerformClick()
 

@@ -106,6 +106,7 @@ Public Class frmRecent
         Dim sFullName As String = ""
 
         Try
+            If lstRecentFiles.SelectedIndex = -1 Then Exit Sub
             frmWelcome.Dispose()
 
             Me.Hide()
