@@ -179,7 +179,7 @@ Module modNotchTools
 
                 SymListCount = gActiveCAD.GetSymbolDefinitionCount
                 sNotchName = gActiveCAD.GetFirstSymbolDefName
-                For k = 0 To 100
+                For k = 0 To SymListCount - 1
                     SymPos = InStr(1, sNotchName, "VNotch", vbTextCompare)
                     If SymPos > 0 Then
                         SymCount = SymCount + 1
