@@ -104,6 +104,7 @@ Module modObjectManager
 
                 bSetFilter = gActiveCAD.First(entity)
                 bSetFilter = gActiveCAD.FirstSelected(entity)
+                If Not bSetFilter Then Exit Sub
                 lSkinType = gActiveCAD.GetKind(entity)
                 ' Only the kind slot is filled. The other slots stay -1, as in the other cases.
                 bSetFilter = gActiveCAD.SetSelectionFilter(lSkinType, -1, -1, -1, -1)
@@ -118,6 +119,7 @@ Module modObjectManager
             Case 4000
                 bSetFilter = gActiveCAD.First(entity)
                 bSetFilter = gActiveCAD.FirstSelected(entity)
+                If Not bSetFilter Then Exit Sub
                 llayer = gActiveCAD.GetLayer(entity)
                 bSetFilter = gActiveCAD.SetSelectionFilter(-1, llayer, -1, -1, -1)
                 gActiveCAD.SetSelectionFilterActive(True)
@@ -129,6 +131,7 @@ Module modObjectManager
             Case 4002
                 bSetFilter = gActiveCAD.First(entity)
                 bSetFilter = gActiveCAD.FirstSelected(entity)
+                If Not bSetFilter Then Exit Sub
                 lLineWidth = gActiveCAD.GetLineWidth(entity)
                 bSetFilter = gActiveCAD.SetSelectionFilter(-1, -1, -1, -1, lLineWidth)
                 gActiveCAD.SetSelectionFilterActive(True)
@@ -139,6 +142,7 @@ Module modObjectManager
             Case 4001
                 bSetFilter = gActiveCAD.First(entity)
                 bSetFilter = gActiveCAD.FirstSelected(entity)
+                If Not bSetFilter Then Exit Sub
                 lLineType = gActiveCAD.GetLineType(entity)
                 bSetFilter = gActiveCAD.SetSelectionFilter(-1, -1, -1, lLineType, -1)
                 gActiveCAD.SetSelectionFilterActive(True)
