@@ -1,5 +1,5 @@
 ''' <summary>
-''' The style screen's Draft command (002, issue 12): neckline facings and yokes drafted into the
+''' The style screen's Draft command (002): neckline facings and yokes drafted into the
 ''' drawing from the shipped measurement set, then the geometry the drafting rests on.
 ''' </summary>
 Public Class DraftTests

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The style screen's front and back sketches (002, issue 11): after a style or option change the
+''' The style screen's front and back sketches (002): after a style or option change the
 ''' screen runs the sketch routine the style list names for the style, and each named drawing
 ''' symbol becomes one insert (a labelled placeholder where the symbol folder has no art).
 ''' </summary>

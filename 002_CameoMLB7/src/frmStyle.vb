@@ -113,7 +113,7 @@ Partial Class frmStyle
         ApplyToolButton(DirectCast(sender, Control).Name)
     End Sub
 
-#Region "Draft command (issue 12)"
+#Region "Draft command"
 
     ''' <summary>Draft: drafts the style's neckline facings and yokes into the drawing window (modDraftStyle).</summary>
     Friend WithEvents btnDraft As DevExpress.XtraEditors.SimpleButton
