@@ -745,8 +745,6 @@ Module Settings
                 sSource = gsSystemPath & "\Styles\"
                 target = Directory.CreateDirectory(sourceDir & "\" & New DirectoryInfo(sSource).Name)
                 If Directory.Exists(sSource) Then CopyFilesAndFolders(New DirectoryInfo(sSource), target)
-
-                frmMain.Cursor = Cursors.Default
             End If
 
         Catch ex As Exception
