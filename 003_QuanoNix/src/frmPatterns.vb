@@ -79,7 +79,7 @@ Public Class frmPatterns
         End Select
         AlignSelectedBP(gdpAlignPt0, gdpAlignPt1, gdpAlignPt0, gdpAlignPt3)
         glPrevAlignTool = glCurrUserTool
-        glCurrUserTool = 0
+        glCurrUserTool = toolNone
         gActiveCAD.SelectionTool()
         lblCmd.Text = ""
     End Sub

@@ -7,7 +7,7 @@ Public Class frmTapeMeas
     Dim bReturnVal As Boolean = False
 
     Private Sub frmTapeMeas_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        glCurrUserTool = 0
+        glCurrUserTool = toolNone
         ' The position is saved here so the next Load can restore it.
         udtGlobal.formTapeMeasPt = Location
         Call UpdatePDSSettings()
@@ -135,7 +135,7 @@ Public Class frmTapeMeas
     End Sub
 
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTMDone.Click
-        glCurrUserTool = 0
+        glCurrUserTool = toolNone
         udtGlobal.formTapeMeasPt = Location
         Call UpdatePDSSettings()
 

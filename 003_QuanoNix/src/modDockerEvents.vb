@@ -501,7 +501,7 @@ Module modDockerEvents
             ' The ByVal copies are reset here, so the caller's own values stay as they were;
             ' clearing glCurrUserTool is the reset that other code sees.
             iCHColor = Color.Empty
-            glCurrUserTool = 0
+            glCurrUserTool = toolNone
 
         Catch ex As Exception
             Dim currentMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -940,7 +940,7 @@ Module modDockerEvents
             gActiveCAD.RedrawTool()
             CloseDocker()
             lblCmd.Text = ""
-            glCurrUserTool = 0
+            glCurrUserTool = toolNone
 
         Catch ex As Exception
             Dim currentMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -981,7 +981,7 @@ Module modDockerEvents
             gActiveCAD.RedrawTool()
             CloseDocker()
             lblCmd.Text = ""
-            glCurrUserTool = 0
+            glCurrUserTool = toolNone
 
         Catch ex As Exception
             Dim currentMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -1413,7 +1413,7 @@ Module modDockerEvents
             End While
 
             glToolID = 0
-            glCurrUserTool = 0
+            glCurrUserTool = toolNone
             CloseDocker()
             lblCmd.Text = ""
 

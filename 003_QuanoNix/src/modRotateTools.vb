@@ -41,7 +41,7 @@ Module modRotateTools
 
             'Set current tool to previous tool so user doesn't have to click twice to undo command
             glPrevUserTool = glCurrUserTool
-            glCurrUserTool = 0
+            glCurrUserTool = toolNone
             lblCmd.Text = ""
 
         Catch ex As Exception
