@@ -97,7 +97,7 @@ Public Class frmRecent
 
     End Sub
 
-    Private Sub Label1_Click(sender As Object, e As EventArgs) Handles lblShowFiles.Click
+    Private Sub lblShowFiles_Click(sender As Object, e As EventArgs) Handles lblShowFiles.Click
         gbShowAllFiles = True
     End Sub
 

@@ -134,7 +134,7 @@ Public Class frmTapeMeas
         bRetVal = gActiveCAD.DeSelectAll
     End Sub
 
-    Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTMDone.Click
+    Private Sub btnTMDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTMDone.Click
         glCurrUserTool = toolNone
         udtGlobal.formTapeMeasPt = Location
         Call UpdatePDSSettings()
