@@ -128,6 +128,12 @@ Public Class StyleTests
         WithAnswers(Sub() f.tabStyle.SelectedTab = f.pgCollar)
 
         Assert.True(CollarShawlBtns(1).Enabled)
+
+        ClickOption(f, "FNeckBtns", 3)
+        ClickOption(f, "CollarBtns", 29)
+        WithAnswers(Sub() f.tabStyle.SelectedTab = f.pgNeckline)
+        WithAnswers(Sub() f.tabStyle.SelectedTab = f.pgCollar)
+        Assert.Equal(29, udtStyle.CollarStyle)
         f.Close()
     End Sub
 

@@ -870,7 +870,7 @@ JUMP:
 						CollarBtns(10).Enabled = False '--Lapel
 					End If
 					Select Case udtStyle.CollarStyle
-						Case 0, 9, 10, 11, 23, 24, 28 'None, Notched, Lapel, Pant, Official, Peter Pan, Notched Band
+						Case 0, 9, 10, 11, 23, 24, 28, 29 'None, Notched, Lapel, Pant, Official, Peter Pan, Notched Band, Sailor
 						Case Else
 							ResetCollarOption()
 					End Select
