@@ -44,6 +44,7 @@ Public Class HelpTests
                           Assert.Equal(sDir & "\Help\Learning\" & GetLearnPDSName(nod.Text), fLearn.txtContents.Tag)
                           Assert.NotEqual("", fLearn.txtContents.Text)
                       Next
+                      Assert.Equal({"Project"}, AllNodes(fLearn.tvContents.Nodes).Where(Function(n) GetLearnPDSName(n.Text) = "").Select(Function(n) n.Text).ToArray())
 
                       fLearn.tvContents.SelectedNode = NodeOf(fLearn, "12: Add Grainlines")
                       Assert.Equal("12: Add Grainlines", fLearn.txtContents.Text)

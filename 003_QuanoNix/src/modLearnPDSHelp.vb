@@ -17,6 +17,8 @@ Module modLearnPDSHelp
                 sName = "PDSNavigation.htm"
             Case "Clicking vs Snapping"
                 sName = "PDSClickSnap.htm"
+            Case "Creating Proper Patterns"
+                sName = "PDSProper.htm"
             Case "Direct Distance Entry"
                 sName = "PDSDDE.htm"
             Case "Special Keys"
