@@ -61,6 +61,10 @@ Public Class FileToolsTests
 
         Assert.True(File.Exists(Path.Combine(sDir, "Patterns", "skirt.dxf")))
         Assert.True(File.Exists(Path.Combine(sDir, "Patterns", "skirt.png")))
+
+        DrawLine(0, 5, 10, 5)
+        WithAnswers(AddressOf SaveFileAs, SaveAs(Path.Combine(sDir, "Patterns", "skirt two"), 3))
+        Assert.True(gbDrawingHasChanged)
     End Sub
 
     <Fact>

@@ -799,9 +799,8 @@ Module modFileTools
             UpdateSettings()
             glCurrUserTool = toolNone
             lblCmd.Text = ""
-            ' The flag is cleared on every path that reaches here, including bitmap exports and
-            ' saves that returned False.
-            gbDrawingHasChanged = False 'sets modified status to false
+            ' The flag is cleared only by a save that reported success; a bitmap export keeps it.
+            If bSaved Then gbDrawingHasChanged = False 'sets modified status to false
 
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
